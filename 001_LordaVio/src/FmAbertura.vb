@@ -56,7 +56,7 @@ Public Class FmAbertura
         'Iniciando Banco de Dados geral
         lStatus.Text = "Váriavel de conexão geral iniciada"
         Application.DoEvents()
-        BancoDados = New MileLio.BancoDados("<SENHA_BANCO_DADOS>", ipConn, DirLogs, True, 1)
+        BancoDados = New MileLio.BancoDados(CodSuporte, ipConn, DirLogs, True, 1)
 
         'Iniciando
         lStatus.Text = "Iniciando sistema"
@@ -113,7 +113,7 @@ Public Class FmAbertura
                         Formulario.Chave(N).Formulario = New fm4_visualizar(N)
                     End If
                     Formulario.Chave(N).Status = 1
-                    Formulario.Chave(N).Operacao = MileLio.Formulario.TipoOperacao.Open
+                    Formulario.Chave(N).Operacao = MileLio.Formulario.TipoOperacao.Consultar
                     AtivarFormulario(N)
                 End If
             Catch ex As Exception
@@ -163,7 +163,7 @@ Public Class FmAbertura
                         ipConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source='" & hp & ROJO & "';Persist Security Info=True;Jet OLEDB:Database Password='" & xxp & "'"
                     End If
             End Select
-            BancoDados = New MileLio.BancoDados("<SENHA_BANCO_DADOS>", ipConn, DirLogs, True, 1)
+            BancoDados = New MileLio.BancoDados(CodSuporte, ipConn, DirLogs, True, 1)
             Application.DoEvents()
             Try
                 Dim Tabela() As String = BancoDados.NomeTabelas()

@@ -44,7 +44,7 @@ Public Class fm1_loterias_a
             Case "bConsultar"
                 Formulario.Chave(nC).IDA = Lista.FocusedItem.Text
                 Formulario.Chave(nC).Status = TratarStatus(Lista.FocusedItem.SubItems(1).Text, True)
-                Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Consulta
+                Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Consultar
             Case "bAlterar"
                 Formulario.Chave(nC).IDA = Lista.FocusedItem.Text
                 Formulario.Chave(nC).Status = TratarStatus(Lista.FocusedItem.SubItems(1).Text, True)
@@ -62,11 +62,11 @@ Public Class fm1_loterias_a
                 Formulario.Chave(nC).IDA = 0
                 Formulario.Chave(nC).Status = 1
                 Formulario.Chave(nC).DataIDA = Date.Now
-                Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Cadastro
+                Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Cadastrar
             Case Else
                 Formulario.Chave(nC).IDA = Lista.FocusedItem.Text
                 Formulario.Chave(nC).Status = TratarStatus(Lista.FocusedItem.SubItems(1).Text, True)
-                Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Consulta
+                Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Consultar
         End Select
         AtivarFormulario(nC)
 
@@ -138,7 +138,7 @@ Public Class fm1_loterias_a
         Dim nC As Long = Formulario.AdquirirChave
         Formulario.Chave(nC).Ativo = True
         Formulario.Chave(nC).Formulario = New fm1_volantes(nC)
-        Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Cadastro
+        Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Cadastrar
         AtivarFormulario(nC)
     End Sub
 

@@ -18,14 +18,14 @@ Public Class fm1_loterias_b
 
         ' The button starts disabled. Only a delete with Status 1 or an insert enables it; Editar
         ' never does here.
-        If mdVariaveis.Formulario.Chave(nC).Status = 1 And mdVariaveis.Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Excluir Then bEfetuarOperacao.Enabled = True
-        If mdVariaveis.Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Inserir Then
+        If mdVariaveis.Formulario.Chave(nC).Status = 1 And mdVariaveis.Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Alterar Then bEfetuarOperacao.Enabled = True
+        If mdVariaveis.Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Cadastrar Then
             bEfetuarOperacao.Enabled = True
             ' Provisional ID for display; it is recomputed at save (505).
             mdVariaveis.Formulario.Chave(nC).IDA = mdVariaveis.BancoDados.PegarID("1_loterias", "id_1_loterias") + 1
         End If
 
-        If mdVariaveis.Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Editar Or mdVariaveis.Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Excluir Then
+        If mdVariaveis.Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Consultar Or mdVariaveis.Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Alterar Then
             Try
                 Dim cComando As String = "SELECT * FROM [1_loterias] WHERE (*id_1_loterias=" & mdVariaveis.Formulario.Chave(nC).IDA & ")"
                 Dim cDados As CamposDados = New CamposDados(mdVariaveis.BancoDados.LerDadosX1(cComando), True)
@@ -47,7 +47,7 @@ Public Class fm1_loterias_b
         End If
 
         Select Case mdVariaveis.Formulario.Chave(nC).Operacao
-            Case Formulario.TipoOperacao.Excluir
+            Case Formulario.TipoOperacao.Alterar
                 ' With InfC1 <> -1, only dValorAposta stays editable, matching the price-only
                 ' update at 508.
                 If mdVariaveis.Formulario.Chave(nC).InfC1 <> -1 Then
@@ -111,7 +111,7 @@ Public Class fm1_loterias_b
             ' ¨ first.
             TrocaMassivaChr(Me, "'", "¨")
 
-            If mdVariaveis.Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Inserir Then
+            If mdVariaveis.Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Cadastrar Then
                 mdVariaveis.Formulario.Chave(nC).IDA = mdVariaveis.BancoDados.PegarID("1_loterias", "id_1_loterias") + 1
             Else
                 ' This branch updates only the price and skips the re-insert. The other branch
@@ -159,7 +159,7 @@ Finalizar:
 
             End Try
 
-            If mdVariaveis.Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Inserir Then
+            If mdVariaveis.Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Cadastrar Then
                 Dim nDialogo As MsgBoxResult = MsgBox("Operação efetuada com sucesso. Abrir nova tela?", MsgBoxStyle.Information + MsgBoxStyle.YesNo, mdVariaveis.SoftTitulo)
                 If nDialogo = MsgBoxResult.Yes Then
                     Dim nForm As Integer = mdVariaveis.Formulario.AdquirirChave()
@@ -168,7 +168,7 @@ Finalizar:
                     mdVariaveis.Formulario.Chave(nForm).IDA = 0
                     mdVariaveis.Formulario.Chave(nForm).Status = 1
                     mdVariaveis.Formulario.Chave(nForm).DataIDA = Now
-                    mdVariaveis.Formulario.Chave(nForm).Operacao = Formulario.TipoOperacao.Inserir
+                    mdVariaveis.Formulario.Chave(nForm).Operacao = Formulario.TipoOperacao.Cadastrar
                     mdVariaveis.Formulario.Chave(nForm).Formulario = New fm1_loterias_b(nForm)
                     AtivarFormulario(nForm)
                 End If
@@ -226,7 +226,7 @@ Finalizar:
     End Sub
     Private Sub Lista_DoubleClick(sender As Object, e As EventArgs) Handles Lista.DoubleClick
         ' In Editar, the Padrão column cannot be changed.
-        If mdVariaveis.Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Editar Then Exit Sub
+        If mdVariaveis.Formulario.Chave(nC).Operacao = Formulario.TipoOperacao.Consultar Then Exit Sub
         ' SubItems(1) is the Padrão value saved as dPadrao.
         Lista.FocusedItem.SubItems(1).Text = InputBox("Modificação do padrão", mdVariaveis.SoftTitulo, Lista.FocusedItem.SubItems(1).Text, -1, -1)
     End Sub

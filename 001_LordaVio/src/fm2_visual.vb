@@ -259,4 +259,6 @@ Public Class fm2_visual
 
         Call AtivarFormulario(nChaveImpressao)
     End Sub
+    Private Sub bImprimirTela_Click(sender As Object, e As EventArgs)
+    End Sub
 End Class

@@ -634,4 +634,6 @@ ProximoItem:
         End If
     End Sub
 
+    Private Sub bFiltrar_Click(sender As Object, e As EventArgs)
+    End Sub
 End Class

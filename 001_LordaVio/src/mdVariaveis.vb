@@ -3,7 +3,7 @@ Imports System.IO.Compression
 
 Module mdVariaveis
 
-    Public Const CodSuporte As String = "CHAVE_DE_SUPORTE_AQUI"
+    Public Const CodSuporte As String = "C0150a6cd9Zulu123Alfa987"
 
     Public Const SoftCodigoZ As Integer = 2
     Public Const SoftCodigoTAB As String = "4_confs"
@@ -165,6 +165,6 @@ Module mdVariaveis
     ''' <summary>
     ''' ANSI FindWindow; returns zero when no matching top-level window exists.
     ''' </summary>
-    Public Declare Function FindWindow Lib "user32.dll" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Integer
+    Public Declare Function FindWindow Lib "user32.dll" Alias "FindWindowA" (<Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpClassName As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpWindowName As String) As Integer
 
 End Module

@@ -8,7 +8,7 @@ Public Class BancoDados
   Private Shared Cripto As _
     Criptografia =
     New Criptografia( _
-      "CODIGO_VERIFICADOR")
+      CodPadrao)
   Private Operacional As Boolean
   Private AbConexoes As Long
   Private TAConexoes As Long
@@ -22,7 +22,7 @@ Public Class BancoDados
   Sub New(WELDERELCodigo As String, strConexao As String, DiretorioLog As String,
           Optional UtilizarCriptografia As Boolean = False,
           Optional XCriptografia As Long = 1&)
-    If WELDERELCodigo = "CODIGO_VERIFICADOR" Then
+    If WELDERELCodigo = CodPadrao Then
       Operacional = True
       strConn = strConexao
       UsarCriptografia = UtilizarCriptografia
