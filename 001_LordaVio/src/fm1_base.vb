@@ -10,6 +10,10 @@ Public Class fm1_base
 
     End Sub
 
+    Private Sub fm1_base_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
+        Formulario.DestruirChave(nC)
+    End Sub
+
     Private Sub fm1_base_Load(sender As Object, e As EventArgs) Handles Me.Load
         lLoteria.Text = Loteria.Nome
 

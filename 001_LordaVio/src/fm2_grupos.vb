@@ -235,7 +235,7 @@ Fim:
                     Formulario.Chave(QualChave).InfC2 = 1
                     Formulario.Chave(QualChave).InfC3 = x
                     Formulario.Chave(QualChave).InfC4 = -1
-                    Formu.MdiParent = Form.ActiveForm
+                    Formu.MdiParent = ObjPA.FindForm()
                     Formu.Text = "Buscando..."
                     Formu.WindowState = FormWindowState.Minimized
                     ' The result in InfC5 is read right after Show. This relies on fm2_contagem

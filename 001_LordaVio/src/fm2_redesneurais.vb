@@ -105,6 +105,7 @@ Public Class fm2_redesneurais
                     ' This local nC shadows the field of the same name, so the key of this form is
                     ' left untouched.
                     Dim nC As Integer = mdVariaveis.Formulario.AdquirirChave()
+                    mdVariaveis.Formulario.Chave(nC).Ativo = True
                     Dim Form As New fm2_somatorio(nC)
                     mdVariaveis.Formulario.Chave(nC).InfC1 = "CONCS"
                     Form.ShowInTaskbar = False
@@ -160,6 +161,7 @@ Public Class fm2_redesneurais
 
                     'Abre formulário
                     Dim nC As Integer = mdVariaveis.Formulario.AdquirirChave()
+                    mdVariaveis.Formulario.Chave(nC).Ativo = True
                     Dim Form As New fm2_grupos(nC)
                     If Loto = "L" Then mdVariaveis.Formulario.Chave(nC).InfC1 = 1 Else mdVariaveis.Formulario.Chave(nC).InfC1 = 2
                     mdVariaveis.Formulario.Chave(nC).InfC2 = "RNA-C"
@@ -170,6 +172,7 @@ Public Class fm2_redesneurais
                     'Fim abrir
 
                     Dim boolrep As String = mdVariaveis.Formulario.Chave(nC).Objeto1.ToString.Replace("-", "|")
+                    Form.Close()
                     ' Each two-digit count collapses to 0, 1 or 2, matching the "0,1,2+" classes:
                     ' "03" and "10" both become 2.
                     boolrep = boolrep.Replace("10", 2).Replace("09", 2).Replace("08", 2).Replace("07", 2).Replace("06", 2).Replace("05", 2).Replace("04", 2).Replace("03", 2).Replace("02", 2).Replace("01", 1).Replace("00", 0)

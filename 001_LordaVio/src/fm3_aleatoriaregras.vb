@@ -395,6 +395,7 @@ ProximoP:
         End Try
 
         i = Formulario.AdquirirChave
+        Formulario.Chave(i).Ativo = True
         Dim NC1 As Object = New fm2_numcasa(i)
 
         Formulario.Chave(i).InfC1 = 1

@@ -353,6 +353,7 @@ Dim_BINF:
         End Try
 
         ChaveP = Formulario.AdquirirChave()
+        Formulario.Chave(ChaveP).Ativo = True
         FChave = New fm2_numcasa(ChaveP)
         Formulario.Chave(ChaveP).InfC1 = 1
         Formulario.Chave(ChaveP).InfC2 = "RSC"

@@ -422,6 +422,7 @@ NaoCompor:
 
         'Get Chave
         i = Formulario.AdquirirChave()
+        Formulario.Chave(i).Ativo = True
         Dim Chave = New fm2_numcasa(i)
         Formulario.Chave(i).InfC1 = 1
         Formulario.Chave(i).InfC2 = "RSC"

@@ -597,6 +597,7 @@ LIE:
         End Try
 
         J = Formulario.AdquirirChave()
+        Formulario.Chave(J).Ativo = True
         Dim Buscador As Object = New fm2_contagem(J)
         Formulario.Chave(J).InfC1 = 1                                               'Configuração apenas 1
         Formulario.Chave(J).InfC2 = dGrupo.Text
@@ -686,6 +687,7 @@ CR:
         ' One search per J from 1 to Sto − N + 1. Temp2 holds three slots per search plus index 0.
         For J = 1 To CInt(Loteria.Sto - dGrupo.Text + 1)
             SeekC = Formulario.AdquirirChave()
+            Formulario.Chave(SeekC).Ativo = True
             Buscador = New fm2_contagem(SeekC)
             Formulario.Chave(SeekC).InfC1 = 1                                               'Configuração apenas 1
             Formulario.Chave(SeekC).InfC2 = dGrupo.Text

@@ -117,6 +117,7 @@ Public Class fm3_feeling
 
         'Número|Freq|Refresh|InfoAdc1(Agrupamento/última seq numérica sorteada)|InfoAdc2(Filtro aplicado)|InfoAdc3(Concursos consid ex.2*seq/4seg)|InfoAdc4(seq ouro duque)|...|InfoAdc8(último trinca-ouro, se houver.)
         Dim ChaveA As Long = Formulario.AdquirirChave
+        Formulario.Chave(ChaveA).Ativo = True
         Dim Frm As Form = New fm2_contagem(ChaveA)
         Formulario.Chave(ChaveA).InfC1 = "1" 'É filha do fm3_List
         Formulario.Chave(ChaveA).InfC4 = "LISTA" 'Filtro de entrada

@@ -453,6 +453,7 @@ ProximoItem:
 
             'INICIA OUTRA JANELA QUE PROCURA NÚMEROS POR CASAS
             j = Formulario.AdquirirChave()
+            Formulario.Chave(j).Ativo = True
             frm = New fm2_numcasa(j)
             Formulario.Chave(j).InfC1 = 1     'Sorteadas
             Formulario.Chave(j).InfC2 = "RSC" 'Retornará números separados por cores

@@ -35,6 +35,7 @@ A:      n = Int(Rnd() * LEspelho.Items.Count)
         LMelhores.Items.Clear()
         Lista.Items.Clear()
         Dim nNum As Integer = Formulario.AdquirirChave
+        Formulario.Chave(nNum).Ativo = True
         Dim a, b As Integer
         Dim fm2 As Object = New fm2_contagem(nNum)
         Formulario.Chave(nNum).InfC1 = 1

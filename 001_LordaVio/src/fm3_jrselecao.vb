@@ -41,6 +41,7 @@ Public Class fm3_jrselecao
         ' Parameters go into Formulario.Chave(K) before Show, and the result is read right after
         ' Show returns, so the helper form must have filled it by then.
         K = Formulario.AdquirirChave()
+        Formulario.Chave(K).Ativo = True
         Janela = New fm2_contagem(K)
         With Janela
             Formulario.Chave(K).InfC1 = 1
@@ -66,6 +67,7 @@ Public Class fm3_jrselecao
         Next
 
         K = Formulario.AdquirirChave()
+        Formulario.Chave(K).Ativo = True
         Janela = New fm2_contagem(K)
         With Janela
             Formulario.Chave(K).InfC1 = 1
@@ -87,6 +89,7 @@ Public Class fm3_jrselecao
         Next
 
         K = Formulario.AdquirirChave()
+        Formulario.Chave(K).Ativo = True
         Janela = New fm2_contagem(K)
         With Janela
             Formulario.Chave(K).InfC1 = 1
@@ -111,6 +114,7 @@ Public Class fm3_jrselecao
         ' rows show "*".
         If Loteria.QtdMarca = Loteria.Sto Then
             K = Formulario.AdquirirChave()
+            Formulario.Chave(K).Ativo = True
             Janela = New fm2_grupos(K)
             With Janela
                 Formulario.Chave(K).InfC1 = 3
@@ -124,6 +128,7 @@ Public Class fm3_jrselecao
             End With
 
             K = Formulario.AdquirirChave()
+            Formulario.Chave(K).Ativo = True
             Janela = New fm2_somatorio(K)
             With Janela
                 Formulario.Chave(K).InfC1 = dSomatorio.Value
@@ -140,6 +145,7 @@ Public Class fm3_jrselecao
         End If
 
         K = Formulario.AdquirirChave()
+        Formulario.Chave(K).Ativo = True
         Janela = New fm2_repnumerica(K)
         With Janela
             Formulario.Chave(K).InfC1 = 1
@@ -258,6 +264,7 @@ L1:
         Dim Janela As Object
 
         k = Formulario.AdquirirChave()
+        Formulario.Chave(k).Ativo = True
         Janela = New fm3_fechada(k)
         With Janela
             ' Reads the last row (the final pool), while the filter step reads rows 3 and 4 (pairs
@@ -275,6 +282,7 @@ L1:
 
         If Loteria.QtdMarca = Loteria.Sto Then
             k = Formulario.AdquirirChave()
+            Formulario.Chave(k).Ativo = True
             Janela = New fm3_filtros(k)
             With Janela
                 Formulario.Chave(k).InfC1 = ""

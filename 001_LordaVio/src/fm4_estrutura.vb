@@ -207,6 +207,8 @@ Public Class fm4_estrutura
         ' Re-reading builds a fresh generator form and key, and Tag then names that key for
         ' activation.
         bAbrir_Click(sender, e)
+        If Me.Tag = 0 Then Exit Sub
+        mdVariaveis.Formulario.Chave(Me.Tag).Ativo = True
         mdGeral.AtivarFormulario(Me.Tag)
     End Sub
 

@@ -51,7 +51,7 @@ Public Class fm5_registro
                     MsgBox("Erro ao atualizar informações de ativação. Erro: 1A", MsgBoxStyle.Critical, SoftTitulo)
                 End If
                 MsgBox("Ativação realizada com sucesso. O programa será encerrado.", MsgBoxStyle.Information, SoftTitulo)
-                Form.ActiveForm.Close()
+                ObjPA.FindForm().Close()
                 Application.Restart()
                 Exit Sub
             End If

@@ -107,6 +107,7 @@ Public Class fm6_seqs
 					Next
 				Case 5 'Contagem 3 grupos
 					Dim Indice As Integer = Formulario.AdquirirChave
+					Formulario.Chave(Indice).Ativo = True
 					Dim F2 As Object = New fm2_contagem(Indice)
 					Formulario.Chave(Indice).InfC1 = 1
 					Formulario.Chave(Indice).InfC2 = 1

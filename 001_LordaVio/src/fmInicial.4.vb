@@ -20,10 +20,10 @@ Partial Public Class fmInicial
             Case "m1_2" : Formulario.Chave(Ch).InfC1 = 1 : Form = New fm1_concursos(Ch)
             Case "m1_3" : Formulario.Chave(Ch).InfC1 = 2 : Form = New fm1_concursos(Ch)
             Case "m1_4", "ts14"
-                If Loteria.ArquivoCFD <> "" Then MsgBox("Enquanto estiver utilizando uma base diferenciada, esta função fica desabilitada.", MsgBoxStyle.Information, SoftTitulo) : Exit Sub
+                If Loteria.ArquivoCFD <> "" Then MsgBox("Enquanto estiver utilizando uma base diferenciada, esta função fica desabilitada.", MsgBoxStyle.Information, SoftTitulo) : Formulario.DestruirChave(Ch) : Exit Sub
                 Form = New Fm1_importarauto(Ch)
             Case "m1_6"
-                If Loteria.ArquivoCFD <> "" Then MsgBox("Enquanto estiver utilizando uma base diferenciada, esta função fica desabilitada.", MsgBoxStyle.Information, SoftTitulo) : Exit Sub
+                If Loteria.ArquivoCFD <> "" Then MsgBox("Enquanto estiver utilizando uma base diferenciada, esta função fica desabilitada.", MsgBoxStyle.Information, SoftTitulo) : Formulario.DestruirChave(Ch) : Exit Sub
                 Form = New fm1_manual(Ch)
             Case "m1_7" : Form = New fm1_base(Ch)
             Case "m1_8" : Form = New fm1_simular(Ch)
@@ -44,6 +44,7 @@ Partial Public Class fmInicial
             Case "m2_9"
                 If Loteria.ID = 8 Then
                     MsgBox("Esta função não funciona no Dia de Sorte pelo total de números ser primo.", MsgBoxStyle.Information, SoftTitulo)
+                    Formulario.DestruirChave(Ch)
                     Exit Sub
                 End If
                 Form = New fm2_binario(Ch)
@@ -61,13 +62,14 @@ Partial Public Class fmInicial
             Case "m3_9"
                 If Loteria.ID = 8 Then
                     MsgBox("Esta função não funciona no Dia de Sorte pelo total de números ser primo.", MsgBoxStyle.Information, SoftTitulo)
+                    Formulario.DestruirChave(Ch)
                     Exit Sub
                 End If
                 Form = New fm3_fechadabinario(Ch)
             Case "m3_10", "ts310" : Form = New fm3_jrselecao(Ch)
             Case "m3_11", "ts311"
                 ' This quick game is limited to lottery ID 1.
-                If Loteria.ID <> 1 Then MsgBox("Este jogo rápido funciona apenas na Lotofácil.", MsgBoxStyle.Information, SoftTitulo) : Exit Sub
+                If Loteria.ID <> 1 Then MsgBox("Este jogo rápido funciona apenas na Lotofácil.", MsgBoxStyle.Information, SoftTitulo) : Formulario.DestruirChave(Ch) : Exit Sub
                 Form = New fm3_jr14fixos(Ch)
             Case "m4_1", "ts41" : Form = New fm4_confcombs(Ch)
             Case "m4_3", "ts4_3" : Form = New fm4_impvolantes(Ch)
@@ -78,7 +80,7 @@ Partial Public Class fmInicial
             Case "m4_8" : Form = New fm4_agrupamento(Ch)
             Case "m4_9" : Form = New fm4_combinar(Ch)
             Case "m5_1" : Form = New fm5_sobre(Ch)
-            Case "m5_2", "tsAjuda" : System.Diagnostics.Process.Start(SoftSite) : Exit Sub
+            Case "m5_2", "tsAjuda" : System.Diagnostics.Process.Start(SoftSite) : Formulario.DestruirChave(Ch) : Exit Sub
             Case "m5_Licenca", "tsLicenca" : Form = New fm5_registro(Ch)
             Case "m6_1" : Formulario.Chave(Ch).InfC1 = 1 : Form = New fm6_numeros(Ch)
             Case "m6_2" : Form = New fm6_seqs(Ch)

@@ -228,7 +228,7 @@ On Error Resume Next
             Formu.Text = Replace(Formu.Text, "%titulo%", SoftTitulo)
 
             Formu.StartPosition = FormStartPosition.Manual
-            Formu.MdiParent = Form.ActiveForm
+            Formu.MdiParent = ObjPA.FindForm()
             Formu.Top = 0
             Formu.Left = IDchave
 
