@@ -14,7 +14,7 @@ Public Class ConfBD
   Public Function StrConexao(Cod As String) As String
     'Retorna a string de conexão deste provider
     'Digite o cod do provider necessário, entre aspas.
-    If Cod <> "CODIGO_VERIFICADOR" Then
+    If Cod <> CodPadrao Then
       MsgBox( _
              "Objeto não iniciado contate o desenvolvedor.",
         vbExclamation Or vbOKOnly)
@@ -33,7 +33,7 @@ Public Class ConfBD
     End If
   End Function
   Public Sub Servidor(Cod As String, pServidor As String)
-    If Cod <> "CODIGO_VERIFICADOR" Then
+    If Cod <> CodPadrao Then
       MsgBox( _
              "Objeto não iniciado contate o desenvolvedor.",
         vbExclamation Or vbOKOnly)
@@ -42,7 +42,7 @@ Public Class ConfBD
     m_Server = pServidor
   End Sub
   Public Sub Senha(Cod As String, pSenha As String)
-    If Cod <> "CODIGO_VERIFICADOR" Then
+    If Cod <> CodPadrao Then
       MsgBox( _
              "Objeto não iniciado contate o desenvolvedor.",
         vbExclamation Or vbOKOnly)
