@@ -207,7 +207,7 @@ Public Class fm2_contagem
                 ' One slot more than the houses taken. That last slot stays empty and stands in
                 ' for the trailing piece that CombinacoesPossiveis skips. Houses 2 to 4 fill
                 ' Px3(0) to Px3(2).
-                Dim Px3(CInt(dCasaF.Value - dCasaI.Value + 1)) As String
+                Dim Px3(CInt(dCasaF.Value) - CInt(dCasaI.Value) + 1) As String
                 For j As Integer = dCasaI.Value - 1 To dCasaF.Value - 1
                     Px3(Indice) = Px2(j)
                     Indice = Indice + 1
@@ -476,7 +476,7 @@ FimAnalise:
                     dInicioC.Value = Split(Formulario.Chave(nC).InfC3, "|")(0)
                     dFinalC.Value = Split(Formulario.Chave(nC).InfC3, "|")(1)
                 Else
-                    dInicioC.Value = dFinalC.Value - Formulario.Chave(nC).InfC3 + 1
+                    dInicioC.Value = Math.Max(1, dFinalC.Value - Formulario.Chave(nC).InfC3 + 1)
                 End If
             End If
             If Formulario.Chave(nC).InfC5 <> "" Then

@@ -69,7 +69,7 @@ Public Class fm2_progressoes
 
             Next
 
-            For i = 1 To Loteria.QtdMarca
+            For i = 1 To Loteria.NTotal
                 For j = 1 To Loteria.QtdMarca
                     If s(i, j) > 0 Then
                         Texto = ""

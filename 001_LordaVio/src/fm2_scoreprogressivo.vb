@@ -42,7 +42,7 @@ Public Class fm2_scoreprogressivo
         bAtualizar.Text = "Parar"
         Dim npf As Integer, A As String = "", l As ListViewItem, z As String, x As String = "", r As Integer, t As String = "", p As Integer, c As Integer, s As String = "", v As String, m As Integer, d As Integer
         PB.Value = 0 : Me.Lista.Items.Clear()
-        If Me.dInicioC.Value > Me.dFinalC.Value Then Me.dInicioC.Value = 1
+        If Me.dInicioC.Value > Me.dFinalC.Value Then Me.dInicioC.Value = Me.dInicioC.Minimum
         Dim Q_ As Integer = CInt(Me.dQMConf.Value)
 
         For i As Integer = 1 To Q_
