@@ -508,6 +508,7 @@ Public Class fm2_redesneurais
 
             ckCamadas.Enabled = True
             ckEspectro.Enabled = True
+            bAtualizar.Enabled = True
 
             Exit Sub
         End If
