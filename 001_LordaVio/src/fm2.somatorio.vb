@@ -113,9 +113,9 @@ Public Class fm2_somatorio
             ListaA.Items.AddRange(New ListViewItem() {listTXT})
 
             listTXT = New ListViewItem("Mediana dos concursos sorteados")
-            ' UltConc / 2 is a Double, and the conversion to an index rounds to even: 2.5 becomes
-            ' 2 and 3.5 becomes 4.
-            listTXT.SubItems.Add(Somatorios(.UltConc / 2))
+            ' The sums sit at 0 to UltConc - 1, so UltConc \ 2 is the middle one; with an even
+            ' count it is the lower of the two middle sums.
+            listTXT.SubItems.Add(Somatorios(.UltConc \ 2))
             ListaA.Items.AddRange(New ListViewItem() {listTXT})
 
             listTXT = New ListViewItem("Média dos concursos sorteados")
@@ -169,9 +169,8 @@ Public Class fm2_somatorio
 
                 Try
                     ' About 100 draws are plotted. With UltConc at 2500, every 25th draw is
-                    ' plotted. Below 100 draws the divisor is zero, the exception is swallowed and
-                    ' the "Concursos" series stays empty.
-                    If (X Mod (.UltConc \ 100)) = 0 Then
+                    ' plotted; below 200 draws, every draw.
+                    If (X Mod Math.Max(1, .UltConc \ 100)) = 0 Then
                         With Me.Grafico
                             .Series.Item("Concursos").Points.AddXY(X, SomataConc(X))
                             If SomataConc(X) < .ChartAreas(0).AxisY.Minimum Then .ChartAreas(0).AxisY.Minimum = SomataConc(X)
