@@ -26,6 +26,7 @@ Public Class fm2_scoreprogressivo
         Me.dInicioC.Maximum = Loteria.UltConc
         ' Keeps npf - p at 1 or more; with an Adaptar maximum of 15 the first draw allowed is 16.
         Me.dInicioC.Minimum = Me.dAdaptar.Maximum + 1
+        Me.dFinalC.Minimum = Me.dInicioC.Minimum
         Me.dFinalC.Maximum = Loteria.UltConc
         Me.dFinalC.Value = Me.dFinalC.Maximum
     End Sub
@@ -140,7 +141,7 @@ Public Class fm2_scoreprogressivo
             If Not IsNumeric(sLC) Then sLC = 1
             Me.cConcursos.Tag = "@"
             Me.dFinalC.Value = Me.dFinalC.Maximum
-            Me.dInicioC.Value = Me.dFinalC.Maximum - sLC + 1
+            Me.dInicioC.Value = Math.Max(Me.dInicioC.Minimum, Me.dFinalC.Maximum - sLC + 1)
             Me.cConcursos.Tag = ""
         End If
     End Sub
