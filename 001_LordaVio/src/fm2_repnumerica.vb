@@ -378,7 +378,7 @@ Public Class fm2_repnumerica
                 For Y = 0 To MtsN
 
                     ' Each repeat gets one more "º" prefix, as in strPer.
-                    If InStr(MtsP(Y), Mts2(X)) > 0 Then
+                    If MtsP(Y).Replace("º", "") = Mts2(X) Then
                         MtsP(Y) = "º" & MtsP(Y)
 
                         Exit For
