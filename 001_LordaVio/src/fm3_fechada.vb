@@ -49,7 +49,7 @@ Public Class fm3_fechada
                 dGarantir.Text = Formulario.Chave(nC).InfC3
                 dGarantir.SelectedItem = dGarantir.Text
                 ' InfC4 "*" starts processing as soon as the form loads.
-                If Formulario.Chave(nC).InfC4 = "*" Then bProcessar_Click(sender, e)
+                If Formulario.Chave(nC).InfC4 = "*" Then Escolhidos() : bProcessar_Click(sender, e)
             Catch ex As Exception
                 MsgBox("Não foi possivel montar a configuração", MsgBoxStyle.Critical, SoftTitulo)
             End Try

@@ -224,6 +224,7 @@ Partial Public Class fm3_filtros
         Write(1, -CInt(ckPermGrupo.Checked))
         Write(1, -CInt(ckNumInd.Checked))
         Write(1, -CInt(ckSeqNum.Checked))
+        Write(1, -CInt(ckOpEliminar.Checked))
         WriteLine(1)
 
         FileClose(1)
@@ -360,6 +361,8 @@ ProximoItem:
                     ckNumInd.Checked = CBool(s)
                     Input(6, s)
                     ckSeqNum.Checked = CBool(s)
+                    Input(6, s)
+                    ckOpEliminar.Checked = CBool(s)
             End Select
         End While
         FileClose(6)
@@ -634,6 +637,233 @@ ProximoItem:
         End If
     End Sub
 
+    Private Grupos(6)() As String, NumCasa(,) As Boolean, UsaNumCasa As Boolean
+
+    'FILTRAR: cada arquivo marcado gera um novo arquivo de combs. com as que passam em todas as regras
     Private Sub bFiltrar_Click(sender As Object, e As EventArgs)
+        Dim f, i, k As Integer
+        Dim Total, Restam, Pos As Long
+        Dim Elim(7) As Long
+        Dim s, Arquivo, NomeE, Nomes As String
+        Dim Origens(ckArquivos.CheckedItems.Count - 1) As String
+        Dim Regras() As String = {"", "Somatório", "Grupos e sequências", "Números por casa", "Sequências numéricas", "Acertos em concursos anteriores", "Progressão aritmética (PA)", "Progressão geométrica (PG)"}
+
+        ' The same button starts and stops the run; the loop polls PararProcesso at each DoEvents.
+        If bFiltrar.Text = "Parar" Then PararProcesso = True : Exit Sub
+        If Origens.Length = 0 Then
+            MsgBox("Selecione ao menos um arquivo de combinações.", MsgBoxStyle.Exclamation, SoftTitulo)
+            Exit Sub
+        End If
+        ckArquivos.CheckedItems.CopyTo(Origens, 0)
+
+        For Each i In {1, 2, 3, 6}
+            Grupos(i) = MontarGrupos(i)
+        Next
+        ReDim NumCasa(Loteria.QtdMarca, Loteria.NTotal)
+        For i = 0 To ListaI.CheckedIndices.Count - 1
+            k = ListaI.CheckedIndices(i)
+            NumCasa(k \ Loteria.NTotal, k Mod Loteria.NTotal + 1) = True
+        Next
+        UsaNumCasa = ListaI.CheckedIndices.Count > 0
+
+        PararProcesso = False
+        bFiltrar.Text = "Parar"
+        Lista.Items.Clear()
+        Nomes = ""
+        For f = 0 To Origens.Length - 1
+            Arquivo = Loteria.Prefixo & "_Filtro_" & Format(Directory.GetFiles(DirCombs).Length, "000") & ExtSoftware
+            FileOpen(7, DirCombs & Origens(f), OpenMode.Input, OpenAccess.Read, OpenShare.LockRead)
+            FileOpen(8, DirCombs & Arquivo, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
+            ' Count placeholder, rewritten in place at the end as the generators do.
+            WriteLine(8, "0000000000")
+            Input(7, s)
+            Total = CLng(s)
+            Restam = 0
+            Array.Clear(Elim, 0, Elim.Length)
+            PB.Value = 0
+            PB.Maximum = Math.Max(Total, 1)
+            s = ""
+            Do While Not EOF(7) And Not PararProcesso
+                Input(7, s)
+                If s = "#INFS#" Then Exit Do
+                k = RegraFalha(s)
+                ' Limiter: a failing combination is kept once eliminating it would leave fewer
+                ' than dSobrarMax (0 = no limit).
+                If k > 0 And Total - Elim(0) > dSobrarMax.Value Then Elim(k) += 1 : Elim(0) += 1 Else Restam += 1 : WriteLine(8, s)
+                If (Restam + Elim(0)) Mod 1000 = 0 Then
+                    PB.Value = Math.Min(Restam + Elim(0), PB.Maximum)
+                    lStatus.Text = Origens(f) & ": " & Format(Restam + Elim(0), "###,###,###,##0") & " de " & Format(Total, "###,###,###,##0") & " - restam " & Format(Restam, "###,###,###,##0")
+                    Application.DoEvents()
+                End If
+            Loop
+            ' After a stop the unread combinations are skipped (not kept).
+            Do While s <> "#INFS#" And Not EOF(7)
+                Input(7, s)
+            Loop
+            Pos = Seek(8)
+            Seek(8, 1)
+            WriteLine(8, Format(Restam, "0000000000"))
+            Seek(8, Pos)
+            ' Trailer: "Filtro", date, count before the filter, filter file, then the source trailer.
+            WriteLine(8, "#INFS#")
+            WriteLine(8, "Filtro")
+            WriteLine(8, Date.Now)
+            WriteLine(8, Total)
+            WriteLine(8, dArquivoFiltro.Text)
+            Do While Not EOF(7)
+                Input(7, s)
+                WriteLine(8, s)
+            Loop
+            FileClose(7, 8)
+
+            Lista.Items.Add(New ListViewItem(New String() {"Arquivo", Origens(f)}))
+            Lista.Items.Add(New ListViewItem(New String() {"Combinações antes do filtro", Format(Total, "###,###,###,##0")}))
+            For i = 1 To 7
+                If Elim(i) > 0 Then Lista.Items.Add(New ListViewItem(New String() {"Eliminadas: " & Regras(i), Format(Elim(i), "###,###,###,##0")}))
+            Next
+            Lista.Items.Add(New ListViewItem(New String() {"Combinações restantes", Format(Restam, "###,###,###,##0")}))
+
+            If Formulario.Chave(nC).Status = 123 Then
+                Formulario.Chave(nC).Objeto1 = Arquivo
+                Formulario.Chave(nC).Objeto2 = Restam
+            ElseIf Restam = 0 Then
+                Kill(DirCombs & Arquivo)
+                Arquivo = "*Sem arquivo*"
+            Else
+                Do
+                    ' A cancelled InputBox returns "", which keeps the generated name.
+                    NomeE = Trim(InputBox("Qual o nome que você deseja para esta combinação?" & vbCrLf & vbCrLf & "Total de combinações: " & Format(Restam, "###,###,###,##0"), SoftTitulo, Path.GetFileNameWithoutExtension(Arquivo)))
+                    If NomeE = "" Or NomeE = Path.GetFileNameWithoutExtension(Arquivo) Then Exit Do
+                    If InStr(NomeE, Loteria.Prefixo & "_") = 0 Then NomeE = Loteria.Prefixo & "_" & NomeE
+                    NomeE &= ExtSoftware
+                    If File.Exists(DirCombs & NomeE) Then
+                        MsgBox("Este nome já existe, escolha outro, ou deixe o padrão.", MsgBoxStyle.Exclamation, SoftTitulo)
+                    Else
+                        Try
+                            Rename(DirCombs & Arquivo, DirCombs & NomeE)
+                            Arquivo = NomeE
+                            Exit Do
+                        Catch ex As Exception
+                            MsgBox("Algo de errado aconteceu, tente novamente.", MsgBoxStyle.Exclamation, SoftTitulo)
+                        End Try
+                    End If
+                Loop
+            End If
+            Lista.Items.Add(New ListViewItem(New String() {"Arquivo gerado", Arquivo}))
+            Nomes &= vbCrLf & "Arquivo: " & Arquivo
+            If PararProcesso Then Exit For
+        Next
+
+        PB.Value = 0
+        lStatus.Text = "Concluído"
+        bFiltrar.Text = "Filtrar"
+        PararProcesso = False
+        lAtt_Click(sender, e)
+        If Formulario.Chave(nC).Status <> 123 Then MsgBox("Processo concluido com sucesso." & vbCrLf & CStr(Date.Now) & vbCrLf & Nomes, MsgBoxStyle.Information, SoftTitulo)
     End Sub
+
+    ''' <summary>
+    ''' Number of the first rule the combination "01|05|…|" fails (as in Regras of bFiltrar),
+    ''' 0 when it passes all. PERMITIR keeps only combinations matching an item of the list,
+    ''' DESCARTAR drops them.
+    ''' </summary>
+    Private Function RegraFalha(ByVal c As String) As Integer
+        Dim v() As String = Split(c, "|")
+        Dim LG() As ListBox = {Nothing, ListaGH, ListaGV, ListaGP, Nothing, Nothing, ListaNP}
+        Dim i, j, k, n As Integer
+        Dim s As String
+        Dim Achou As Boolean
+        n = v.Length - 2
+
+        'Somatório (a faixa padrão não filtra)
+        If gbSomatorio.Enabled And (dSomaMin.Value > dSomaMin.Minimum Or dSomaMax.Value < dSomaMax.Maximum) Then
+            k = 0
+            For i = 0 To n : k += CInt(v(i)) : Next
+            If k < dSomaMin.Value Or k > dSomaMax.Value Then Return 1
+        End If
+        'Grupos: o padrão "02-03-…" contado como em fm2_grupos
+        If gbGrupos.Enabled Then
+            For Each j In {1, 2, 3, 6}
+                If LG(j).Items.Count = 0 Then Continue For
+                s = ""
+                For Each g As String In Grupos(j).Skip(1)
+                    k = 0
+                    For i = 0 To n
+                        If InStr(g, v(i) & "-") > 0 Then k += 1
+                    Next
+                    s &= Format(k, "00") & "-"
+                Next
+                If LG(j).Items.Contains(s.Remove(s.Length - 1)) <> ckPermGrupo.Checked Then Return 2
+            Next
+        End If
+        'Números por casa (casa 00 = qualquer posição)
+        If UsaNumCasa Then
+            Achou = False
+            For i = 0 To n
+                k = CInt(v(i))
+                If k <= Loteria.NTotal AndAlso (NumCasa(0, k) OrElse (i < Loteria.QtdMarca AndAlso NumCasa(i + 1, k))) Then Achou = True
+            Next
+            If Achou <> ckNumInd.Checked Then Return 3
+        End If
+        'Sequências numéricas, contíguas na combinação
+        If ListaS.Items.Count > 0 Then
+            Achou = False
+            For i = 0 To ListaS.Items.Count - 1
+                If InStr("|" & c, "|" & ListaS.Items(i)) > 0 Then Achou = True
+            Next
+            If Achou <> ckSeqNum.Checked Then Return 4
+        End If
+        'Acertos em cada um dos últimos dVarX concursos
+        For j = Loteria.UltConc To Loteria.UltConc - dVarX.Value + 1 Step -1
+            k = 0
+            For i = 0 To n
+                If InStr("|" & Loteria.ConcursosOC(j), "|" & v(i) & "|") > 0 Then k += 1
+            Next
+            If (ckOpEliminar.Checked And k >= dVarN.Value) Or (Not ckOpEliminar.Checked And k <= dVarN.Value) Then Return 5
+        Next
+        'Progressões: j (PA) e k (PG) contam diferenças/razões iguais seguidas; a sequência tem um número a mais
+        j = 0 : k = 0
+        For i = 1 To n
+            If CInt(v(i)) - CInt(v(i - 1)) = dPAr.Value Then j += 1 Else j = 0
+            If CInt(v(i)) = CInt(v(i - 1)) * dPGr.Value Then k += 1 Else k = 0
+            If ckPA.Checked And j + 1 >= dPAs.Value Then Return 6
+            If ckPG.Checked And k + 1 >= dPGs.Value Then Return 7
+        Next
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' The groups of fm2_grupos, 1-based, each "nn-nn-…-": 1 rows, 2 columns, 3 evens then odds,
+    ''' 6 primes then non-primes.
+    ''' </summary>
+    Private Function MontarGrupos(ByVal Tipo As Integer) As String()
+        Dim G(2) As String
+        Dim x, y As Integer
+        With Loteria
+            Select Case Tipo
+                Case 1
+                    ReDim G(.QuadQTDh)
+                    If .ID = 8 Then
+                        For x = 1 To 3 : For y = 1 To 10 : G(x) &= Format(10 * (x - 1) + y, "00") & "-" : Next : Next
+                        G(3) &= "31-"
+                    Else
+                        For x = 1 To .QuadQTDh : For y = 1 To .QuadNPQh : G(x) &= Format(.QuadNPQh * (x - 1) + y, "00") & "-" : Next : Next
+                    End If
+                Case 2
+                    ReDim G(.QuadQTDv)
+                    If .ID = 8 Then
+                        For x = 1 To 10 : For y = 1 To 3 : G(x) &= Format(10 * (y - 1) + x, "00") & "-" : Next : Next
+                        G(1) &= "31-"
+                    Else
+                        For x = 1 To .QuadQTDv : For y = 1 To .QuadNPQv : G(x) &= Format(.QuadNPQh * (y - 1) + x, "00") & "-" : Next : Next
+                    End If
+                Case Else
+                    For x = 1 To .NTotal
+                        If Tipo = 3 Then y = 1 + x Mod 2 Else y = If(Array.IndexOf(NumPrimos, x) >= 0, 1, 2)
+                        G(y) &= Format(x, "00") & "-"
+                    Next
+            End Select
+        End With
+        Return G
+    End Function
 End Class

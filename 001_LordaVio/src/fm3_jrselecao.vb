@@ -278,7 +278,7 @@ L1:
             Janela = New fm3_filtros(k)
             With Janela
                 Formulario.Chave(k).InfC1 = ""
-                Formulario.Chave(k).InfC2 = "SP*" & Replace(Lista.Items(3).SubItems(1).Text, " | ", "*")
+                Formulario.Chave(k).InfC2 = "SP*" & Replace(Lista.Items(3).SubItems(1).Text, " | ", "*") & "*"
                 Formulario.Chave(k).InfC3 = "SC*" & Replace(Lista.Items(4).SubItems(1).Text, " | ", "*")
                 Formulario.Chave(k).InfC4 = Nome0
                 Formulario.Chave(k).Status = 123
@@ -294,8 +294,9 @@ L1:
             Nome1 = Nome0
         End If
 
+        If Nome1 = "" Then Nome1 = Nome0
         Try
-            Kill(DirCombs & "\" & Nome0)
+            If Nome1 <> Nome0 Then Kill(DirCombs & "\" & Nome0)
         Catch ex As Exception
         End Try
 
