@@ -2,9 +2,8 @@
 ' Jet stand-in's engine (SQLite), from the Data Source of the connection string.
 Namespace Global.ADOX
     Public Class Catalog
-        Public Function Create(connectionString As String) As Object
-            'TODO
-            Return Nothing
-        End Function
+        Public Sub Create(connectionString As String)
+            System.Data.OleDb.OleDbConnection.CreateFile(connectionString)
+        End Sub
     End Class
 End Namespace
