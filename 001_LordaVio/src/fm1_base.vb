@@ -27,6 +27,7 @@ Public Class fm1_base
 
     Private Sub bImportar_Click(sender As Object, e As EventArgs) Handles bImportar.Click
         ' The chosen file replaces the lottery's base only until the lottery is activated again.
+        If dArquivo.SelectedItem Is Nothing Then Exit Sub
         Loteria.ArquivoCFD = DirCombs & "\" & dArquivo.SelectedItem
         AtivarLoteria(0, Nothing)
 

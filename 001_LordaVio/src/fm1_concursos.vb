@@ -93,6 +93,7 @@ Public Class fm1_concursos
             ' lets every contest through.
             If nConferidos >= vIndiceStr.Length Then
 
+                cPE = ""
                 If mdVariaveis.Loteria.ParteEspecial(vIndice) <> "" Then
 
                     If mdVariaveis.Loteria.ID = 8 Then

@@ -2,6 +2,7 @@ Option Explicit On
 Imports MileLio
 Public Class fm1_loterias_b
     Dim nC As Long = 0
+    Dim cArq() As String = {"", "", "", "0"}
 
     Public Sub New(ByVal NumeroChave As Long)
         InitializeComponent()
@@ -40,6 +41,7 @@ Public Class fm1_loterias_b
                 dMaxPremio.Value = cDados.LerCampo("dMaxPremio", 1)
                 dMinPremio.Value = cDados.LerCampo("dMinPremio", 1)
                 ckPZ.Checked = cDados.LerCampo("dPremioZero", 1)
+                cArq = {cDados.LerCampo("dArqLoteria", 1), cDados.LerCampo("dArqLoteria2", 1), cDados.LerCampo("dPE", 1), cDados.LerCampo("dAtivo", 1)}
                 cDados.Fechar()
             Catch ex As Exception
                 TratarErro("1. Loterias: Erro ao carregar os dados - " & mdVariaveis.Formulario.Chave(nC).IDA, ex)
@@ -133,15 +135,15 @@ Public Class fm1_loterias_b
                 End If
             End If
 
-            cCampos = "*id_1_loterias,dtcad,status,dDescricao,dQtdNumeros,dQtdMarcar,dQtdMarcarMax,dMinPremio,dMaxPremio,dPremioZero,dValorAposta,dAtivo,dPrefixo"
-            ' CInt(True) is -1, so Math.Abs stores 1 or 0. dAtivo is always '1'.
-            cValores = mdVariaveis.Formulario.Chave(nC).IDA & ",'" & mdVariaveis.Formulario.Chave(nC).DataIDA & "'," & mdVariaveis.Formulario.Chave(nC).Status & ",'" & dDescricao.Text & "','" & dQtdNumeros.Value & "','" & dQtdMarcar.Value & "','" & dQtdMarcarMax.Value & "','" & dMinPremio.Value & "','" & dMaxPremio.Value & "','" & Math.Abs(CInt(ckPZ.Checked)) & "','" & dValorAposta.Value & "','1','" & dPrefixo.Text & "'"
+            cCampos = "*id_1_loterias,dtcad,status,dDescricao,dQtdNumeros,dQtdMarcar,dQtdMarcarMax,dMinPremio,dMaxPremio,dPremioZero,dValorAposta,dAtivo,dPrefixo,dArqLoteria,dArqLoteria2,dPE"
+            ' CInt(True) is -1, so Math.Abs stores 1 or 0.
+            cValores = mdVariaveis.Formulario.Chave(nC).IDA & ",'" & mdVariaveis.Formulario.Chave(nC).DataIDA & "'," & mdVariaveis.Formulario.Chave(nC).Status & ",'" & dDescricao.Text & "','" & dQtdNumeros.Value & "','" & dQtdMarcar.Value & "','" & dQtdMarcarMax.Value & "','" & dMinPremio.Value & "','" & dMaxPremio.Value & "','" & Math.Abs(CInt(ckPZ.Checked)) & "','" & dValorAposta.Value & "','" & cArq(3) & "','" & dPrefixo.Text & "','" & IIf(cArq(0) = "", dPrefixo.Text, cArq(0)) & "','" & cArq(1) & "','" & cArq(2) & "'"
             If mdVariaveis.BancoDados.InserirDados("1_loterias", cCampos, cValores) = False Then
                 TratarErro("1. Loterias: Não foi possivel inserir os dados no banco de dados", Nothing)
             End If
 
             cCampos = "*id_1_loterias_apm,dtcad,status,dPrefixo,dAPM,dPadrao"
-            Dim nID As Integer = mdVariaveis.BancoDados.PegarID("id_1_loterias_apm", "*id_1_loterias_apm") + 1
+            Dim nID As Integer = mdVariaveis.BancoDados.PegarID("1_loterias_apm", "id_1_loterias_apm") + 1
 
             For nPos As Integer = 0 To Lista.Items.Count - 1
                 ' IDs are consecutive from nID, one per list row.

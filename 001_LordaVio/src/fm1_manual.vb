@@ -15,6 +15,7 @@ Public Class fm1_manual
     End Sub
 
     Private Sub fm1_manual_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        If Loteria.UltConc <> Loteria.UltConcN Then AtivarLoteria(0, Nothing)
         ' The date picker cannot go earlier than the day after the last draw.
         dData.MinDate = CDate(Loteria.DataCnc(Loteria.UltConc)).AddDays(1)
         lLoteria.Text = Loteria.Nome

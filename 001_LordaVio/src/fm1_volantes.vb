@@ -52,7 +52,7 @@ Public Class fm1_volantes
             ' Catch then skips every later field, so those keep the values of the layout loaded
             ' before.
             dQuadrosVolante.Value = CD.LerCampo("dQuadrosVolante", 1)
-            dMPLX.Text = CD.LerCampo("dMPLX", 1)
+            dMPLX.Value = CD.LerCampo("dMPLX", 1)
             dMP01.Text = CD.LerCampo("dMP01", 1)
             dMP02.Text = CD.LerCampo("dMP02", 1)
             dMP03.Text = CD.LerCampo("dMP03", 1)
@@ -122,6 +122,7 @@ Public Class fm1_volantes
         Dim sErro As String = "O software reporta o(s) seguinte(s) erro(s): " & vbCrLf & vbCrLf
         Dim STR, STR2 As String
         Dim bCD As Boolean = False
+        If dVolanteAbrir.SelectedItem Is Nothing Then Exit Sub
 
         ' In a single-line If, the statement after the colon is also conditional, so bCD becomes
         ' True only when this check fails.
@@ -198,6 +199,7 @@ TratarErro("1. Volantes: Não foi possivel inserir os dados no banco de dados", 
     End Sub
 
     Private Sub bCodigo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bCodigo.Click
+        If dVolanteAbrir.SelectedItem Is Nothing Then Exit Sub
         Dim nIDTA As Integer = CInt(CDbl(CStr(dVolanteAbrir.SelectedItem).Substring(0, 7)) - 1000000)
 
         ' OpenMode.Output replaces any existing file of the same name. The name depends only on

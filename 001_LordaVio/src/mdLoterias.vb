@@ -113,14 +113,13 @@ Module mdLoterias
                     .DataCnc(iC) = Date.Now.Date
                     .ConcursosOC(iC) = Vis
                     .ConcursosOS(iC) = .ConcursosOC(iC)
-                    ' Whole-string replace turns every "00" into "100", both in sorted and in
-                    ' drawn order.
-                    .ConcursosOC(iC) = Replace(.ConcursosOC(iC), "00", "100")
-                    .ConcursosOS(iC) = Replace(.ConcursosOS(iC), "00", "100")
+                    ' Turns the number "00" into "100", both in sorted and in drawn order.
+                    .ConcursosOC(iC) = Mid(Replace("|" & .ConcursosOC(iC), "|00|", "|100|"), 2)
+                    .ConcursosOS(iC) = Mid(Replace("|" & .ConcursosOS(iC), "|00|", "|100|"), 2)
 
                     tLOpcao = Split(.ConcursosOC(iC), "|")
                     .ConcursosOC(iC) = ""
-                    Array.Sort(tLOpcao)
+                    Array.Sort(tLOpcao, Function(a, b) Val(a).CompareTo(Val(b)))
                     ' Split on a string ending in "|" leaves an empty last element, which sorts
                     ' first. Starting at 1 drops it.
                     For Loop3 = 1 To tLOpcao.Length - 1
