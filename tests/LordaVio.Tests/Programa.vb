@@ -67,17 +67,35 @@ Public Module Programa
         pronto.WaitOne()
     End Sub
 
+    ' A fresh database from the shipped script, the shipped files, and made-up draws for three lotteries.
     Private Sub CopiarArquivos()
-        Dim origem = IO.Path.Combine(Application.StartupPath, "..", "..", "..", "..", "..", "001_LordaVio", "src", "bin", "Debug", "net48", "arquivos")
+        Dim origem = IO.Path.Combine(Application.StartupPath, "..", "..", "..", "..", "..", "001_LordaVio", "arquivos")
         Dim destino = IO.Path.Combine(Application.StartupPath, "arquivos")
         For Each pasta In {"arquivos", "combs", "filtros", "logs"}
             Dim p = IO.Path.Combine(Application.StartupPath, pasta)
             If IO.Directory.Exists(p) Then IO.Directory.Delete(p, True)
         Next
         IO.Directory.CreateDirectory(destino)
-        For Each f In IO.Directory.GetFiles(origem)
+        For Each f In IO.Directory.GetFiles(origem, "*.arfl")
             IO.File.Copy(f, IO.Path.Combine(destino, IO.Path.GetFileName(f)))
         Next
+        CriarBD.CriarBD.Criar(IO.Path.Combine(origem, "arfloterias.sql"), IO.Path.Combine(destino, "arfloterias.arfl"))
+        EscreverSorteios(IO.Path.Combine(destino, "lotofacil.arfl"), 25, 15, 5, 1)
+        EscreverSorteios(IO.Path.Combine(destino, "megasena.arfl"), 60, 6, 3, 2)
+        EscreverSorteios(IO.Path.Combine(destino, "lotomania.arfl"), 100, 20, 7, 3)
+    End Sub
+
+    ' 40 draws in the results format: "conc","dd/MM/yyyy","sorted|","drawn order|","prizes|" (Lotomania writes 100 as 00).
+    Public Sub EscreverSorteios(arquivo As String, total As Integer, sorteados As Integer, premios As Integer, semente As Integer)
+        Dim r As New Random(semente), linhas As New List(Of String)
+        For c = 1 To 40
+            Dim nums = Enumerable.Range(1, total).OrderBy(Function(x) r.Next()).Take(sorteados).ToList()
+            Dim f As Func(Of Integer, String) = Function(n) If(n = 100, "00", n.ToString("00")) & "|"
+            Dim rateio = String.Concat(Enumerable.Range(1, premios).Select(Function(i) If(c Mod 4 = 0 AndAlso i = premios, "0", (i * 10 + c) & ",50") & "|"))
+            linhas.Add(String.Format("""{0}"",""{1:dd/MM/yyyy}"",""{2}"",""{3}"",""{4}""", c, New Date(2024, 1, 1).AddDays(3 * c),
+                                     String.Concat(nums.OrderBy(Function(n) If(n = 100, 0, n)).Select(f)), String.Concat(nums.Select(f)), rateio))
+        Next
+        IO.File.WriteAllLines(arquivo, linhas)
     End Sub
 
     ' Closes message boxes (Mono's MessageBoxForm) and VB input boxes, keeping their texts.
