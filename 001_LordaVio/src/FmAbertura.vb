@@ -107,7 +107,7 @@ Public Class FmAbertura
                     Dim N As Long = Formulario.AdquirirChave()
                     Formulario.Chave(N).Ativo = True
                     Formulario.Chave(N).InfC1 = System.IO.Path.GetFileName(System.IO.Path.GetFullPath(Environment.GetCommandLineArgs(1)))
-                    If IO.Path.GetDirectoryName(Environment.GetCommandLineArgs(1)) = IO.Path.GetDirectoryName(DirFiltros) Then
+                    If IO.Path.GetDirectoryName(Environment.GetCommandLineArgs(1)) = IO.Path.GetDirectoryName(DirFiltros.Replace("\", "/")) Then
                         Formulario.Chave(N).Formulario = New fm3_filtros(N)
                     Else
                         Formulario.Chave(N).Formulario = New fm4_visualizar(N)
