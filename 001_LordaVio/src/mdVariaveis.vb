@@ -121,9 +121,9 @@ Module mdVariaveis
     ''' then, so e= is empty and later assignments do not change this string.
     ''' </summary>
     Public SoftSiteAnuncios As String = "http://www.site-programa.example/anuncios/?e=" & SoftCodigoPC_Nome & "&p=ARF" & SoftCodigoZ
-    Public SoftSiteVrfVersao As String = "http://www.site-programa.example/downloads/setup/versao.txt"
-    Public SoftSiteUpdate As String = "https://funcoes-nuvem.example/vrfUpdLinks?arf=" & SoftCodigoZ
-    Public SoftSiteAtivacao As String = "https://funcoes-nuvem.example/vrfAtivacao?arf=" & SoftCodigoZ
+    Public SoftSiteVrfVersao As String = If(Configuration.ConfigurationManager.AppSettings("SoftSiteVrfVersao"), "http://www.site-programa.example/downloads/setup/versao.txt")
+    Public SoftSiteUpdate As String = If(Configuration.ConfigurationManager.AppSettings("SoftSiteUpdate"), "https://funcoes-nuvem.example/vrfUpdLinks?arf=" & SoftCodigoZ)
+    Public SoftSiteAtivacao As String = If(Configuration.ConfigurationManager.AppSettings("SoftSiteAtivacao"), "https://funcoes-nuvem.example/vrfAtivacao?arf=" & SoftCodigoZ)
     Public SoftTitulo As String = "NorlaVan Loterias"
     Public Const SoftPTitulo As String = "NorlaVan Loterias"
     Public SoftIcone As Icon
