@@ -19,7 +19,7 @@ Public Class Fm1_importarauto
     End Sub
 
     Private Sub Fm1_importarauto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-
+        If Formulario.Chave(nC).InfC1 = "CONFIG" Then BeginInvoke(New Action(Sub() bUpdate_Click(bUpdate, EventArgs.Empty)))
     End Sub
 
     Function DownloadArquivo(Link As String, Arquivo As String, ByRef Status As Label) As Boolean
@@ -110,8 +110,6 @@ Public Class Fm1_importarauto
                 End If
             End If
 
-            File.WriteAllText(DirArquivos & "_status" & ExtSoftware, LinkConcursos)
-
             LogATT("Iniciando download dos concursos")
             If Not DownloadArquivo(LinkPacote, DirArquivos & "concursos" & ExtSoftware, lStatus) Then
                 lStatus.Text = "Erro ao baixar concursos"
@@ -134,7 +132,7 @@ Public Class Fm1_importarauto
 
             'Renomear arquivos
             For Each Ar As String In Directory.GetFiles(DirArquivos & "res")
-                Ar = Ar.Replace(DirArquivos & "res\", "")
+                Ar = Path.GetFileName(Ar)
                 File.Delete(DirArquivos & Ar.Replace(".inf", ExtSoftware))
                 File.Move(DirArquivos & "res\" & Ar, DirArquivos & Ar.Replace(".inf", ExtSoftware))
             Next
@@ -142,6 +140,7 @@ Public Class Fm1_importarauto
             'Apagar concursos e pasta
             File.Delete(DirArquivos & "concursos" & ExtSoftware)
             Directory.Delete(DirArquivos & "res")
+            File.WriteAllText(DirArquivos & "_status" & ExtSoftware, LinkConcursos)
 
 ConcursosAtivados:
             'Apagar arquivos velhos
@@ -155,6 +154,8 @@ ConcursosAtivados:
 
         Catch ex As Exception
             lStatus.Text = ex.Message
+        Finally
+            bUpdate.Enabled = True
         End Try
     End Sub
 

@@ -69,12 +69,12 @@ Public Class fm1_manual
             If MsgBox("Deseja realmente adicionar o concurso " + dConcurso.Text + " no sistema?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, SoftTitulo) = MsgBoxResult.Yes Then
                 FileOpen(12, Loteria.ArquivoLoteria, OpenMode.Append)
                 Write(12, dConcurso.Text)
-                Write(12, dData.Value.Date)
+                Write(12, Format(dData.Value, "dd/MM/yyyy"))
                 Write(12, sN)
                 Write(12, sN)
-                Write(12, Loteria.Rateio(Loteria.UltConc))
-                WriteLine(12)
+                WriteLine(12, Loteria.Rateio(Loteria.UltConc))
                 FileClose(12)
+                If IO.File.Exists(Loteria.ArquivoLoteria2) Then FileOpen(12, Loteria.ArquivoLoteria2, OpenMode.Append) : WriteLine(12, dConcurso.Text, Format(dData.Value, "dd/MM/yyyy"), "") : FileClose(12)
 
                 ' Reload only after FileClose, so the appended line is read.
                 AtivarLoteria(0, Nothing)

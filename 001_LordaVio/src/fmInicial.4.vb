@@ -124,7 +124,7 @@ Partial Public Class fmInicial
 
         ' Other child windows are closed after the switch. The automatic import window stays open.
         For Each Formulario As Form In MdiChildren
-            If Formulario.Name <> "fm1_importarauto" Then Formulario.Close()
+            If Formulario.Name <> "Fm1_importarauto" Then Formulario.Close()
         Next
     End Sub
 

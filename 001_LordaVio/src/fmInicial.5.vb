@@ -56,7 +56,7 @@ Partial Public Class fmInicial
             ' keeps the last saved notice.
             If Data <> "" And Data <> Application.ProductVersion Then
                 FileOpen(9, DirArquivos & "versao" & ExtSoftware, OpenMode.Output)
-                Print(9, Lines(Pos + 2))
+                Print(9, If(Pos + 2 < Lines.Length, Lines(Pos + 2), ""))
                 FileClose(9)
             Else
                 If File.Exists(DirArquivos & "versao" & ExtSoftware) Then
@@ -72,7 +72,7 @@ Partial Public Class fmInicial
         End Try
 
         If File.Exists(DirArquivos & "versao" & ExtSoftware) Then
-            NewAtualize.Text = File.ReadAllText(DirArquivos & "versao" & ExtSoftware, Encoding.GetEncoding("windows-1252"))
+            NewAtualize.Text = File.ReadAllText(DirArquivos & "versao" & ExtSoftware, Encoding.Default)
             BarraAtualize.Visible = True
         Else
             BarraAtualize.Visible = False

@@ -213,17 +213,15 @@ GetArq1:
                     Catch
                     End Try
 
-                    ' Set before the fields are parsed, so a row that fails below is still
-                    ' counted.
-                    Loteria.UltConc = iC
                     Try
                         'Principais informações de resultados.
                         .DataCnc(iC) = Format(CDate(tDados(1).Replace("""", "")), "dd/MM/yyyy")
                         .ConcursosOC(iC) = tDados(2).Replace("""", "")
                         .ConcursosOS(iC) = tDados(3).Replace("""", "")
                         .Rateio(iC) = tDados(4).Replace("""", "")
-                    Catch : Exit Do
+                    Catch : .UltConcN -= 1 : Exit Do
                     End Try
+                    Loteria.UltConc = iC
 
                     'Segunda parte de arquivos de linha dupla, <!PARTE ESPECIAL>.
                     If ArqParte2 Then
