@@ -157,7 +157,7 @@ Module mdLoterias
                 ReDim Loteria.Rateio(Loteria.UltConcN)
                 ReDim Loteria.ParteEspecial(Loteria.UltConcN)
                 i = 0 : iC = 0
-                Loteria.UltConcN = 0
+                Loteria.UltConcN = 0 : Loteria.UltConc = 0
 
                 'Carregar partes estaticas, linhas podem ser excluidas.
 GetArq1:
