@@ -10,7 +10,7 @@ Public Class InicioTests
                      Assert.True(SoftCodigoX < 0)
                      Assert.Equal(8, Principal.tsLoterias.Items.Count)
                      Assert.Equal(1, Loteria.ID)
-                     Assert.Equal(40, Loteria.UltConc)
+                     Assert.Equal(IO.File.ReadAllLines(Loteria.ArquivoLoteria).Length, Loteria.UltConc)
                  End Sub)
     End Sub
 End Class

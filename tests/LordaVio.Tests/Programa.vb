@@ -1,4 +1,5 @@
 Imports System.Threading
+Imports System.Diagnostics
 Imports LordaVio.mdVariaveis
 
 ' Runs the program as its start does (FmAbertura -> fmInicial) on one UI thread, once for all tests, on a fresh copy
@@ -9,6 +10,8 @@ Public Module Programa
     Private UI As Thread
     Private Ponte As Control
     Private Iniciado As Boolean
+    Public Servidor As Process
+    Public PastaServida As String = IO.Path.Combine(Application.StartupPath, "servidos")
 
     Public Sub Executar(acao As Action)
         Iniciar()
@@ -44,6 +47,7 @@ Public Module Programa
         Dim pronto As New ManualResetEvent(False)
         UI = New Thread(Sub()
                             CopiarArquivos()
+                            IniciarServidor()
                             Ponte = New Control()
                             Ponte.CreateControl()
                             Dim t As New Windows.Forms.Timer With {.Interval = 100}
@@ -80,9 +84,28 @@ Public Module Programa
             IO.File.Copy(f, IO.Path.Combine(destino, IO.Path.GetFileName(f)))
         Next
         CriarBD.CriarBD.Criar(IO.Path.Combine(origem, "arfloterias.sql"), IO.Path.Combine(destino, "arfloterias.arfl"))
-        EscreverSorteios(IO.Path.Combine(destino, "lotofacil.arfl"), 25, 15, 5, 1)
-        EscreverSorteios(IO.Path.Combine(destino, "megasena.arfl"), 60, 6, 3, 2)
-        EscreverSorteios(IO.Path.Combine(destino, "lotomania.arfl"), 100, 20, 7, 3)
+        IO.Directory.CreateDirectory(PastaServida)
+        For Each d In {destino, PastaServida}
+            EscreverSorteios(IO.Path.Combine(d, "lotofacil.arfl"), 25, 15, 5, 1)
+            EscreverSorteios(IO.Path.Combine(d, "megasena.arfl"), 60, 6, 3, 2)
+            EscreverSorteios(IO.Path.Combine(d, "lotomania.arfl"), 100, 20, 7, 3)
+        Next
+        IO.File.WriteAllText(IO.Path.Combine(PastaServida, "versao.txt"), "ARF2," & Application.ProductVersion & ",Nada de novo")
+    End Sub
+
+    ' The web services stand-in on a free local port, serving the made-up draws; the program is pointed at it.
+    Private Sub IniciarServidor()
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        Dim porta = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+        Servidor = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(Application.StartupPath, "ServicoWeb.exe") & """ """ & PastaServida & """ " & porta) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Servidor.StandardOutput.ReadLine()
+        Dim u = "http://127.0.0.1:" & porta
+        SoftSiteUpdate = u & "/vrfUpdLinks?arf=2"
+        SoftSiteVrfVersao = u & "/downloads/setup/versao.txt"
+        SoftSiteAtivacao = u & "/vrfAtivacao?arf=2"
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Servidor.Kill()
     End Sub
 
     ' 40 draws in the results format: "conc","dd/MM/yyyy","sorted|","drawn order|","prizes|" (Lotomania writes 100 as 00).
@@ -105,7 +128,8 @@ Public Module Programa
             If nome = "MessageBoxForm" Then
                 Dim campo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Mensagens.Add(If(campo Is Nothing, f.Text, CStr(campo.GetValue(f))))
-                f.DialogResult = DialogResult.OK
+                Dim botoes = CType(f.GetType().GetField("msgbox_buttons", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), MessageBoxButtons)
+                f.DialogResult = If(botoes = MessageBoxButtons.YesNo OrElse botoes = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
                 f.Close()
             ElseIf f.GetType() Is GetType(Form) AndAlso f.Modal Then
                 Mensagens.Add("InputBox: " & f.Text)

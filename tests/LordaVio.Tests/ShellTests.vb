@@ -10,7 +10,7 @@ Public Class ShellTests
                      Principal.tsLoterias.SelectedItem = "Mega Sena"
                      Aguardar(200)
                      Assert.Equal(2, Loteria.ID)
-                     Assert.Equal(40, Loteria.UltConc)
+                     Assert.Equal(IO.File.ReadAllLines(Loteria.ArquivoLoteria).Length, Loteria.UltConc)
                      Assert.Equal("1", BancoDados.PegarCampo("1_loterias", "dAtivo", "*id_1_loterias", "2", -1, True, 1))
                      Assert.Equal("0", BancoDados.PegarCampo("1_loterias", "dAtivo", "*id_1_loterias", "1", -1, True, 1))
                      Assert.DoesNotContain(Principal.MdiChildren, Function(f) TypeOf f Is LordaVio.fm5_sobre)
