@@ -7,7 +7,7 @@ OUT=tests/LordaVio.Tests/bin/Debug/net48
 mkdir -p ~/.mono/registry/CurrentUser/software/classes
 export LANG=pt_BR.UTF-8 MONO_IOMAP=all
 set +e
-xvfb-run -a -s "-screen 0 1280x900x24" mono "$OUT/xunit.console.exe" "$OUT/LordaVio.Tests.dll" \
+xvfb-run -a -s "-screen 0 1280x900x24" mono --debug "$OUT/xunit.console.exe" "$OUT/LordaVio.Tests.dll" \
   -noappdomain -parallel none -xml "$OUT/resultado.xml" "$@"
 rc=$?
 set -e

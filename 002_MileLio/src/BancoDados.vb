@@ -801,7 +801,7 @@ Field7:
       Dados = New CamposDados(Leitura(NumCon), True)
       Try
         Dados.LerDados()
-        RV = CLng(Dados.LerCampo("TOTAL", 1))
+        RV = CLng(Dados.LerCampo("*TOTAL", 1))
       Catch Exc
         RV = 0
       End Try

@@ -24,3 +24,38 @@ Public Class MileLioTests
         Assert.Equal(a, f.AdquirirChave())
     End Sub
 End Class
+
+' M1/M5: ConfBD's connection text and a new empty database file, then BancoDados's encrypted table access on it.
+Public Class BancoDadosTests
+    <Fact>
+    Public Sub ArquivoNovoEOperacoesDeTabelaCriptografadas()
+        Executar(Sub()
+                     Dim c As New MileLio.ConfBD()
+                     c.Servidor(CodSuporte, "srv1")
+                     c.Senha(CodSuporte, "s3nha")
+                     Assert.Equal("[Provider='Microsoft.ACE.OLEDB.12'; Data Source=][](Servidor=srv1;Login=Login;Senha=s3nha)", c.StrConexao(CodSuporte))
+                     Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+                     IO.Directory.CreateDirectory(pasta)
+                     Dim arq = IO.Path.Combine(pasta, "novo.arfl")
+                     c.CriarNovoArquivoDB(CodSuporte, arq)
+                     Assert.True(IO.File.Exists(arq))
+                     Dim bd As New MileLio.BancoDados(CodSuporte, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source='" & arq & "'", pasta, True, 1)
+                     Assert.True(bd.CriarTabela("t1", "id_t1", "Integer"))
+                     Assert.True(bd.CriarCampo("t1", "status", "String"))
+                     Assert.True(bd.CriarCampo("t1", "dNome", "String"))
+                     Assert.Contains("t1", bd.NomeTabelas())
+                     Assert.True(bd.InserirDados("t1", "*id_t1, status, dNome", "1, '1', '0010'"))
+                     Assert.True(bd.InserirDados("t1", "*id_t1, status, dNome", "2, '1', 'Quina'"))
+                     Assert.Equal("0010", bd.PegarCampo("t1", "dNome", "*id_t1", "1", -1, True, 1))
+                     Assert.Equal("Quina", bd.PegarCampo("t1", "dNome", "dNome", "'Quina'", -1, True, 1))
+                     Assert.True(bd.AtualizarDados("t1", "dNome", "'Mega Sena'", "*id_t1", "1"))
+                     Assert.Equal("Mega Sena", bd.PegarCampo("t1", "dNome", "*id_t1", "1", -1, True, 1))
+                     Assert.Equal(2, bd.PegarID("t1", "id_t1"))
+                     Assert.Equal(2, bd.TotalLinhas("t1", ""))
+                     Assert.True(bd.ExcluirDados("t1", "*id_t1", "2"))
+                     Assert.Equal(1, bd.TotalLinhas("t1", "*"))
+                     Assert.True(bd.ExcluirCampo("t1", "dNome"))
+                     Assert.False(bd.CriarTabela("t1", "id_t1", "Integer"))
+                 End Sub)
+    End Sub
+End Class
