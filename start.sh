@@ -19,7 +19,7 @@ cat > "$(dirname "$EXE")/servicos.config" <<FIM
 </appSettings>
 FIM
 mkdir -p ~/.mono/registry/CurrentUser/software/classes
-export LANG=pt_BR.UTF-8 MONO_IOMAP=all PATH="$PWD/stubs/navegador:$PATH"
+export LANG=pt_BR.UTF-8 MONO_IOMAP=all
 if [ -z "$DISPLAY" ]; then
   xvfb-run -a -s "-screen 0 1280x900x24" mono "$EXE" "$@"
 else
