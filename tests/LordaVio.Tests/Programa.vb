@@ -131,6 +131,10 @@ Public Module Programa
                 Dim botoes = CType(f.GetType().GetField("msgbox_buttons", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), MessageBoxButtons)
                 f.DialogResult = If(botoes = MessageBoxButtons.YesNo OrElse botoes = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
                 f.Close()
+            ElseIf TypeOf f Is ThreadExceptionDialog Then
+                Mensagens.Add("Exceção: " & CType(f.GetType().GetField("e", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Exception).ToString())
+                f.DialogResult = DialogResult.Ignore
+                f.Close()
             ElseIf f.GetType() Is GetType(Form) AndAlso f.Modal Then
                 Mensagens.Add("InputBox: " & f.Text)
                 f.Close()
