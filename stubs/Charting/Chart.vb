@@ -280,7 +280,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
             End Using
 
             ' Series, clipped to the plot
-            g.SetClip(ar)
+            g.SetClip(RectangleF.Inflate(ar, 2, 2))
             Dim nCol = Series.Where(Function(s) s.ChartType = SeriesChartType.Column).Count(), iCol = 0
             Dim larg = CSng(ar.Width / (x1 - x0) * 0.8 / Math.Max(1, nCol))
             For i = 0 To Series.Count - 1
