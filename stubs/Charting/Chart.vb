@@ -225,17 +225,21 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
 
         Private Sub DesenharEixos(g As Graphics, area As ChartArea, r As RectangleF)
             Dim pts = Series.SelectMany(Function(s) s.Points).ToList()
+            If pts.Count = 0 Then Return
             Dim colunas = Series.Any(Function(s) s.ChartType = SeriesChartType.Column)
-            Dim x0 = If(pts.Count > 0, pts.Min(Function(p) p.XValue), 0), x1 = If(pts.Count > 0, pts.Max(Function(p) p.XValue), 1)
+            Dim x0 = pts.Min(Function(p) p.XValue), x1 = pts.Max(Function(p) p.XValue)
             If colunas OrElse x1 = x0 Then x0 -= 0.5 : x1 += 0.5
-            Dim y1 = If(pts.Count > 0, pts.Max(Function(p) p.YValue), 1)
-            Dim y0 = If(Double.IsNaN(area.AxisY.Minimum), Math.Min(0, If(pts.Count > 0, pts.Min(Function(p) p.YValue), 0)), area.AxisY.Minimum)
+            Dim y1 = pts.Max(Function(p) p.YValue)
+            Dim y0 = If(Double.IsNaN(area.AxisY.Minimum), Math.Min(0, pts.Min(Function(p) p.YValue)), area.AxisY.Minimum)
             Dim py = Passo((y1 - y0) / 6)
             If Double.IsNaN(area.AxisY.Minimum) Then y0 = Math.Floor(y0 / py) * py
             y1 = If(y1 <= y0, y0 + py, y0 + Math.Ceiling((y1 - y0) / py) * py)
 
             Dim fh = Font.Height
-            Dim rotY = Math.Max(g.MeasureString(Format(y1, "0.##"), Font).Width, g.MeasureString(Format(y0, "0.##"), Font).Width)
+            Dim rotY As Single = 0
+            For v = y0 To y1 + py / 1000 Step py
+                rotY = Math.Max(rotY, g.MeasureString(Format(v, "0.##"), Font).Width)
+            Next
             Dim ar As RectangleF
             If area.InnerPlotPosition.Auto Then
                 Dim esq = rotY + 8 + If(area.AxisY.Title <> "", fh + 4, 0), baixo = fh + 8 + If(area.AxisX.Title <> "", fh + 4, 0)
