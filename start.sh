@@ -5,6 +5,7 @@ set -e
 cd "$(dirname "$0")"
 EXE="$PWD/001_LordaVio/src/bin/Debug/net48/LordaVio.exe"
 mkdir -p ~/.mono/registry/CurrentUser/software/classes
+bash stubs/impressora/iniciar.sh
 export LANG=pt_BR.UTF-8 MONO_IOMAP=all
 if [ -z "$DISPLAY" ]; then
   exec xvfb-run -a -s "-screen 0 1280x900x24" mono "$EXE" "$@"
