@@ -260,5 +260,49 @@ Public Class fm2_visual
         Call AtivarFormulario(nChaveImpressao)
     End Sub
     Private Sub bImprimirTela_Click(sender As Object, e As EventArgs)
+        ' Landscape copy of the grid: the draw, then one column per number; each mark carries the
+        ' tag of its cell colour (G/R/B), which fmImpInformacoes prints in that colour.
+        Dim strC As strImpInformacoes
+        strC = Nothing
+        strC.Relatorio = lTitulo.Text & " (RGB)"
+        strC.Final = ""
+        With strC.Paisagem
+            .RGB = True
+            .Colunas = Lista.Columns.Count
+            .Linhas = Lista.Items.Count
+            ReDim .TitulosDsc(.Colunas)
+            ReDim .TitulosTam(.Colunas)
+            ReDim .Itens(.Linhas, .Colunas)
+            Dim nC, nL As Integer
+            ' TitulosTam(k) is the width before column k+1: 10 mm for the draw, the rest of the 280 mm
+            ' shared by the numbers.
+            For nC = 1 To .Colunas
+                .TitulosDsc(nC) = Lista.Columns(nC - 1).Text
+                .TitulosTam(nC) = Int(270 / (.Colunas - 1))
+            Next
+            .TitulosTam(1) = 10
+            For nL = 1 To .Linhas
+                .Itens(nL, 1) = Lista.Items(nL - 1).Text
+                For nC = 2 To .Colunas
+                    .Itens(nL, nC) = Lista.Items(nL - 1).SubItems(nC - 1).Text
+                    Select Case Lista.Items(nL - 1).SubItems(nC - 1).BackColor
+                        Case Color.LightGreen
+                            .Itens(nL, nC) &= "[RGB=G]"
+                        Case Color.LightPink
+                            .Itens(nL, nC) &= "[RGB=R]"
+                        Case Color.LightBlue
+                            .Itens(nL, nC) &= "[RGB=B]"
+                    End Select
+                Next
+            Next
+        End With
+
+        Dim nChaveImpressao As Long
+        nChaveImpressao = Formulario.AdquirirChave
+        Formulario.Chave(nChaveImpressao).Ativo = True
+        Formulario.Chave(nChaveImpressao).Objeto1 = strC
+        Formulario.Chave(nChaveImpressao).Formulario = New fmImpInformacoes(nChaveImpressao)
+
+        Call AtivarFormulario(nChaveImpressao)
     End Sub
 End Class
