@@ -139,6 +139,16 @@ Public Class fmImpInformacoes
             bImprimir_Click(sender, e)
         End If
     End Sub
+    Private Sub IRelatorioPsg_QueryPageSettings(sender As Object, e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles IRelatorioPsg.QueryPageSettings
+        ' A bare preview controller (Mono's preview) sizes the page from the paper alone and would
+        ' cut the landscape page to the portrait width: it gets the paper turned instead.
+        If TypeOf IRelatorioPsg.PrintController Is Printing.PreviewPrintController Then
+            With e.PageSettings.PaperSize
+                e.PageSettings.PaperSize = New Printing.PaperSize(.PaperName, .Height, .Width)
+            End With
+            e.PageSettings.Landscape = False
+        End If
+    End Sub
     Private Sub IRelatorioRtr_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles IRelatorioRtr.BeginPrint
         If Not Liberado And e.PrintAction = Printing.PrintAction.PrintToPrinter Then
             e.Cancel = True
