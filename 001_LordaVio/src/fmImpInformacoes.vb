@@ -140,9 +140,9 @@ Public Class fmImpInformacoes
         End If
     End Sub
     Private Sub IRelatorioPsg_QueryPageSettings(sender As Object, e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles IRelatorioPsg.QueryPageSettings
-        ' A bare preview controller (Mono's preview) sizes the page from the paper alone and would
-        ' cut the landscape page to the portrait width: it gets the paper turned instead.
-        If TypeOf IRelatorioPsg.PrintController Is Printing.PreviewPrintController Then
+        ' Mono's preview sizes the page from the paper alone, ignoring Landscape, and would cut the
+        ' page to the portrait width: the preview gets the paper turned instead (the same page).
+        If IRelatorioPsg.PrintController.IsPreview Then
             With e.PageSettings.PaperSize
                 e.PageSettings.PaperSize = New Printing.PaperSize(.PaperName, .Height, .Width)
             End With
