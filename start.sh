@@ -6,7 +6,7 @@ cd "$(dirname "$0")"
 EXE="$PWD/001_LordaVio/src/bin/Debug/net48/LordaVio.exe"
 mkdir -p ~/.mono/registry/CurrentUser/software/classes
 bash stubs/impressora/iniciar.sh
-export LANG=pt_BR.UTF-8 MONO_IOMAP=all
+export LANG=pt_BR.UTF-8 MONO_IOMAP=all PATH="$PWD/stubs/navegador:$PATH"
 # Text of printed reports: gdiplus goes through stubs/GdiPlus (built beside the exe), the rest of Mono's config unchanged.
 OUT="${EXE%/*}"
 if [ -e "$OUT/libgdiplus-texto.so" ]; then
