@@ -113,14 +113,13 @@ Module mdLoterias
                     .DataCnc(iC) = Date.Now.Date
                     .ConcursosOC(iC) = Vis
                     .ConcursosOS(iC) = .ConcursosOC(iC)
-                    ' Whole-string replace turns every "00" into "100", both in sorted and in
-                    ' drawn order.
-                    .ConcursosOC(iC) = Replace(.ConcursosOC(iC), "00", "100")
-                    .ConcursosOS(iC) = Replace(.ConcursosOS(iC), "00", "100")
+                    ' Turns the number "00" into "100", both in sorted and in drawn order.
+                    .ConcursosOC(iC) = Mid(Replace("|" & .ConcursosOC(iC), "|00|", "|100|"), 2)
+                    .ConcursosOS(iC) = Mid(Replace("|" & .ConcursosOS(iC), "|00|", "|100|"), 2)
 
                     tLOpcao = Split(.ConcursosOC(iC), "|")
                     .ConcursosOC(iC) = ""
-                    Array.Sort(tLOpcao)
+                    Array.Sort(tLOpcao, Function(a, b) Val(a).CompareTo(Val(b)))
                     ' Split on a string ending in "|" leaves an empty last element, which sorts
                     ' first. Starting at 1 drops it.
                     For Loop3 = 1 To tLOpcao.Length - 1
@@ -157,7 +156,7 @@ Module mdLoterias
                 ReDim Loteria.Rateio(Loteria.UltConcN)
                 ReDim Loteria.ParteEspecial(Loteria.UltConcN)
                 i = 0 : iC = 0
-                Loteria.UltConcN = 0
+                Loteria.UltConcN = 0 : Loteria.UltConc = 0
 
                 'Carregar partes estaticas, linhas podem ser excluidas.
 GetArq1:
@@ -213,17 +212,15 @@ GetArq1:
                     Catch
                     End Try
 
-                    ' Set before the fields are parsed, so a row that fails below is still
-                    ' counted.
-                    Loteria.UltConc = iC
                     Try
                         'Principais informações de resultados.
                         .DataCnc(iC) = Format(CDate(tDados(1).Replace("""", "")), "dd/MM/yyyy")
                         .ConcursosOC(iC) = tDados(2).Replace("""", "")
                         .ConcursosOS(iC) = tDados(3).Replace("""", "")
                         .Rateio(iC) = tDados(4).Replace("""", "")
-                    Catch : Exit Do
+                    Catch : .UltConcN -= 1 : Exit Do
                     End Try
+                    Loteria.UltConc = iC
 
                     'Segunda parte de arquivos de linha dupla, <!PARTE ESPECIAL>.
                     If ArqParte2 Then
