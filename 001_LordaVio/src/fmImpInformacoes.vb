@@ -139,6 +139,16 @@ Public Class fmImpInformacoes
             bImprimir_Click(sender, e)
         End If
     End Sub
+    Private Sub IRelatorioPsg_QueryPageSettings(sender As Object, e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles IRelatorioPsg.QueryPageSettings
+        ' Mono's preview sizes the page from the paper alone, ignoring Landscape, and would cut the
+        ' page to the portrait width: the preview gets the paper turned instead (the same page).
+        If IRelatorioPsg.PrintController.IsPreview Then
+            With e.PageSettings.PaperSize
+                e.PageSettings.PaperSize = New Printing.PaperSize(.PaperName, .Height, .Width)
+            End With
+            e.PageSettings.Landscape = False
+        End If
+    End Sub
     Private Sub IRelatorioRtr_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles IRelatorioRtr.BeginPrint
         If Not Liberado And e.PrintAction = Printing.PrintAction.PrintToPrinter Then
             e.Cancel = True
