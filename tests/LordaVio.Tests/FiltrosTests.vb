@@ -14,9 +14,9 @@ Public Class FiltrosTests
                      a.ckPermGrupo.Checked = False
                      a.ListaGP.Items.Add("08-07") : a.ListaGH.Items.Add("00-00-00-00-15") : a.ListaGV.Items.Add("15-00-00-00-00") : a.ListaNP.Items.Add("00-15")
                      a.dSomaMin.Value = 125 : a.dSomaMax.Value = 135
-                     ' Hits: discards h-1 or fewer in the last draw, h being its hits in 01..16 (x drawn).
+                     ' Hits: discards h or more in the last draw, h being its hits in 01..16 (x not drawn).
                      Dim ultimo = Loteria.ConcursosOC(Loteria.UltConc), h = Acertos(Combinacao(0), ultimo)
-                     a.dVarX.Value = 1 : a.dVarN.Value = h - 1 : a.ckOpEliminar.Checked = False
+                     a.dVarX.Value = 1 : a.dVarN.Value = h : a.ckOpEliminar.Checked = True
                      ' Rules that every combination passes: 01 or 02 first; 01|02| or 15|16| in a row; no PA/PG of 4 with ratio 3.
                      a.ListaI.SetItemChecked(Loteria.NTotal, True) : a.ListaI.SetItemChecked(Loteria.NTotal + 1, True) : a.ckNumInd.Checked = True
                      a.ListaS.Items.Add("01|02|") : a.ListaS.Items.Add("15|16|") : a.ckSeqNum.Checked = True
@@ -30,15 +30,16 @@ Public Class FiltrosTests
 
                      Principal.ItensMenu("m3_6", Color.Black)
                      Dim f = Principal.MdiChildren.OfType(Of LordaVio.fm3_filtros)().Last()
+                     f.ckOpEliminar.Checked = False : f.dVarN.Value = 1 ' left from before; the load replaces them
                      f.dArquivoFiltro.SelectedItem = filtro
                      f.bCarregarFiltro.PerformClick()
                      Assert.Equal(definido, Estado(f))
                      Dim saida = Filtrar(f, fonte)
                      f.Close()
 
-                     ' Kept: even x, sum 136-x >= 125, x not in the last draw; the limiter 1 keeps the last one if none is.
+                     ' Kept: even x, sum 136-x >= 125, x in the last draw; the limiter 1 keeps the last one if none is.
                      Dim origem = Linhas(fonte)
-                     Dim esperadas = origem.Skip(1).Take(16).Where(Function(c) Falta(c) Mod 2 = 0 AndAlso 136 - Falta(c) >= 125 AndAlso Acertos(c, ultimo) = h).ToList()
+                     Dim esperadas = origem.Skip(1).Take(16).Where(Function(c) Falta(c) Mod 2 = 0 AndAlso 136 - Falta(c) >= 125 AndAlso Acertos(c, ultimo) < h).ToList()
                      If esperadas.Count = 0 Then esperadas.Add(origem(16))
                      Dim l = Linhas(saida)
                      Assert.StartsWith(Loteria.Prefixo & "_Filtro_", saida)
