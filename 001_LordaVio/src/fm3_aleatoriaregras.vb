@@ -173,7 +173,7 @@ Sortear:
                     Next j
 
                     'Caso já tenha sair anteriormente
-                    For i = 0 To CC.Length - 1
+                    For i = 1 To CC.Length - 1
                         If CC(i) = C2 Then GoTo Proximo
                         If CC(i) = "" Then Exit For
                     Next i

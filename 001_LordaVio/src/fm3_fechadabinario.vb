@@ -197,7 +197,7 @@ Public Class fm3_fechadabinario
 
             If AlterarBin = False Or PararProcesso = True Then
                 Try
-                    lQtdComb.Text = Format(QtdCombFalhas, "###,###,###,##0") & " (Valor atual: R$ " & Format(QtdCombFalhas * Loteria.VlAposta, "###,###,##0.00") & ")"
+                    lQtdComb.Text = Format(QtdCombFalhas, "###,###,###,##0") & " (Valor atual: R$ " & Format(QtdCombFalhas * Loteria.PropAposta(dQMConf.Value), "###,###,##0.00") & ")"
                     lUltComb.Text = Replace(xF, "|", "-")
                 Catch ex As Exception
                 End Try

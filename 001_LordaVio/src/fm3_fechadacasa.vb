@@ -138,14 +138,14 @@ Public Class fm3_fechadacasa
         WriteLine(2, "0000000000")
         lArquivo.Text = NomeArquivo
 
-        ' The first combination is written only if its numbers rise from casa to casa. Otherwise
-        ' the code goes straight to the advance step. With two-digit entries, these string
+        ' A combination is written only if its numbers rise from casa to casa. Otherwise the
+        ' code goes straight to the advance step. With two-digit entries, these string
         ' comparisons follow numeric order.
+ParouProcesso:
         For x = Loteria.QtdMarca To 2 Step -1
             If Mt(x, VetorBase(x)) <= Mt(x - 1, VetorBase(x - 1)) Then GoTo NaoCompor
         Next
 
-ParouProcesso:
         CombAtual = ""
         rep = 0
         For i = 1 To Loteria.QtdMarca
@@ -395,7 +395,6 @@ NaoCompor:
             d = Split(Loteria.ConcursosOC(conc), "|")
             For i = 0 To d.Length - 2
                 c = d(i)
-                c = Replace(c, "100", "00")
                 ' Items are laid out casa by casa, NTotal per casa, so the index is the zero-based
                 ' casa times NTotal plus the number minus 1.
                 pos = i * Loteria.NTotal + (CDbl(c) - 1)

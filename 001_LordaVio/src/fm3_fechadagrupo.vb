@@ -59,7 +59,6 @@ Public Class fm3_fechadagrupo
 
                 '----InfC1 (N_Grupos)---
                 dGrupo.Text = Formulario.Chave(nC).InfC1
-                dGrupo.SelectedItem = dGrupo.Text
                 dQG.Value = Formulario.Chave(nC).InfC2
                 '-----------
 
@@ -209,7 +208,7 @@ Public Class fm3_fechadagrupo
                         Array.Reverse(tLine)
                         X = Array.IndexOf(tLine, "*")
                         tLine(X) = Nothing
-                        ReDim Preserve tLine(X - 1)
+                        ReDim Preserve tLine(X)
                         Array.Sort(tLine)
                     End If
                     '----------------------------------------
@@ -305,7 +304,7 @@ Recalibrar:
                 If Not VaiSair Or PararProcesso Then
                     Try
                         lQtdComb.Text = Format(Qtd, "###,###,###,##0")
-                        lQtdComb.Text &= " (Valor atual: R$ " & Format(Qtd * Loteria.VlAposta, "###,###,##0.00") & ")"
+                        lQtdComb.Text &= " (Valor atual: R$ " & Format(Qtd * Loteria.PropAposta(dQMConf.Value), "###,###,##0.00") & ")"
                         lUltComb.Text = Replace(C, "|", "-").Substring(0, Loteria.Corte)
                     Catch
                     End Try

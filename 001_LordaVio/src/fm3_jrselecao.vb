@@ -197,13 +197,13 @@ Public Class fm3_jrselecao
                 Exit Do
             End If
 L2:
-            ' Int(Rnd() * NTotal) gives 0 to NTotal - 1. A pick that is already marked leaves N
+            ' Int(Rnd() * NTotal) + 1 gives 1 to NTotal. A pick that is already marked leaves N
             ' unchanged and the loop just tries again.
-            N = Int(Rnd() * Loteria.NTotal)
+            N = Int(Rnd() * Loteria.NTotal) + 1
             FILTRO(N) = True
             Continue Do
 L3:
-            N = Int(Rnd() * Loteria.NTotal)
+            N = Int(Rnd() * Loteria.NTotal) + 1
             FILTRO(N) = False
         Loop
 

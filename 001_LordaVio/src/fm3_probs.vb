@@ -33,7 +33,7 @@ Public Class fm3_probs
                     k = k + 1
                     ' More combinations divide the odds; for example, 1 in 50,000 with 10
                     ' combinations gives 1 in 5,000.
-                    tProb = mdProbsCombs.Probabilidade(.NTotal, .QtdMarca, CInt(Me.dQMConf.Value), I) / CDbl(Me.dQtdCartoes.Value)
+                    tProb = mdProbsCombs.Probabilidade(.NTotal, CInt(Me.dQMConf.Value), .Sto, I) / CDbl(Me.dQtdCartoes.Value)
                     ' A quotient below 1, when the combinations exceed the computed figure, is
                     ' shown as 1 chance in 1.
                     tProb = If(tProb < 1, 1, tProb)

@@ -41,6 +41,7 @@ Public Class fm4_agrupamento
                 FileOpen(49, DirCombs & "\" & Lista.CheckedItems(a).Text, OpenMode.Input, OpenAccess.Read, OpenShare.LockRead)
             Catch ex As Exception
                 MsgBox("Este arquivo está aberto por outro processo. Verifique o pode estar acontecendo, ou feche o programa.", MsgBoxStyle.Information, SoftTitulo)
+                FileClose(48)
                 Exit Sub
             End Try
             m = CStr(0)

@@ -66,7 +66,7 @@ Public Class fm4_confcombs
         If ListaC.Items.Count < dUC.Value Then Exit Sub
 
         For n = 0 To ListaC.CheckedItems.Count - 1
-            ListaC.SetItemChecked(n, False)
+            ListaC.SetItemChecked(ListaC.CheckedIndices(0), False)
         Next
 
         ' The list is ordered newest first, so this checks the latest N contests. For example,
@@ -90,15 +90,15 @@ Public Class fm4_confcombs
         If sender.Name = "bExportarNC" Then
             WriteLine(42, Lista.Groups(1).Items.Count)
             For n = 0 To Lista.Groups(1).Items.Count - 1
-                ' This reverses the display format back into the file format, so "01-05-12" is
-                ' written as "01|05|12|". The trailing "|" matters because readers split on "|"
+                ' This reverses the display format back into the file format, so "01-05-00" is
+                ' written as "01|05|100|". The trailing "|" matters because readers split on "|"
                 ' and skip the final empty element.
-                WriteLine(42, Replace(Lista.Groups(1).Items.Item(n).SubItems(1).Text, "-", "|") & "|")
+                WriteLine(42, Replace(Replace(Lista.Groups(1).Items.Item(n).SubItems(1).Text, "-", "|") & "|", "00|", "100|"))
             Next
         Else
             WriteLine(42, Lista.Groups(0).Items.Count)
             For n = 0 To Lista.Groups(0).Items.Count - 1
-                WriteLine(42, Replace(Lista.Groups(0).Items.Item(n).SubItems(1).Text, "-", "|") & "|")
+                WriteLine(42, Replace(Replace(Lista.Groups(0).Items.Item(n).SubItems(1).Text, "-", "|") & "|", "00|", "100|"))
             Next
         End If
 
@@ -114,10 +114,10 @@ Public Class fm4_confcombs
 
         'Pulando todas as linhas de combinações e pegando o fechamento
         Try
-            ' Only the last 10000 bytes are scanned for the "#INFS#" block. On files shorter than
-            ' that the offset is not positive, Seek throws, and reading starts from the first
-            ' byte.
-            Seek(41, FileLen(DirCombs & "\" & dArquivo.SelectedItem) - 10000)
+            ' Only the last 1000000 bytes are scanned for the "#INFS#" block, more than the
+            ' longest trailer. On files shorter than that the offset is not positive, Seek
+            ' throws, and reading starts from the first byte.
+            Seek(41, FileLen(DirCombs & "\" & dArquivo.SelectedItem) - 1000000)
         Catch ex As Exception
             Seek(41, 1)
         End Try

@@ -29,11 +29,11 @@ Public Class fm4_estrutura
         ' The first field of the file is the combination count that every block shows.
         Input(41, Linha(0))
         Try
-            ' Seek counts bytes from 1, so this jumps to about 10000 bytes before the end. The
-            ' first field read there may be cut, which does no harm since only the marker is
-            ' sought. A shorter file gives a position below 1, which fails and falls back to the
-            ' start.
-            Seek(41, FileLen(mdVariaveis.DirCombs & "\" & dArquivo.SelectedItem) - 10000) 'Pula pra somente as últimas 10 mil linhas e não fica lendo as primeiras, que demora muito
+            ' Seek counts bytes from 1, so this jumps to 1000000 bytes before the end, more than
+            ' the longest trailer. The first field read there may be cut, which does no harm
+            ' since only the marker is sought. A shorter file gives a position below 1, which
+            ' fails and falls back to the start.
+            Seek(41, FileLen(mdVariaveis.DirCombs & "\" & dArquivo.SelectedItem) - 1000000) 'Pula pra somente as últimas 10 mil linhas e não fica lendo as primeiras, que demora muito
         Catch ex As Exception  'Caso não tenha a quantidade maior do que 10 mil linhas (arquivo tem menos linhas), volta pro começo do looping
             Seek(41, 1)
         End Try

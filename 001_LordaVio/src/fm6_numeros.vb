@@ -362,6 +362,7 @@ Public Class fm6_numeros
         PBC.Maximum = ArqCombs.Length - 1
         For j = 1 To ArqCombs.Length - 1
             Combinacao = Split(ArqCombs(j), "|")
+            Array.Sort(Combinacao, 0, Combinacao.Length - 1, Comparer(Of String).Create(Function(a, b) CInt(a).CompareTo(CInt(b))))
             If Combinacao(0) = 100 Then
                 For j2 = 0 To Combinacao.Length - 3
                     Combinacao(j2) = Combinacao(j2 + 1)

@@ -59,7 +59,7 @@ Public Class fm6_seqs
 	Private Sub bAbrir_Click(sender As Object, e As EventArgs) Handles bAbrir.Click
 		bAbrir.Enabled = False
 		Call Abrir() 'Realiza a leitura do arquivo.
-		If ArqCombs.Length > 0 Then
+		If ArqCombs.Length > 1 Then
 			Call CalcularGrupo(1, ListaLH1, ListaLH2) 'Sequencia horizontal
 			Call CalcularGrupo(2, ListaLV1, ListaLV2) 'Sequencia vertical
 			Call CalcularGrupo(3, ListaPI1, ListaPI2) 'Pares e ímpares

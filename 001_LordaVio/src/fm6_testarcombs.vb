@@ -58,7 +58,7 @@ Public Class fm6_testarcombs
         End If
 
         For i = 0 To ListaC.CheckedItems.Count - 1
-            ListaC.SetItemChecked(i, False)
+            ListaC.SetItemChecked(ListaC.CheckedIndices(0), False)
         Next
 
         ' Because the list runs from newest to oldest, this checks the most recent dUC.Value

@@ -212,7 +212,7 @@ prx:
         If dUC.Value > ListaC.Items.Count Then Exit Sub
         Dim I As Integer
         For I = 0 To ListaC.CheckedItems.Count - 1
-            ListaC.SetItemChecked(I, False)
+            ListaC.SetItemChecked(ListaC.CheckedIndices(0), False)
         Next
         For I = 0 To dUC.Value - 1
             ListaC.SetItemChecked(I, True)
