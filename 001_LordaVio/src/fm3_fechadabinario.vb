@@ -84,8 +84,8 @@ Public Class fm3_fechadabinario
         Dim i As Integer
         Dim x As Integer
         Dim z As Integer
-        Dim yB() As Integer = New Integer(Loteria.QtdMarca) {}
-        Dim yC() As Integer = New Integer(Loteria.QtdMarca) {}
+        Dim yB() As Integer = New Integer(Loteria.QuadQTDh) {}
+        Dim yC() As Integer = New Integer(Loteria.QuadQTDh) {}
         Dim xF As String
         Dim xT As String
         Dim xL() As String
