@@ -42,6 +42,7 @@ Public Class fm4_agrupamento
             Catch ex As Exception
                 MsgBox("Este arquivo está aberto por outro processo. Verifique o pode estar acontecendo, ou feche o programa.", MsgBoxStyle.Information, SoftTitulo)
                 FileClose(48)
+                Kill(DirCombs & n)
                 Exit Sub
             End Try
             m = CStr(0)
