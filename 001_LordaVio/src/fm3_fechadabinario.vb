@@ -84,8 +84,8 @@ Public Class fm3_fechadabinario
         Dim i As Integer
         Dim x As Integer
         Dim z As Integer
-        Dim yB() As Integer = New Integer(Loteria.QtdMarca) {}
-        Dim yC() As Integer = New Integer(Loteria.QtdMarca) {}
+        Dim yB() As Integer = New Integer(Loteria.QuadQTDh) {}
+        Dim yC() As Integer = New Integer(Loteria.QuadQTDh) {}
         Dim xF As String
         Dim xT As String
         Dim xL() As String
@@ -197,7 +197,7 @@ Public Class fm3_fechadabinario
 
             If AlterarBin = False Or PararProcesso = True Then
                 Try
-                    lQtdComb.Text = Format(QtdCombFalhas, "###,###,###,##0") & " (Valor atual: R$ " & Format(QtdCombFalhas * Loteria.VlAposta, "###,###,##0.00") & ")"
+                    lQtdComb.Text = Format(QtdCombFalhas, "###,###,###,##0") & " (Valor atual: R$ " & Format(QtdCombFalhas * Loteria.PropAposta(dQMConf.Value), "###,###,##0.00") & ")"
                     lUltComb.Text = Replace(xF, "|", "-")
                 Catch ex As Exception
                 End Try
