@@ -139,11 +139,11 @@ Public Class fm3_fechadacasa
         lArquivo.Text = NomeArquivo
 
         ' A combination is written only if its numbers rise from casa to casa. Otherwise the
-        ' code goes straight to the advance step. With two-digit entries, these string
-        ' comparisons follow numeric order.
+        ' code goes straight to the advance step. The entries are compared as numbers, so 100
+        ' comes after 99.
 ParouProcesso:
         For x = Loteria.QtdMarca To 2 Step -1
-            If Mt(x, VetorBase(x)) <= Mt(x - 1, VetorBase(x - 1)) Then GoTo NaoCompor
+            If CInt(Mt(x, VetorBase(x))) <= CInt(Mt(x - 1, VetorBase(x - 1))) Then GoTo NaoCompor
         Next
 
         CombAtual = ""
@@ -223,7 +223,7 @@ NaoCompor:
                 For x = i + 1 To Loteria.QtdMarca
                     For y = 1 To Casas(x)
                         VetorBase(x) = y
-                        If Mt(x, VetorBase(x)) > Mt(x - 1, VetorBase(x - 1)) Then Exit For
+                        If CInt(Mt(x, VetorBase(x))) > CInt(Mt(x - 1, VetorBase(x - 1))) Then Exit For
                     Next
                 Next
                 ok = True
