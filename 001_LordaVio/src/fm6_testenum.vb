@@ -88,7 +88,7 @@ Public Class fm6_testenum
         ' numbers. The result is the variants per combination, numbers times unpicked values: 6
         ' numbers out of 60 give 6 * 54 = 324. Only the first combination is measured, so all
         ' combinations are taken to have the same size.
-        iMod = (UBound(Split(ArqCombs(1), "|")) * (Loteria.NTotal - UBound(Split(ArqCombs(1), "|"))))
+        If NC2 > 0 Then iMod = (UBound(Split(ArqCombs(1), "|")) * (Loteria.NTotal - UBound(Split(ArqCombs(1), "|"))))
 
         Try
             PB.Value += NCombs
