@@ -33,7 +33,7 @@ Public Class fm3_aleatoriaregras
             Next i
         Next j
 
-        If Formulario.Chave(nC).InfC1 <> "" Then
+        If Formulario.Chave(nC).InfC3 <> "" Then
 
             'Setar os valores configurados
             Try
