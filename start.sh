@@ -19,7 +19,13 @@ cat > "$(dirname "$EXE")/servicos.config" <<FIM
 </appSettings>
 FIM
 mkdir -p ~/.mono/registry/CurrentUser/software/classes
+bash stubs/impressora/iniciar.sh
 export LANG=pt_BR.UTF-8 MONO_IOMAP=all
+# Text of printed reports: gdiplus goes through stubs/GdiPlus (built beside the exe), the rest of Mono's config unchanged.
+OUT="${EXE%/*}"
+if [ -e "$OUT/libgdiplus-texto.so" ]; then
+  sed "s|\"libgdiplus.so.0\"|\"$OUT/libgdiplus-texto.so\"|" /etc/mono/config > "$OUT/mono.config" && export MONO_CONFIG="$OUT/mono.config"
+fi
 if [ -z "$DISPLAY" ]; then
   xvfb-run -a -s "-screen 0 1280x900x24" mono "$EXE" "$@"
 else

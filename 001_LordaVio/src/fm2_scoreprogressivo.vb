@@ -26,6 +26,7 @@ Public Class fm2_scoreprogressivo
         Me.dInicioC.Maximum = Loteria.UltConc
         ' Keeps npf - p at 1 or more; with an Adaptar maximum of 15 the first draw allowed is 16.
         Me.dInicioC.Minimum = Me.dAdaptar.Maximum + 1
+        Me.dFinalC.Minimum = Me.dInicioC.Minimum
         Me.dFinalC.Maximum = Loteria.UltConc
         Me.dFinalC.Value = Me.dFinalC.Maximum
     End Sub
@@ -42,7 +43,7 @@ Public Class fm2_scoreprogressivo
         bAtualizar.Text = "Parar"
         Dim npf As Integer, A As String = "", l As ListViewItem, z As String, x As String = "", r As Integer, t As String = "", p As Integer, c As Integer, s As String = "", v As String, m As Integer, d As Integer
         PB.Value = 0 : Me.Lista.Items.Clear()
-        If Me.dInicioC.Value > Me.dFinalC.Value Then Me.dInicioC.Value = 1
+        If Me.dInicioC.Value > Me.dFinalC.Value Then Me.dInicioC.Value = Me.dInicioC.Minimum
         Dim Q_ As Integer = CInt(Me.dQMConf.Value)
 
         For i As Integer = 1 To Q_
@@ -140,7 +141,7 @@ Public Class fm2_scoreprogressivo
             If Not IsNumeric(sLC) Then sLC = 1
             Me.cConcursos.Tag = "@"
             Me.dFinalC.Value = Me.dFinalC.Maximum
-            Me.dInicioC.Value = Me.dFinalC.Maximum - sLC + 1
+            Me.dInicioC.Value = Math.Max(Me.dInicioC.Minimum, Me.dFinalC.Maximum - sLC + 1)
             Me.cConcursos.Tag = ""
         End If
     End Sub
