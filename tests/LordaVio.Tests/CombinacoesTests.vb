@@ -1,6 +1,6 @@
 Imports LordaVio.mdVariaveis
 
-' Generators (C1-C5, C7-C9, C11), combination analyses (N1-N4) and combination management (G3, G5-G8). Each generator
+' Generators (C1-C5, C7-C9, C11, the quick game's pool), combination analyses (N1-N4) and combination management (G3, G5-G8). Each generator
 ' writes a small combs/ file whose combinations are worked out by hand below. The rename prompt is answered empty, so
 ' the generated name is kept and given in the last message ("Arquivo: …").
 Public Class CombinacoesTests
@@ -161,9 +161,9 @@ Public Class CombinacoesTests
                  End Sub)
     End Sub
 
-    ' 14 fixed numbers (mirror picks + best numbers), each other number makes one of 11 bets.
+    ' Quick games: 14 fixed numbers (mirror picks + best numbers), each other number makes one of 11 bets (C11).
     <Fact>
-    Public Sub JogoRapido14FixosGeraOnzeApostas()
+    Public Sub JogosRapidos14FixosEPoolQueAlcancaOUltimoNumero()
         Executar(Sub()
                      Dim f = Abrir(Of LordaVio.fm3_jr14fixos)("m3_11")
                      For i = 0 To 3 : f.LEspelho.SetItemChecked(i, True) : Next
@@ -178,6 +178,23 @@ Public Class CombinacoesTests
                      Assert.Equal(Enumerable.Range(1, 25).Except(fixos).Select(Function(x) Nums(fixos.Concat({x}).OrderBy(Function(n) n).ToArray())), l.Skip(1).Take(11))
                      Assert.Equal({"11"}, l.Take(1))
                      Assert.Equal({"#INFS#", "Personalizada"}, l.Skip(12).Take(2))
+
+                     ' Quick game pool: padded at random to 24 of 25; with the generator seeded so that its first draw is the top
+                     ' one, the missing 25 is the first number added.
+                     Dim j = Abrir(Of LordaVio.fm3_jrselecao)("m3_10")
+                     j.dMelhores.Value = 1 : j.dNumeros.Value = 24
+                     j.dConcurso.Value = Enumerable.Range(1, Loteria.UltConc).Last(Function(c) Not Loteria.ConcursosOC(c).Contains("25|"))
+                     Dim semente = Enumerable.Range(1, 1000).First(Function(x)
+                                                                       Rnd(-1) : Randomize(x)
+                                                                       Return Rnd() >= 0.96
+                                                                   End Function)
+                     Rnd(-1) : Randomize(semente)
+                     j.bAtualizar.PerformClick()
+                     Dim modelo = j.Lista.Items(j.Lista.Items.Count - 3).SubItems(1).Text, escolhidos = j.Lista.Items(j.Lista.Items.Count - 1).SubItems(1).Text
+                     Assert.DoesNotContain("25|", modelo)
+                     Assert.Equal(24, escolhidos.Split("|"c).Length - 1)
+                     Assert.Contains("25|", escolhidos)
+                     j.Close()
                  End Sub)
     End Sub
 
