@@ -258,7 +258,7 @@ Public Class CombinacoesTests
                      s.Close()
 
                      ' One bet = the last draw: itself (15 hits) and its 15 x 10 one-number swaps (14 hits).
-                     Dim num = Escrever("Num", Loteria.ConcursosOC(u))
+                     Dim num = Escrever("Num", Loteria.ConcursosOC(u)), vazio = Escrever("Vazio")
                      Dim n = Abrir(Of LordaVio.fm6_testenum)("m6_4")
                      n.dUC.Value = 2 : n.ListaC.SetItemChecked(7, True) : n.dUC.Value = 1
                      Assert.Equal({0}, n.ListaC.CheckedIndices.Cast(Of Integer)())
@@ -267,6 +267,9 @@ Public Class CombinacoesTests
                      Assert.Equal(151, n.Lista.Items.Count)
                      Assert.Equal({"[1] Original", "15"}, {n.Lista.Items(0).Text, n.Lista.Items(0).SubItems(2).Text})
                      Assert.All(n.Lista.Items.Cast(Of ListViewItem)().Skip(1), Sub(i) Assert.Equal("14", i.SubItems(2).Text))
+                     n.dArquivo.SelectedItem = vazio
+                     n.bTeste.PerformClick()
+                     Assert.Equal("0 - TN: 0 - TN Score: 0", n.lCombs.Text)
                      n.Close()
                  End Sub)
     End Sub
@@ -302,7 +305,7 @@ Public Class CombinacoesTests
                  End Sub)
     End Sub
 
-    ' G5: a Fechada, a Grupo and a Casa file reopen in their generators while a Fechada opened from the menu is still
+    ' G5: a Fechada, a Grupo, a Casa and an Aleatório (no fixed numbers) file reopen in their generators while a Fechada opened from the menu is still
     ' open; each form keeps its own key and its own numbers.
     <Fact>
     Public Sub EstruturaReabreCadaGeradorComOsSeusParametros()
@@ -310,11 +313,12 @@ Public Class CombinacoesTests
                      Dim fechada = Escrever("EstFechada", Faixa(1, 15), "#INFS#", "Fechada", "#2024-01-01 10:00:00#", "14", "01|", Faixa(2, 18))
                      Dim grupo = Escrever("EstGrupo", Faixa(1, 15), "#INFS#", "FechadaGrupo", "#2024-01-01 10:00:00#", "5", "3", "0|0", "*" & Faixa(1, 5) & "*" & Faixa(6, 10) & "*" & Faixa(11, 15) & "*")
                      Dim casa = Escrever("EstCasa", Faixa(1, 15), "#INFS#", "FechadaCasa", "#2024-01-01 10:00:00#", "14", String.Concat(Enumerable.Range(1, 15).Select(Function(x) "C:" & Format(x, "00") & " - N:" & Format(x, "00") & "|")))
+                     Dim aleatoria = Escrever("EstAleatoria", Faixa(1, 15), Faixa(2, 16), "#INFS#", "AleatorioRegras", "#2024-01-01 10:00:00#", "", "C:00 - N:25|")
                      Dim menu = Abrir(Of LordaVio.fm3_fechada)("m3_1")
                      For n = 20 To 25 : menu.ListaN.SetItemChecked(n - 1, True) : Next
                      Dim e = Abrir(Of LordaVio.fm4_estrutura)("m4_7")
                      Dim abertos As New List(Of Form) From {menu}
-                     For Each a In {fechada, grupo, casa}
+                     For Each a In {fechada, grupo, casa, aleatoria}
                          e.dArquivo.SelectedItem = a
                          e.bAbrirEstrutura.PerformClick()
                          abertos.Add(Principal.MdiChildren.Last())
@@ -328,8 +332,11 @@ Public Class CombinacoesTests
                      Assert.Equal(Enumerable.Range(0, 15).Select(Function(i) (i \ 5) * 25 + i), g.ListaNG.CheckedIndices.Cast(Of Integer)())
                      Assert.Equal(Enumerable.Range(0, 15).Select(Function(i) i * 26), c.ListaN.CheckedIndices.Cast(Of Integer)())
                      Assert.Equal("14", c.dGarantir.Text)
+                     Dim r = CType(abertos(4), LordaVio.fm3_aleatoriaregras)
+                     Assert.Equal({24}, r.ListaNPC.CheckedIndices.Cast(Of Integer)())
+                     Assert.Equal(2D, r.dMaxCombs.Value)
                      Dim chaves = abertos.Select(Function(j) Array.FindIndex(Formulario.Chave, Function(k) k.Formulario Is j)).ToList()
-                     Assert.Equal(4, chaves.Distinct().Count())
+                     Assert.Equal(5, chaves.Distinct().Count())
                      Assert.All(chaves, Sub(k) Assert.True(k > 0 AndAlso Formulario.Chave(k).Ativo))
                      e.Close()
                      For Each j In abertos : j.Close() : Next
