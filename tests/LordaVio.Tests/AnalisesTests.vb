@@ -253,11 +253,6 @@ Public Class AnalisesTests
         Return String.Join(" ", Enumerable.Range(a, n).Select(Function(x) x.ToString("00")))
     End Function
 
-    Private Function Abrir(Of T As Form)(menu As String) As T
-        Principal.ItensMenu(menu, Color.Black)
-        Return Principal.MdiChildren.OfType(Of T)().Last()
-    End Function
-
     Private Function Item(lista As ListView, texto As String) As ListViewItem
         Return lista.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = texto)
     End Function

@@ -383,11 +383,6 @@ Public Class CombinacoesTests
                  End Sub)
     End Sub
 
-    Private Function Abrir(Of T As Form)(menu As String) As T
-        Principal.ItensMenu(menu, Color.Black)
-        Return Principal.MdiChildren.OfType(Of T)().Last()
-    End Function
-
     ' The file named by the last message ("Arquivo: <name>").
     Private Function Gerado() As String
         Dim m = Ultima()
@@ -401,10 +396,6 @@ Public Class CombinacoesTests
         If n < 0 Then n = linhas.Length : linhas = linhas.Concat({"#INFS#", "Personalizada", "#2024-01-01 10:00:00#", ""}).ToArray()
         IO.File.WriteAllLines(DirCombs & arq, {CStr(n)}.Concat(linhas).Select(Function(l) """" & l & """"))
         Return arq
-    End Function
-
-    Private Function Linhas(arquivo As String) As String()
-        Return IO.File.ReadAllLines(DirCombs & arquivo).Select(Function(s) s.Trim(""""c)).ToArray()
     End Function
 
     ' Checks "C:cc - N:nn" (or "G:…") in a casa/group list laid out NTotal items per casa, casa 1 first.

@@ -8,8 +8,7 @@ Public Class FiltrosTests
     Public Sub FiltroSalvoECarregadoFiltraUmArquivoDeCombinacoes()
         Executar(Sub()
                      Dim fonte = Fechada()
-                     Principal.ItensMenu("m3_6", Color.Black)
-                     Dim a = Principal.MdiChildren.OfType(Of LordaVio.fm3_filtros)().Last()
+                     Dim a = Abrir(Of LordaVio.fm3_filtros)("m3_6")
                      ' Discards 8 evens-7 odds (odd x); the other group lists hold patterns no combination has.
                      a.ckPermGrupo.Checked = False
                      a.ListaGP.Items.Add("08-07") : a.ListaGH.Items.Add("00-00-00-00-15") : a.ListaGV.Items.Add("15-00-00-00-00") : a.ListaNP.Items.Add("00-15")
@@ -28,8 +27,7 @@ Public Class FiltrosTests
                      Dim definido = Estado(a)
                      a.Close()
 
-                     Principal.ItensMenu("m3_6", Color.Black)
-                     Dim f = Principal.MdiChildren.OfType(Of LordaVio.fm3_filtros)().Last()
+                     Dim f = Abrir(Of LordaVio.fm3_filtros)("m3_6")
                      f.ckOpEliminar.Checked = False : f.dVarN.Value = 1 ' left from before; the load replaces them
                      f.dArquivoFiltro.SelectedItem = filtro
                      f.bCarregarFiltro.PerformClick()
@@ -101,8 +99,7 @@ Public Class FiltrosTests
     <Fact>
     Public Sub JogoRapidoGeraArquivoFiltradoDaFechada()
         Executar(Sub()
-                     Principal.ItensMenu("m3_10", Color.Black)
-                     Dim f = Principal.MdiChildren.OfType(Of LordaVio.fm3_jrselecao)().Last()
+                     Dim f = Abrir(Of LordaVio.fm3_jrselecao)("m3_10")
                      f.dGarantia.Value = 14
                      ' The rows the analyses would give: 3 = even-odd patterns, 4 = sum max | min, last = the pool.
                      For Each t In {"a", "b", "c", "07-08 | 08-07", "145 | 130", Combinacao(0, 17)}
@@ -133,8 +130,7 @@ Public Class FiltrosTests
         Using p As New ProgramaExterno()
             Dim filtro = ""
             Executar(Sub()
-                         Principal.ItensMenu("m3_6", Color.Black)
-                         Dim f = Principal.MdiChildren.OfType(Of LordaVio.fm3_filtros)().Last()
+                         Dim f = Abrir(Of LordaVio.fm3_filtros)("m3_6")
                          f.ckOpEliminar.Checked = False
                          f.bSalvar.PerformClick()
                          filtro = Ultima().Substring(Ultima().IndexOf("Arquivo: ") + 9)
@@ -166,8 +162,7 @@ Public Class FiltrosTests
 
     ' A new fm3_filtros set by ajustar, run over fonte; the x of each kept combination.
     Private Function Mantidas(fonte As String, ajustar As Action(Of LordaVio.fm3_filtros)) As String
-        Principal.ItensMenu("m3_6", Color.Black)
-        Dim f = Principal.MdiChildren.OfType(Of LordaVio.fm3_filtros)().Last()
+        Dim f = Abrir(Of LordaVio.fm3_filtros)("m3_6")
         ajustar(f)
         Dim saida = Filtrar(f, fonte)
         f.Close()
@@ -192,9 +187,6 @@ Public Class FiltrosTests
     End Function
 
     ' The fields of a combs file, one a line, without quotes.
-    Private Function Linhas(arquivo As String) As String()
-        Return IO.File.ReadAllLines(DirCombs & arquivo).Select(Function(s) s.Trim(""""c)).ToArray()
-    End Function
 
     ' 01|02|..|ate| without x.
     Private Function Combinacao(x As Integer, Optional ate As Integer = 16) As String

@@ -78,8 +78,7 @@ Public Class ImpressaoTests
     Public Sub ImprimirEmVolantesRecusado()
         Executar(Sub()
                      EscreverCombs()
-                     Principal.ItensMenu("m4_3", Color.Black)
-                     Dim f = Principal.MdiChildren.OfType(Of LordaVio.fm4_impvolantes)().Last()
+                     Dim f = Abrir(Of LordaVio.fm4_impvolantes)("m4_3")
                      f.dArquivo.SelectedItem = "impressao_lf.arfl"
                      f.bCarregar.PerformClick()
                      Dim n = Mensagens.Count
@@ -94,8 +93,7 @@ Public Class ImpressaoTests
     Public Sub ImprimirEmListaLevaAsCombinacoesAoRelatorio()
         Executar(Sub()
                      Dim combs = EscreverCombs()
-                     Principal.ItensMenu("m4_4", Color.Black)
-                     Dim f = Principal.MdiChildren.OfType(Of LordaVio.fm4_implista)().Last()
+                     Dim f = Abrir(Of LordaVio.fm4_implista)("m4_4")
                      f.dArquivo.SelectedItem = "impressao_lf.arfl"
                      f.bCarregar.PerformClick()
                      f.bImprimir.PerformClick()

@@ -26,6 +26,17 @@ Public Module Programa
         If erro IsNot Nothing Then Throw New Exception(erro.Message, erro)
     End Sub
 
+    ' Opens a form as its menu item does and gives it.
+    Public Function Abrir(Of T As Form)(menu As String) As T
+        Principal.ItensMenu(menu, Color.Black)
+        Return Principal.MdiChildren.OfType(Of T)().Last()
+    End Function
+
+    ' The lines of a combs/ file, without their quotes.
+    Public Function Linhas(arquivo As String) As String()
+        Return IO.File.ReadAllLines(DirCombs & arquivo).Select(Function(s) s.Trim(""""c)).ToArray()
+    End Function
+
     ' Lets the UI process pending messages and timers for a while (forms that work from Load or timers).
     Public Sub Aguardar(ms As Integer)
         Dim fim = Now.AddMilliseconds(ms)

@@ -7,8 +7,7 @@ Public Class ResultadosTests
         Executar(Sub()
                      Dim servido = IO.Path.Combine(PastaServida, "lotofacil.arfl")
                      IO.File.AppendAllText(servido, """99"",""01/06/2024"",""01|02|03|04|05|06|07|08|09|10|11|12|13|14|15|"",""01|02|03|04|05|06|07|08|09|10|11|12|13|14|15|"",""1|2|3|4|5|""" & vbCrLf)
-                     Principal.ItensMenu("m1_4", Color.Black)
-                     Dim f = Principal.MdiChildren.OfType(Of LordaVio.Fm1_importarauto)().Last()
+                     Dim f = Abrir(Of LordaVio.Fm1_importarauto)("m1_4")
                      f.bUpdate.PerformClick()
                      Assert.Equal(IO.File.ReadAllText(servido), IO.File.ReadAllText(Loteria.ArquivoLoteria))
                      Assert.Equal(IO.File.ReadAllLines(servido).Length, Loteria.UltConc)
@@ -26,8 +25,7 @@ Public Class ResultadosTests
     Public Sub AdicionarManualmenteViraConcursoAtual()
         Executar(Sub()
                      Dim ultimo = Loteria.UltConc
-                     Principal.ItensMenu("m1_6", Color.Black)
-                     Dim f = Principal.MdiChildren.OfType(Of LordaVio.fm1_manual)().Last()
+                     Dim f = Abrir(Of LordaVio.fm1_manual)("m1_6")
                      For n = 11 To 10 + Loteria.Sto
                          f.dNumero.Value = n
                          f.bAdd.PerformClick()
