@@ -127,6 +127,31 @@ Public Class CombinacoesTests
                  End Sub)
     End Sub
 
+    ' Feeling, mode Amplo, on Mega Sena: each pick asks the helper analysis (fm2_contagem) for the groups one larger
+    ' that hold every pick, over the last quarter of the draws. With two numbers of the last draw picked, the
+    ' suggestions are the numbers drawn with both in those draws.
+    <Fact>
+    Public Sub FeelingAmploSugereOsSorteadosComAsEscolhas()
+        Executar(Sub()
+                     Try
+                         Principal.tsLoterias.SelectedItem = "Mega Sena"
+                         Dim f = Abrir(Of LordaVio.fm3_feeling)("m3_8")
+                         f.ckAmplo.Checked = True
+                         Dim quarto = Loteria.UltConc \ 4
+                         Dim ultimos = Enumerable.Range(Loteria.UltConc - quarto + 1, quarto).Select(Function(c) Loteria.ConcursosOC(c).TrimEnd("|"c).Split("|"c)).ToList()
+                         Dim a = ultimos.Last()(0), b = ultimos.Last()(1)
+                         DuploClique(f.ListaPNF, CInt(a))
+                         Assert.NotEqual("N/A", f.ListaF.Items(0).Text)
+                         DuploClique(f.ListaPNF, CInt(b))
+                         Dim esperados = ultimos.Where(Function(s) s.Contains(a) AndAlso s.Contains(b)).SelectMany(Function(s) s).Except({a, b})
+                         Assert.Equal(esperados.OrderBy(Function(n) n), f.ListaF.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text.Trim("-"c)).OrderBy(Function(n) n))
+                         f.Close()
+                     Finally
+                         Principal.tsLoterias.SelectedItem = "Lotofácil"
+                     End Try
+                 End Sub)
+    End Sub
+
     ' Lotomania: 50 marked, 20 drawn; 20 hits is 1 in C(100,20)/C(50,20) ≈ 11,372,636.
     <Fact>
     Public Sub ProbabilidadesUsamMarcadosESorteados()

@@ -80,6 +80,21 @@ Public Module Programa
         UI.SetApartmentState(ApartmentState.STA)
         UI.Start()
         pronto.WaitOne()
+        AddHandler AppDomain.CurrentDomain.ProcessExit, AddressOf Encerrar
+    End Sub
+
+    ' When the tests are done, the main window is closed on its UI thread as a user closes it (its Closed handler
+    ' ends the program: Application.Exit closes and disposes every form), so no finalizer disposes them at exit.
+    Private Sub Encerrar(sender As Object, e As EventArgs)
+        Try
+            Ponte.BeginInvoke(Sub()
+                                  If Principal IsNot Nothing AndAlso Not Principal.IsDisposed Then Principal.Close()
+                                  Ponte.Dispose()
+                                  Application.ExitThread()
+                              End Sub)
+            UI.Join(30000)
+        Catch
+        End Try
     End Sub
 
     ' A fresh database from the shipped script, the shipped files, and made-up draws for three lotteries.
