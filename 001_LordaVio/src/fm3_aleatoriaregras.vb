@@ -125,7 +125,7 @@ Public Class fm3_aleatoriaregras
                     CS = 0
                 End If
 
-                FileLast = Loteria.Prefixo & "_Aleatorio[" & lDesdobramento.Text & "]_" & Format(System.IO.Directory.GetFiles(DirCombs).Length, "000") & ExtSoftware
+                FileLast = NomeArquivoLivre(DirCombs, Loteria.Prefixo & "_Aleatorio[" & lDesdobramento.Text & "]_", System.IO.Directory.GetFiles(DirCombs).Length, "000")
                 FileOpen(4, DirCombs & FileLast, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
                 ' This is a placeholder of the same width as the final count. It is overwritten at
                 ' the end of the file.

@@ -112,7 +112,7 @@ Public Class fm3_fechadabinario
         xT = ""
         ' The sequence number is the count of files already in DirCombs. The name embeds the C-F
         ' text Escolhidos last set.
-        Dim xArquivoBin As String = Loteria.Prefixo & "_Binario" & "[" & lDesdobramento.Text & "]_" & Format(Directory.GetFiles(DirCombs).Length, "000") & ExtSoftware
+        Dim xArquivoBin As String = NomeArquivoLivre(DirCombs, Loteria.Prefixo & "_Binario" & "[" & lDesdobramento.Text & "]_", Directory.GetFiles(DirCombs).Length, "000")
         FileOpen(2, DirCombs & xArquivoBin, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
         ' Ten-digit placeholder for the count, rewritten once the loop ends. Both strings must
         ' keep the same width so the rewrite does not overlap the first combination.

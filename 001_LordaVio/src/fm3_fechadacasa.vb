@@ -131,7 +131,7 @@ Public Class fm3_fechadacasa
         garantir = dGarantir.SelectedItem
         ' The name embeds the C-F-N-G text currently in lDesdobramento and the number of files
         ' already in DirCombs.
-        NomeArquivo = Loteria.Prefixo & "_Casa[" & lDesdobramento.Text & "]_" & Format(Directory.GetFiles(DirCombs).Length, "000") & ExtSoftware
+        NomeArquivo = NomeArquivoLivre(DirCombs, Loteria.Prefixo & "_Casa[" & lDesdobramento.Text & "]_", Directory.GetFiles(DirCombs).Length, "000")
 
         ' LockWrite lets other processes read the file while it is written, but not write to it.
         FileOpen(2, DirCombs & NomeArquivo, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)

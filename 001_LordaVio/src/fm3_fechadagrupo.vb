@@ -168,7 +168,7 @@ Public Class fm3_fechadagrupo
             bProcessar.Text = "Parar processo"
             ' The three-digit suffix is the current file count in DirCombs, e.g. 12 files → "012".
             ' lDesdobramento supplies the C-F-N-G part.
-            MyArquivo = Loteria.Prefixo & "_Grupo[" & lDesdobramento.Text & "]_" & Format(IO.Directory.GetFiles(DirCombs).Length(), "000") & ExtSoftware
+            MyArquivo = NomeArquivoLivre(DirCombs, Loteria.Prefixo & "_Grupo[" & lDesdobramento.Text & "]_", IO.Directory.GetFiles(DirCombs).Length(), "000")
             FileOpen(3, DirCombs & MyArquivo, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
             ' Placeholder of the same width as Format(Qtd, "0000000000"). It is overwritten in
             ' place after the loop, and an Integer count never needs more than ten digits, so the

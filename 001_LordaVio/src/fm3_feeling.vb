@@ -287,7 +287,7 @@ L1:         Do
         Else
             ' The name comes from the number of files already in DirCombs, e.g. 7 files gives
             ' Prefixo_Feeling_007 plus ExtSoftware, so each save starts as a new file.
-            Dim Arq As String = Loteria.Prefixo & "_Feeling_" & Format(Directory.GetFiles(DirCombs).Length, "000") & ExtSoftware
+            Dim Arq As String = NomeArquivoLivre(DirCombs, Loteria.Prefixo & "_Feeling_", Directory.GetFiles(DirCombs).Length, "000")
             FileOpen(5, DirCombs & Arq, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
             WriteLine(5, Lista.Items.Count)
             For x = 0 To Lista.Items.Count - 1

@@ -31,7 +31,7 @@ Public Class fm4_agrupamento
         PB.Value = 0
         PB.Maximum = Lista.CheckedItems.Count
         ' Numbered by the count of all files in DirCombs, e.g. 12 files gives "_Agrupamento_012".
-        n = Loteria.Prefixo & "_Agrupamento_" & Format(System.IO.Directory.GetFiles(DirCombs).Length, "000") & ExtSoftware
+        n = NomeArquivoLivre(DirCombs, Loteria.Prefixo & "_Agrupamento_", System.IO.Directory.GetFiles(DirCombs).Length, "000")
 
         FileOpen(48, DirCombs & n, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
         WriteLine(48, "0000000000")

@@ -219,6 +219,17 @@ On Error Resume Next
 
     End Function
 
+    ''' <summary>
+    ''' Name for a new file in Pasta: Nome, then N formatted with Formato, then ExtSoftware. N is
+    ''' raised past the names already in use, so a saved file is never written over.
+    ''' </summary>
+    Public Function NomeArquivoLivre(ByVal Pasta As String, ByVal Nome As String, ByVal N As Integer, ByVal Formato As String) As String
+        Do While File.Exists(Pasta & Nome & Format(N, Formato) & ExtSoftware)
+            N += 1
+        Loop
+        Return Nome & Format(N, Formato) & ExtSoftware
+    End Function
+
     Public Sub AtivarFormulario(ByVal IDchave As Long)
         Dim Formu As Form = Formulario.Chave(IDchave).Formulario
 
