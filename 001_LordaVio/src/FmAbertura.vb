@@ -30,11 +30,17 @@ Public Class FmAbertura
         If Directory.Exists(DirArquivos) = False Then MkDir(DirArquivos)
         If Directory.Exists(DirLogs) = False Then MkDir(DirLogs)
         Try
-            My.Computer.Registry.CurrentUser.OpenSubKey("Software\Classes", True).CreateSubKey(ExtSoftware & "\shell\open\command", Microsoft.Win32.RegistryKeyPermissionCheck.ReadWriteSubTree)
-            My.Computer.Registry.CurrentUser.OpenSubKey("Software\Classes\" & ExtSoftware & "\shell\open\command", True).SetValue("", Application.ExecutablePath & " %1")
-            My.Computer.Registry.CurrentUser.OpenSubKey("Software\", True).CreateSubKey("VALTATRO", Microsoft.Win32.RegistryKeyPermissionCheck.ReadWriteSubTree)
-            My.Computer.Registry.CurrentUser.OpenSubKey("Software\VALTATRO", True).SetValue("LD-ARFpg Loterias", DirLocal)
-            My.Computer.Registry.CurrentUser.OpenSubKey("Software\VALTATRO", True).SetValue("VS-ARFpg Loterias", Windows.Forms.Application.ProductVersion)
+            Using kClasses As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Classes", True)
+                Using kCmd As Microsoft.Win32.RegistryKey = kClasses.CreateSubKey(ExtSoftware & "\shell\open\command", Microsoft.Win32.RegistryKeyPermissionCheck.ReadWriteSubTree)
+                    kCmd.SetValue("", """" & Application.ExecutablePath & """ ""%1""")
+                End Using
+            End Using
+            Using kSoft As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\", True)
+                Using kVal As Microsoft.Win32.RegistryKey = kSoft.CreateSubKey("VALTATRO", Microsoft.Win32.RegistryKeyPermissionCheck.ReadWriteSubTree)
+                    kVal.SetValue("LD-ARFpg Loterias", DirLocal)
+                    kVal.SetValue("VS-ARFpg Loterias", Windows.Forms.Application.ProductVersion)
+                End Using
+            End Using
             My.Computer.Registry.CurrentUser.Flush()
         Catch ex As Exception
             MsgBox("Você não possui privilégios suficiente em sua conta de usuário para rodar o programa. Entre em contato com o desenvolvedor informando o seguinte problema: " & vbNewLine & "ERRO: ADM-PRIV" & vbNewLine & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, SoftTitulo)
@@ -43,6 +49,10 @@ Public Class FmAbertura
         End Try
         Try
             Kill(DirLogs & "*" & ExtSoftware)
+        Catch ex As Exception
+
+        End Try
+        Try
             Kill(DirLogs & "*" & ".inf")
         Catch ex As Exception
 
@@ -83,7 +93,9 @@ Public Class FmAbertura
         Try
             AtualizacaoInternaBD(lStatus)
         Catch ex As Exception
-
+            MsgBox("Não foi possivel atualizar a estrutura do banco de dados." & vbNewLine & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, SoftTitulo)
+            Application.Exit()
+            Exit Sub
         End Try
 
         'Tudo dependent3e do software de alterações
@@ -160,7 +172,7 @@ Public Class FmAbertura
                         Return False
                     Else
                         Conex = 0
-                        ipConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source='" & hp & ROJO & "';Persist Security Info=True;Jet OLEDB:Database Password='" & xxp & "'"
+                        ipConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source='" & Path.Combine(hp, ROJO) & "';Persist Security Info=True;Jet OLEDB:Database Password='" & xxp & "'"
                     End If
             End Select
             BancoDados = New MileLio.BancoDados(CodSuporte, ipConn, DirLogs, True, 1)
@@ -256,17 +268,23 @@ Public Class FmAbertura
                 Cnn = New System.Data.OleDb.OleDbConnection With {.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source='" & xDirArquivoBanco & "';Persist Security Info=True;Jet OLEDB:Database Password='<SENHA_TEMPORARIA>';Mode=Share Deny Read|Share Deny Write;"}
                 With Cnn
                     .Open()
-                    dbCom = New System.Data.OleDb.OleDbCommand With {.Connection = Cnn, .CommandText = "ALTER DATABASE PASSWORD [" & Senha2 & "][<SENHA_TEMPORARIA>]"}
-                    dbCom.ExecuteNonQuery()
-                    .Close()
+                    Try
+                        dbCom = New System.Data.OleDb.OleDbCommand With {.Connection = Cnn, .CommandText = "ALTER DATABASE PASSWORD [" & Senha2 & "][<SENHA_TEMPORARIA>]"}
+                        dbCom.ExecuteNonQuery()
+                    Finally
+                        .Close()
+                    End Try
                 End With
             Case "DESCODIFICAR"
                 Cnn = New System.Data.OleDb.OleDbConnection With {.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source='" & xDirArquivoBanco & "';Persist Security Info=True;Jet OLEDB:Database Password='" & Senha2 & "';Mode=Share Deny Read|Share Deny Write;"}
                 With Cnn
                     .Open()
-                    dbCom = New System.Data.OleDb.OleDbCommand With {.Connection = Cnn, .CommandText = "ALTER DATABASE PASSWORD [<SENHA_TEMPORARIA>][" & Senha2 & "]"}
-                    dbCom.ExecuteNonQuery()
-                    .Close()
+                    Try
+                        dbCom = New System.Data.OleDb.OleDbCommand With {.Connection = Cnn, .CommandText = "ALTER DATABASE PASSWORD [<SENHA_TEMPORARIA>][" & Senha2 & "]"}
+                        dbCom.ExecuteNonQuery()
+                    Finally
+                        .Close()
+                    End Try
                 End With
             Case "IMAGENS"
                 'para quem quiser trocar a imagem feita a partir de um fundo bem claro. Utilizar quando necessário, só uma vez a cada modificação.
