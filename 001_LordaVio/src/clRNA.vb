@@ -311,7 +311,7 @@ Inicio:
             ' Random picks happen only in training and are drawn with replacement, so a pass may
             ' repeat or miss samples. Prediction runs in order so report lines match PctPrevisao.
             If .PctsAleatorios And Not Etapa = eEtapas.Previsao Then             'Pega de forma aleatória.
-                Zk = Int(Rnd() * (.ES.Length - 1))
+                Zk = Int(Rnd() * (.ES.Length - 1)) + 1
                 If Zk < 1 Then Zk = 1
                 If Zk > .ES.Length - 1 Then Zk = .ES.Length - 1
             Else
@@ -452,10 +452,13 @@ Inicio:
             For P = 1 To .Camadas(I)
                 d(I, P) = S(P) * FuncaoAtivacao(RedeJ(I, P), True, True)
                 For N = 1 To .Camadas(I - 1)
-                    Erroi = .TaxaAprendizado * d(I, P) * .VlNeuronios(I - 1, N)
+                    Erroi = .TaxaAprendizado * d(I, P) * .VlNeuronios(I - 1, N) + .TaxaMomento * .CorrecaoPNA(I, P, N)
                     .PsNeuronios(I, P, N) += Erroi
                     .CorrecaoPNA(I, P, N) = Erroi
                 Next
+                Erroi = .TaxaAprendizado * d(I, P) + .TaxaMomento * .CorrecaoPNA(I, P, 0)
+                .PsNeuronios(I, P, 0) += Erroi
+                .CorrecaoPNA(I, P, 0) = Erroi
             Next
 
             For I = .NCamadas - 1 To 2 Step -1
@@ -468,10 +471,13 @@ Inicio:
                     Next
                     d(I, P) = Erro * FuncaoAtivacao(RedeJ(I, P), True, False)
                     For N = 1 To .Camadas(I - 1)
-                        Erroi = .TaxaAprendizado * d(I, P) * .VlNeuronios(I - 1, N)
+                        Erroi = .TaxaAprendizado * d(I, P) * .VlNeuronios(I - 1, N) + .TaxaMomento * .CorrecaoPNA(I, P, N)
                         .PsNeuronios(I, P, N) += Erroi
                         .CorrecaoPNA(I, P, N) = Erroi
                     Next
+                    Erroi = .TaxaAprendizado * d(I, P) + .TaxaMomento * .CorrecaoPNA(I, P, 0)
+                    .PsNeuronios(I, P, 0) += Erroi
+                    .CorrecaoPNA(I, P, 0) = Erroi
                 Next
             Next
         End With
