@@ -34,6 +34,7 @@ Public Class fm1_loterias_a
     Private Sub BotoesCAC_Click(sender As Object, e As EventArgs) Handles bAlterar.Click, bCadastrar.Click, bConsultar.Click, bAlterarCompleto.Click
         ' Local key shadows the field on purpose; the field must keep this form's own key for
         ' DestruirChave.
+        If sender Is bAlterarCompleto AndAlso Lista.FocusedItem Is Nothing Then Exit Sub
         Dim nC As Long = Formulario.AdquirirChave
         Formulario.Chave(nC).Ativo = True
         Formulario.Chave(nC).Formulario = New fm1_loterias_b(nC)
@@ -125,9 +126,11 @@ Public Class fm1_loterias_a
     'Lista: 1. Loterias
     Private Sub bAtivar_Click(sender As Object, e As EventArgs) Handles bAtivar.Click
         If Lista.FocusedItem Is Nothing Then Exit Sub
-        ' Clears the flag on every status-1 row before setting it on the chosen one; failures are
+        ' Clears the flag on every status-1, 2 and 3 row before setting it on the chosen one; failures are
         ' reported but do not stop the steps.
         If Not BancoDados.AtualizarDados("1_loterias", "dAtivo", 0, "status", 1) Then TratarErro("1. Loterias: Nao foi possivel desativar todas as loterias", Nothing)
+        If Not BancoDados.AtualizarDados("1_loterias", "dAtivo", 0, "status", 2) Then TratarErro("1. Loterias: Nao foi possivel desativar todas as loterias", Nothing)
+        If Not BancoDados.AtualizarDados("1_loterias", "dAtivo", 0, "status", 3) Then TratarErro("1. Loterias: Nao foi possivel desativar todas as loterias", Nothing)
         If Not BancoDados.AtualizarDados("1_loterias", "dAtivo", 1, "*id_1_loterias", Lista.FocusedItem.Text) Then TratarErro("1. Loterias: Nao foi possivel ativar a loteria", Nothing)
         Loteria.ArquivoCFD = ""
         AtivarLoteria(Lista.FocusedItem.Text, Nothing)
