@@ -37,11 +37,12 @@ Public Class fm1_volantes
 
     Private Sub dVolanteAbrir_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dVolanteAbrir.SelectedIndexChanged
         fObjPA(True)
+        Dim CD As CamposDados = Nothing
         Try
             ' Undoes the offset from the list: "1000042" minus 1000000 gives 42. The save and
             ' export handlers repeat the same decode and must stay in step with it.
             Dim STR As String = "SELECT * FROM [4_volantes] WHERE (*id_4_volantes=" & CStr(CDbl(CStr(dVolanteAbrir.SelectedItem).Substring(0, 7)) - 1000000) & ")"
-            Dim CD As New CamposDados(BancoDados.LerDadosX1(STR), True)
+            CD = New CamposDados(BancoDados.LerDadosX1(STR), True)
             CD.LerDados()
             Formulario.Chave(nC).DataIDA = CD.LerCampo("dtcad", 1)
 
@@ -111,6 +112,9 @@ Public Class fm1_volantes
             dInexato.Value = CD.LerCampo("dInexato", 1)
             CD.Fechar()
         Catch ex As Exception
+            If CD IsNot Nothing Then
+                Try : CD.Fechar() : Catch : End Try
+            End If
             TratarErro("1. Volantes: Erro ao carregar os dados - " & Formulario.Chave(nC).IDA, ex)
         End Try
         ' This sits outside the Try so it runs even when loading fails, pairing the fObjPA(True)
