@@ -245,7 +245,7 @@ Public Class fm2_somatorio
             .Linhas = ListaA.Items.Count
             ' The line count is at least half of ListaB, because its draws print in two column
             ' pairs. It is rounded up to a multiple of 40, one page, so 85 becomes 120.
-            If ListaB.Items.Count / 2 > .Linhas Then .Linhas = ListaB.Items.Count / 2
+            If ListaB.Items.Count / 2 > .Linhas Then .Linhas = (ListaB.Items.Count + 1) \ 2
             Do While .Linhas / 40 <> .Linhas \ 40
                 .Linhas += 1
             Loop
