@@ -154,7 +154,7 @@ Erro_Renamed:
             For i1 = 0 To ListaA.Items.Count - 1
                 i2 += 1
                 .Itens(i2, 1) = ListaA.Items.Item(i1).Text
-                .Itens(i2, 2) = ListaA.Items.Item(i1).SubItems.Item(1).Text
+                .Itens(i2, 4) = ListaA.Items.Item(i1).SubItems.Item(1).Text
             Next i1
         End With
 
