@@ -176,6 +176,8 @@ Public Class fm2_contagem
                 Nums(i) = Format(i, "00")
             Next
             Comp = Loteria.NTotal
+            ' The unused slot 0 sorts below every number and is not listed.
+            Frequencia(0) = -1
         Else
             Comp = -1
         End If
