@@ -70,6 +70,7 @@ Public Class fm2_grupos
             Catch ex As Exception
                 GP.Qtd = 1
             End Try
+            If GP.Qtd < 1 Then GP.Qtd = 1
 
             ReDim GP.Grupo(GP.Qtd)
 
@@ -533,7 +534,7 @@ Fim:
             ' Draws are printed two per row in blocks of 40 rows. Half the draw count is rounded
             ' up to a multiple of 40. With 130 draws, 65 becomes 80 rows: draws 1–40 are on the
             ' left and 41–80 on the right, then 81–120 are on the left and 121–130 on the right.
-            .Linhas = ListaC.Items.Count / 2
+            .Linhas = (ListaC.Items.Count + 1) \ 2
             While (.Linhas / 40) <> (.Linhas \ 40) : .Linhas += 1 : End While
             ReDim .Itens(.Linhas, .Colunas)
 
