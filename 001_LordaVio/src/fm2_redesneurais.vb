@@ -12,6 +12,15 @@ Public Class fm2_redesneurais
         Return SetThreadExecutionState(EXECUTION_STATE.ES_SYSTEM_REQUIRED Or EXECUTION_STATE.ES_CONTINUOUS)
     End Function
 
+    'Executa a ação na thread do formulário; ignora se o formulário já foi fechado
+    Private Sub NaUI(ByVal acao As Action)
+        Try
+            If Not Me.IsDisposed Then Me.Invoke(acao)
+        Catch ex As ObjectDisposedException
+        Catch ex As InvalidOperationException
+        End Try
+    End Sub
+
 
     'Objetos da classe
     Private RNA As clRNA
@@ -419,7 +428,7 @@ Public Class fm2_redesneurais
             DeltaT = Date.Now - HoraInicial
 
             'Saida do processamento
-            dStatus.Text = "[" & CStr(Tempo * 2) & " épocas/s | " & CStr(DeltaT.Minutes) & "m" & CStr(DeltaT.Seconds) & "s]" & vbCrLf & vbCrLf & Saida
+            NaUI(Sub() dStatus.Text = "[" & CStr(Tempo * 2) & " épocas/s | " & CStr(DeltaT.Minutes) & "m" & CStr(DeltaT.Seconds) & "s]" & vbCrLf & vbCrLf & Saida)
             ' Whichever comes first ends the run: the time limit in minutes from dTempo, Parar,
             ' RNA.Rede.GR_N passing 100, or ErroTeste falling below 1e-30.
             If DeltaT.TotalMinutes > dTempo.Value Or Parar Or RNA.Rede.GR_N > 100 Or RNA.Rede.ErroTeste < 0.000000000000000000000000000001 Then Exit While
@@ -427,15 +436,17 @@ Public Class fm2_redesneurais
 
         ' ProcessoTudo polls this caption. Setting it back to "Processar" is what tells the batch
         ' test that one run is over.
-        bAtualizar.Text = "Processar"
+        NaUI(Sub()
+                 bAtualizar.Text = "Processar"
 
-        dPasso.Enabled = True
-        cbModelos.Enabled = True
-        dNCamadas.Enabled = True
-        dNProcs.Enabled = True
-        dTaxa.Enabled = True
-        dTempo.Enabled = True
-        dEspectro.Enabled = True
+                 dPasso.Enabled = True
+                 cbModelos.Enabled = True
+                 dNCamadas.Enabled = True
+                 dNProcs.Enabled = True
+                 dTaxa.Enabled = True
+                 dTempo.Enabled = True
+                 dEspectro.Enabled = True
+             End Sub)
     End Sub
 
     ''' <summary>
@@ -530,8 +541,9 @@ Public Class fm2_redesneurais
         ' This is the batch sweep. A dimension whose check box is off runs once with its current
         ' value, through the Exit For at the end of its loop. Neurons are always swept as 5, 7 ...
         ' 39, and the spectrum runs 25, 50, 75, 100.
+        Dim k, i, j, m As Decimal
         For k = dPasso.Minimum To dPasso.Maximum Step dPasso.Increment
-            If ckPasso.Checked Then dPasso.Value = k
+            If ckPasso.Checked Then NaUI(Sub() dPasso.Value = k)
 
             ' Waits while a dPasso change is rebuilding Lista.
             While bAtualizar.Tag = "*"
@@ -539,15 +551,17 @@ Public Class fm2_redesneurais
             End While
 
             For i = dNCamadas.Minimum To dNCamadas.Maximum Step dNCamadas.Increment
-                If ckCamadas.Checked Then dNCamadas.Value = i
+                If ckCamadas.Checked Then NaUI(Sub() dNCamadas.Value = i)
                 For j = dNProcs.Minimum To dNProcs.Maximum Step dNProcs.Increment
-                    dNProcs.Value = j
+                    NaUI(Sub() dNProcs.Value = j)
                     For m = dEspectro.Minimum To dEspectro.Maximum Step dEspectro.Increment
-                        If ckEspectro.Checked Then dEspectro.Value = m
+                        If ckEspectro.Checked Then NaUI(Sub() dEspectro.Value = m)
                         ' Starts one run through the same handler as the button, then polls each
                         ' second until the caption returns to "Processar" or Parar is set.
-                        bAtualizar_Click(Nothing, Nothing)
-                        bAtualizar.Enabled = False
+                        NaUI(Sub()
+                                 bAtualizar_Click(Nothing, Nothing)
+                                 bAtualizar.Enabled = False
+                             End Sub)
 
                         While True
                             Threading.Thread.Sleep(1000)
@@ -557,7 +571,7 @@ Public Class fm2_redesneurais
 
                         ' The newest result goes on top. The fields are model code, step, layers,
                         ' neurons and spectrum.
-                        dStatusTeste.Text = "M,P,C,N,E: " & cbModelos.SelectedItem.ToString.Substring(0, 3) & "," & dPasso.Value & "," & CStr(dNCamadas.Value) & "," & CStr(dNProcs.Value) & "," & dEspectro.Value & vbCrLf & dStatus.Text & vbCrLf & "---" & vbCrLf & dStatusTeste.Text
+                        NaUI(Sub() dStatusTeste.Text = "M,P,C,N,E: " & cbModelos.SelectedItem.ToString.Substring(0, 3) & "," & dPasso.Value & "," & CStr(dNCamadas.Value) & "," & CStr(dNProcs.Value) & "," & dEspectro.Value & vbCrLf & dStatus.Text & vbCrLf & "---" & vbCrLf & dStatusTeste.Text)
                         If Parar Then Exit Sub
                         If Not ckEspectro.Checked Then Exit For
                     Next
@@ -566,6 +580,12 @@ Public Class fm2_redesneurais
             Next
             If Not ckPasso.Checked Then Exit For
         Next
+        NaUI(Sub()
+                 bAtualizar.Enabled = True
+                 bTeste.Text = "Teste"
+                 ckCamadas.Enabled = True
+                 ckEspectro.Enabled = True
+             End Sub)
     End Sub
 
 
