@@ -1,5 +1,6 @@
 Public Class fm2_visual
     Private nC As Long = 0
+    Private fCelula As New Font("Verdana", 8)
 
     Public Sub New(ByVal NumeroChave As Long)
         ' This call is required by the Windows Form Designer.
@@ -12,6 +13,7 @@ Public Class fm2_visual
     Private Sub fm2_visual_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
         ' Frees this window's key so it can be acquired again.
         Call Formulario.DestruirChave(nC)
+        fCelula.Dispose()
     End Sub
     Private Sub bPesquisar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bPesquisar.Click
         Dim strRecIncluir() As String
@@ -126,11 +128,11 @@ Public Class fm2_visual
                 ElseIf nV(nFT) = 1 Then
                     fe.SubItems.Add("X")
                 ElseIf nV(nFT) = 2 Then
-                    fe.SubItems.Add("X", Color.Black, Color.LightGreen, New Font("Verdana", 8))
+                    fe.SubItems.Add("X", Color.Black, Color.LightGreen, fCelula)
                 ElseIf nV(nFT) = 3 Then
-                    fe.SubItems.Add("X", Color.Black, Color.LightPink, New Font("Verdana", 8))
+                    fe.SubItems.Add("X", Color.Black, Color.LightPink, fCelula)
                 ElseIf nV(nFT) = 4 Then
-                    fe.SubItems.Add("X", Color.Black, Color.LightBlue, New Font("Verdana", 8))
+                    fe.SubItems.Add("X", Color.Black, Color.LightBlue, fCelula)
                 End If
             Next
 
