@@ -128,7 +128,7 @@ Public Class fm3_fechada
         Garantia = dGarantir.Text
         bProcessar.Text = "Parar processo"
         'Inicializar arquivo...
-        Arquivo = Loteria.Prefixo & "_Fechada[" & lDesdobramento.Text & "]_" & Format(Directory.GetFiles(DirCombs).Length, "000") & ExtSoftware
+        Arquivo = NomeArquivoLivre(DirCombs, Loteria.Prefixo & "_Fechada[" & lDesdobramento.Text & "]_", Directory.GetFiles(DirCombs).Length, "000")
         FileOpen(1, DirCombs & Arquivo, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
         ' Placeholder for the combination count. It is rewritten in place at the end, so it must
         ' stay the same width as Format(r, "0000000000") or the rewrite would overwrite the next
@@ -272,6 +272,7 @@ done:               d = False
                     If System.IO.File.Exists(DirCombs & NomeE) = False Then
                         Try
                             Rename(DirCombs & Arquivo, DirCombs & NomeE)
+                            Arquivo = NomeE
                             Exit Do
                         Catch ex2 As Exception
                             MsgBox("Algo de errado aconteceu, tente novamente.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, SoftTitulo)
