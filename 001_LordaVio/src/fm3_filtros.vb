@@ -178,7 +178,7 @@ Partial Public Class fm3_filtros
 
         'PEGA NOME PADRÃO
         'Procura nome do arquivo .VALTATRO para salvar combinações
-        s = Loteria.Prefixo & "_filtro_" & CStr(Directory.GetFiles(DirFiltros).Length + 1) & ExtSoftware
+        s = NomeArquivoLivre(DirFiltros, Loteria.Prefixo & "_filtro_", Directory.GetFiles(DirFiltros).Length + 1, "0")
         ' OpenMode.Output truncates any existing file with this name.
         FileOpen(1, DirFiltros & s, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
         'Grava certeza
@@ -672,7 +672,7 @@ ProximoItem:
         Lista.Items.Clear()
         Nomes = ""
         For f = 0 To Origens.Length - 1
-            Arquivo = Loteria.Prefixo & "_Filtro_" & Format(Directory.GetFiles(DirCombs).Length, "000") & ExtSoftware
+            Arquivo = NomeArquivoLivre(DirCombs, Loteria.Prefixo & "_Filtro_", Directory.GetFiles(DirCombs).Length, "000")
             FileOpen(7, DirCombs & Origens(f), OpenMode.Input, OpenAccess.Read, OpenShare.LockRead)
             FileOpen(8, DirCombs & Arquivo, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
             ' Count placeholder, rewritten in place at the end as the generators do.
