@@ -114,7 +114,7 @@ proximo:
         If Lista.Items.Count = 0 Then
             txtA = "*Sem arquivo*"
         Else
-            d = Loteria.Prefixo & "_JogoRapido_" & Format(System.IO.Directory.GetFiles(DirCombs).Length, "000") & ExtSoftware
+            d = NomeArquivoLivre(DirCombs, Loteria.Prefixo & "_JogoRapido_", System.IO.Directory.GetFiles(DirCombs).Length, "000")
             FileOpen(5, DirCombs & d, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
             ' The count comes first, then one "|"-separated line per bet, then the #INFS# block.
             WriteLine(5, Lista.Items.Count)
