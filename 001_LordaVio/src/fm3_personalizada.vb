@@ -99,8 +99,8 @@ Public Class fm3_personalizada
             ' An entry that fails to parse ends marking at that point with no message.
             Dim Arr() As String = Split(Lista.SelectedItem, "-")
             For I = 0 To Arr.Length - 1
-                SelN += 1
                 ListaPNF.Items(CInt(Arr(I)) - 1).ForeColor = Color.Violet
+                SelN += 1
             Next
         Catch ex As Exception
 
@@ -113,7 +113,7 @@ Public Class fm3_personalizada
         If e.KeyCode = Keys.Delete Then
             Try
                 Lista.Items.RemoveAt(Lista.SelectedIndex)
-                lCombs.Text -= 1
+                lCombs.Text = Lista.Items.Count
             Catch ex As Exception
 
             End Try
@@ -131,8 +131,8 @@ Public Class fm3_personalizada
         PB.Value = 0
         PB.Maximum = Lista.Items.Count
         ' Suffix is the count of all files in DirCombs, so with 7 files it becomes
-        ' "_Personalizada_007".
-        Dim NomeArq As String = Loteria.Prefixo & "_Personalizada_" & Format(IO.Directory.GetFiles(DirCombs).Length, "000") & ExtSoftware
+        ' "_Personalizada_007", or the next number not in use.
+        Dim NomeArq As String = NomeArquivoLivre(DirCombs, Loteria.Prefixo & "_Personalizada_", IO.Directory.GetFiles(DirCombs).Length, "000")
         ' File layout: the count, then one "05|12|100|" line per combination, then "#INFS#",
         ' "Personalizada", the date and the source file name. bAbrir_Click reads it back in this
         ' order.
@@ -201,65 +201,68 @@ Saia:
         bAbrir.Enabled = False
         ' DirCombs is joined by plain concatenation, so it must end with a path separator.
         FileOpen(5, DirCombs & dArquivo.SelectedItem, OpenMode.Input, OpenAccess.Read, OpenShare.LockRead)
-        DVL = ""
-        Input(5, DVL)
-        nTotal = CLng(DVL)
-        PB.Value = 0
-        PB.Maximum = CInt(DVL)
-        lCombs.Text = PB.Maximum
-
-        If PB.Maximum > Int32.MaxValue Then
-            MsgBox("A quantidade de combinações é muito grande para abrir na personalização.", vbInformation, SoftTitulo)
-        Else
-            DVL = ""
-            While Not EOF(5)
-                Input(5, DVL)
-                If DVL = "#INFS#" Then Exit While
-                DVL = Replace(DVL, "|", "-")
-                ' Drops the trailing "-" left by the "|" that ends every saved line.
-                DVL = DVL.Remove(Len(DVL) - 1, 1)
-                Lista.Items.Add(DVL)
-                CountAcumulado += 1
-
-                ' Progress is refreshed once every Registros lines. A batch that took under 350 ms
-                ' (ticks / 10000 = ms) grows by 97 lines, and a slower one shrinks by 97, with a
-                ' floor of 50.
-                If CountAcumulado >= Registros Then
-                    Try
-                        PB.Value += CountAcumulado
-                        lCombs.Text = Format(Lista.Items.Count, "###,###,###,##0") & "/" & Format(nTotal, "###,###,###,##0")
-                    Catch ex As Exception
-
-                    End Try
-
-                    If ((Date.Now.Ticks - hTempoInicial.Ticks) / 10000) < 350 Then
-                        Registros = Registros + 97
-                    Else
-                        Registros = Registros - 97
-                        If Registros < 0 Then Registros = 50
-                    End If
-                    ' The rate assumes each batch took 350 ms, so 1000 lines shows 1000 / 0.35 =
-                    ' 2,857 combs/s.
-                    lCombs.Text += " [" + Format(Registros / 0.35, "###,###,###,##0") + " combs/s]"
-                    hTempoInicial = Date.Now
-
-                    CountAcumulado = 0
-                    Application.DoEvents()
-                    Threading.Thread.Sleep(1)
-                End If
-            End While
-        End If
-
-        ' Adds the lines read since the last full batch.
         Try
-            PB.Value += CountAcumulado
-            lCombs.Text = Format(Lista.Items.Count, "###,###,###,##0") & "/" & Format(nTotal, "###,###,###,##0")
-        Catch ex As Exception
+            DVL = ""
+            Input(5, DVL)
+            nTotal = CLng(DVL)
+            PB.Value = 0
+            If nTotal <= Int32.MaxValue Then PB.Maximum = CInt(nTotal)
+            lCombs.Text = nTotal
 
+            If nTotal > Int32.MaxValue Then
+                MsgBox("A quantidade de combinações é muito grande para abrir na personalização.", vbInformation, SoftTitulo)
+            Else
+                DVL = ""
+                While Not EOF(5)
+                    Input(5, DVL)
+                    If DVL = "#INFS#" Then Exit While
+                    DVL = Replace(DVL, "|", "-")
+                    ' Drops the trailing "-" left by the "|" that ends every saved line.
+                    DVL = DVL.Remove(Len(DVL) - 1, 1)
+                    Lista.Items.Add(DVL)
+                    CountAcumulado += 1
+
+                    ' Progress is refreshed once every Registros lines. A batch that took under 350 ms
+                    ' (ticks / 10000 = ms) grows by 97 lines, and a slower one shrinks by 97, with a
+                    ' floor of 50.
+                    If CountAcumulado >= Registros Then
+                        Try
+                            PB.Value += CountAcumulado
+                            lCombs.Text = Format(Lista.Items.Count, "###,###,###,##0") & "/" & Format(nTotal, "###,###,###,##0")
+                        Catch ex As Exception
+
+                        End Try
+
+                        If ((Date.Now.Ticks - hTempoInicial.Ticks) / 10000) < 350 Then
+                            Registros = Registros + 97
+                        Else
+                            Registros = Registros - 97
+                            If Registros < 0 Then Registros = 50
+                        End If
+                        ' The rate assumes each batch took 350 ms, so 1000 lines shows 1000 / 0.35 =
+                        ' 2,857 combs/s.
+                        lCombs.Text += " [" + Format(Registros / 0.35, "###,###,###,##0") + " combs/s]"
+                        hTempoInicial = Date.Now
+
+                        CountAcumulado = 0
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(1)
+                    End If
+                End While
+            End If
+
+            ' Adds the lines read since the last full batch.
+            Try
+                PB.Value += CountAcumulado
+                lCombs.Text = Format(Lista.Items.Count, "###,###,###,##0") & "/" & Format(nTotal, "###,###,###,##0")
+            Catch ex As Exception
+
+            End Try
+
+        Finally
+            FileClose(5)
+            bAbrir.Enabled = True
         End Try
-
-        FileClose(5)
-        bAbrir.Enabled = True
     End Sub
 
 
