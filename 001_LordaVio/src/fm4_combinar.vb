@@ -23,8 +23,8 @@ Public Class fm4_combinar
 
         Dim pI As Integer
         ' The suffix is the number of files already in the folder, so 7 files give
-        ' "_Combinado_007".
-        Dim nA As String = Loteria.Prefixo & "_Combinado_" & Format(Directory.GetFiles(DirCombs).Length, "000") & ExtSoftware
+        ' "_Combinado_007", or the next number not in use.
+        Dim nA As String = NomeArquivoLivre(DirCombs, Loteria.Prefixo & "_Combinado_", Directory.GetFiles(DirCombs).Length, "000")
 
         FileOpen(48, DirCombs & nA, OpenMode.Output, OpenAccess.Write, OpenShare.LockWrite)
 
@@ -85,21 +85,24 @@ Public Class fm4_combinar
             Exit Sub
         End Try
 
-        ' This discards the count line.
-        Input(47, pT)
-
-        Do While Not EOF(47)
+        Try
+            ' This discards the count line.
             Input(47, pT)
-            ' Stopping here keeps the info lines out of the list.
-            If pT = "#INFS#" Then Exit Do
-            If sender.Name = "dArquivoA" Then
-                ListaA.Items.Add(pT)
-            Else
-                ListaB.Items.Add(pT)
-            End If
-        Loop
 
-        FileClose(47)
+            Do While Not EOF(47)
+                Input(47, pT)
+                ' Stopping here keeps the info lines out of the list.
+                If pT = "#INFS#" Then Exit Do
+                If sender.Name = "dArquivoA" Then
+                    ListaA.Items.Add(pT)
+                Else
+                    ListaB.Items.Add(pT)
+                End If
+            Loop
+
+        Finally
+            FileClose(47)
+        End Try
 
         ' Every loaded entry starts checked.
         If sender.Name = "dArquivoA" Then
