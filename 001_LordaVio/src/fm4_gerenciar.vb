@@ -124,7 +124,7 @@ deu_certo:
         If Lista.FocusedItem Is Nothing Then Exit Sub
 
         Try
-            ODir.ShowDialog()
+            If ODir.ShowDialog() <> DialogResult.OK Then Exit Sub
             FileCopy(Diretorio & Lista.FocusedItem.Text, ODir.SelectedPath & "\" & Lista.FocusedItem.Text)
             MsgBox("Arquivo '" & Lista.FocusedItem.Text & "' foi copiado com sucesso.", MsgBoxStyle.Information, SoftTitulo)
         Catch ex As Exception
@@ -136,7 +136,7 @@ deu_certo:
         If Lista.Items.Count = 0 Then Exit Sub
 
         Try
-            ODir.ShowDialog()
+            If ODir.ShowDialog() <> DialogResult.OK Then Exit Sub
             Dim i As Integer
             ' Copying stops at the first failure, and files copied before it stay in the target
             ' folder.
@@ -156,7 +156,7 @@ deu_certo:
         If dTipo.SelectedIndex <> 0 Then Exit Sub
 
         Try
-            ODir.ShowDialog()
+            If ODir.ShowDialog() <> DialogResult.OK Then Exit Sub
             FileCopy(Diretorio & Lista.FocusedItem.Text, ODir.SelectedPath & "\" & Lista.FocusedItem.Text & ".txt")
             MsgBox("Arquivo '" & Lista.FocusedItem.Text & "' foi exportado com sucesso.", MsgBoxStyle.Information, SoftTitulo)
         Catch ex As Exception
