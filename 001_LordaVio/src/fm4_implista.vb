@@ -24,35 +24,42 @@ Public Class fm4_implista
       Exit Sub
     End If
     bImprimir.Enabled = False
+    bCarregar.Enabled = False
+    dArquivo.Enabled = False
     NomeArquivo = DirCombs & "\" & dArquivo.SelectedItem
-    FileOpen(44, NomeArquivo, OpenMode.Input, OpenAccess.Read, OpenShare.LockRead)
     Dim Linha As Integer
     Dim S As String = ""
-    ' The first field is read and discarded before the loop.
-    Input(44, S)
-    While Not EOF(44)
-      Linha += 1
-      S = ""
+    Try
+      FileOpen(44, NomeArquivo, OpenMode.Input, OpenAccess.Read, OpenShare.LockRead)
+      ' The first field is read and discarded before the loop.
       Input(44, S)
-      ' "#INFS#" ends the list; fields after it are never read.
-      If S = "#INFS#" Then
-        Exit While
-      End If
-      With ArqCombs
-        ' Combinations are stored from index 1; index 0 stays unused.
-        ReDim Preserve .S(Linha)
-        .Linhas = Linha
-        S = Replace(S, "100", "00")
-        .S(Linha) = S
-        .S(Linha) = Replace(.S(Linha), "|", "-")
-        ' Cuts off the last character, so every field needs at least one character.
-        .S(Linha) = .S(Linha).Substring(0, Len(.S(Linha)) - 1)
-        lStatus.Text = Format(Linha, "###,###,###,##0") & " combinações carregadas"
-        ' Lets the status label repaint during long loads.
-        Application.DoEvents()
-      End With
-    End While
-    FileClose(44)
+      While Not EOF(44)
+        Linha += 1
+        S = ""
+        Input(44, S)
+        ' "#INFS#" ends the list; fields after it are never read.
+        If S = "#INFS#" Then
+          Exit While
+        End If
+        With ArqCombs
+          ' Combinations are stored from index 1; index 0 stays unused.
+          ReDim Preserve .S(Linha)
+          .Linhas = Linha
+          S = Replace(S, "100", "00")
+          .S(Linha) = S
+          .S(Linha) = Replace(.S(Linha), "|", "-")
+          ' Cuts off the last character, so every field needs at least one character.
+          .S(Linha) = .S(Linha).Substring(0, Len(.S(Linha)) - 1)
+          lStatus.Text = Format(Linha, "###,###,###,##0") & " combinações carregadas"
+          ' Lets the status label repaint during long loads.
+          Application.DoEvents()
+        End With
+      End While
+    Finally
+      FileClose(44)
+      bCarregar.Enabled = True
+      dArquivo.Enabled = True
+    End Try
     If Linha > 0 Then
       bImprimir.Enabled = True
     End If
@@ -113,7 +120,7 @@ Inicio:
           ' .Linhas still holds the total count here; it is reset to the printed row count only on
           ' exit.
           If cL > .Linhas Then
-            .Linhas = cC + cM2
+            .Linhas = cC - 1 + cM2
             If ArqCombs.Linhas < 40 Then
               .Linhas = ArqCombs.Linhas
             End If
