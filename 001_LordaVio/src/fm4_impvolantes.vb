@@ -260,10 +260,10 @@ Public Class fm4_impvolantes
         End If
 
         ' Impressao.Linhas is the last index, one less than the combination count.
-        lStatus.Text = Math.Ceiling(Impressao.Linhas / (Cartoes.dQuadrosVolante * (2 * Cartoes.dQtdCV))) & " página(s) necessária(s)"
+        lStatus.Text = Math.Ceiling((Impressao.Linhas + 1) / (Cartoes.dQuadrosVolante * (2 * Cartoes.dQtdCV))) & " página(s) necessária(s)"
     End Sub
     Private Sub bImprimir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bImprimir.Click
-        Dim j As Integer
+        Dim j As Integer, nCopias As Integer
 
         'Proteção
         If Not mdVariaveis.SoftCodigoX = mdVariaveis.SoftCodigoXT Then
@@ -277,7 +277,9 @@ Public Class fm4_impvolantes
             If SelImp.ShowDialog = DialogResult.OK Then
                 ' Each copy is a separate print job of the whole document. nPagina = 1 restarts
                 ' each one from the first combination.
-                Do Until j >= SelImp.PrinterSettings.Copies
+                nCopias = SelImp.PrinterSettings.Copies
+                SelImp.PrinterSettings.Copies = 1
+                Do Until j >= nCopias
                     j = j + 1
                     nPagina = 1
                     ' Liberado is True only while Print runs, and that is what lets BeginPrint
@@ -334,216 +336,221 @@ Public Class fm4_impvolantes
         Dim strH As String, strN As String
         Dim objPen As New Pen(Color.Black, 0.1)
         Dim objBrush As New SolidBrush(Color.Black)
+        Dim objFont As New Font("Courier New", 7)
+        Try
 
-        ' All coordinates from the slip model are in millimetres.
-        e.Graphics.PageUnit = GraphicsUnit.Millimeter
-        e.Graphics.PixelOffsetMode = Drawing2D.PixelOffsetMode.HighSpeed
-        e.Graphics.CompositingQuality = Drawing2D.CompositingQuality.HighSpeed
+            ' All coordinates from the slip model are in millimetres.
+            e.Graphics.PageUnit = GraphicsUnit.Millimeter
+            e.Graphics.PixelOffsetMode = Drawing2D.PixelOffsetMode.HighSpeed
+            e.Graphics.CompositingQuality = Drawing2D.CompositingQuality.HighSpeed
 
-        'Carga dos padrões
-        nP = Cartoes.dQuadrosVolante * (2 * Cartoes.dQtdCV)
-        If dCotas.SelectedIndex > 0 Then
-            ' Items read "NN cotas", or "NNN cotas" from 100 on. The tens are all but the last
-            ' digit and the units are the last digit. "02" gives KNx 0 and KNy 2. "100" gives KNx
-            ' 10 and KNy 0, which uses the separate dBolaoLAA mark.
-            strH = dCotas.SelectedItem.ToString.Substring(0, 3) : strH = Trim(strH)
-            KNx = strH.Substring(0, Len(strH) - 1)
-            KNy = strH.Substring(Len(strH) - 1, 1)
-        Else
-            KNx = 0 : KNy = 0
-        End If
-        ' iLinha is a form field, so it carries across PrintPage calls as the cursor into
-        ' Impressao. Only the first page of a job resets it.
-        If nPagina = 1 Then iLinha = -1 : Saltar = False
-        ReiniciarPag = False
-        ' A page number above zero prints only that page. iLinha is set to one before the page's
-        ' first combination, and ReiniciarPag ends the job after it. With 16 combinations per
-        ' page, page 3 gives iLinha = 31, so the first board draws index 32, the 33rd combination.
-        ' Zero prints every page.
-        If dNPagina.Value > 0 Then nPagina = dNPagina.Value : iLinha = (nP * (dNPagina.Value - 1)) - 1 : ReiniciarPag = True
-        ' Slips are laid out in a 2 x 2 grid of dTamCartao size, starting 5 mm from the origin.
-        ' Case 3 ends the page after the top row when dQtdCV is 1, and case 5 ends it after four
-        ' slips. In both cases HasMorePages is set only while combinations remain.
-        For nCartao = 1 To 5
-            ' NxP and NyP are Integer, so every interpolated position is rounded to a whole
-            ' millimetre before drawing.
-            Dim NxP As Integer, NyP As Integer
-            Select Case nCartao
-                Case 1 : Kx = 5 : Ky = 5 'Cartão Esquerda Topo
-                Case 2 : Kx = 5 + Cartoes.dTamCartao.X : Ky = 5 'Cartão Direita Topo
-                Case 3
-                    Kx = 5 : Ky = 5 + Cartoes.dTamCartao.Y
-                    If Cartoes.dQtdCV = 1 Then
-                        ' Setting nPagina to 1 makes the next call reset iLinha to -1, whatever
-                        ' value is left here.
-                        If iLinha + 1 > Impressao.Linhas Or ReiniciarPag Then nPagina = 1 : iLinha = 0 : Exit Sub
-                        e.HasMorePages = True : nPagina += 1 : Exit Sub
-                    End If
-
-                Case 4 : Kx = 5 + Cartoes.dTamCartao.X : Ky = 5 + Cartoes.dTamCartao.Y 'Cartão Direita Baixo
-                Case 5 : If iLinha + 1 > Impressao.Linhas Or ReiniciarPag Then nPagina = 1 : iLinha = -1 : Exit Sub Else e.HasMorePages = True : nPagina += 1 : Exit Sub
-            End Select
-            strH = "CARTÕES: @NS@" & vbNewLine : strN = ""
-            With Cartoes
-                'Desenha o retângulo envota do cartão
-                NxP = Kx : NyP = Ky
-                e.Graphics.DrawRectangle(objPen, NxP, NyP, .dTamCartao.X, .dTamCartao.Y)
-                'Desenha as marcas de provisão
-                If Not .dMP01.S = "" Then NxP = Kx + .dMP01.X : NyP = Ky + .dMP01.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                If Not .dMP02.S = "" Then NxP = Kx + .dMP02.X : NyP = Ky + .dMP02.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                If Not .dMP03.S = "" Then NxP = Kx + .dMP03.X : NyP = Ky + .dMP03.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                If Not .dMP04.S = "" Then NxP = Kx + .dMP04.X : NyP = Ky + .dMP04.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                If Not .dMP05.S = "" Then NxP = Kx + .dMP05.X : NyP = Ky + .dMP05.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                If Not .dMP06.S = "" Then NxP = Kx + .dMP06.X : NyP = Ky + .dMP06.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                If Not .dMP07.S = "" Then NxP = Kx + .dMP07.X : NyP = Ky + .dMP07.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                If Not .dMP08.S = "" Then NxP = Kx + .dMP08.X : NyP = Ky + .dMP08.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                If Not .dMP09.S = "" Then NxP = Kx + .dMP09.X : NyP = Ky + .dMP09.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                If Not .dMP10.S = "" Then NxP = Kx + .dMP10.X : NyP = Ky + .dMP10.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                If Not .dMP11.S = "" Then NxP = Kx + .dMP11.X : NyP = Ky + .dMP11.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                If Not .dMP12.S = "" Then NxP = Kx + .dMP12.X : NyP = Ky + .dMP12.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                If Not .dMP13.S = "" Then NxP = Kx + .dMP13.X : NyP = Ky + .dMP13.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                If Not .dMP14.S = "" Then NxP = Kx + .dMP14.X : NyP = Ky + .dMP14.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                If Not .dMP15.S = "" Then NxP = Kx + .dMP15.X : NyP = Ky + .dMP15.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                If Not .dMP16.S = "" Then NxP = Kx + .dMP16.X : NyP = Ky + .dMP16.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                'Desenha a(s) marca(s) extra
-                If Not .dMarcaAA.S = "" Then
-                    NyP = Ky + .dMarcaAA.Y
-                    ' The extra mark moves with the count of numbers per combination, from
-                    ' dMarcaAA at Loteria.QtdMarca to dMarcaAB at QtdMarcaMax. With QtdMarca 6,
-                    ' QtdMarcaMax 15, dMarcaAA.X 10 and dMarcaAB.X 37 the step is 3 mm, so 8
-                    ' numbers land at 16. Impressao.QtdMarca holds the count from the last line
-                    ' loaded.
-                    NxP = Kx + .dMarcaAA.X + ((Impressao.QtdMarca - mdVariaveis.Loteria.QtdMarca) * ((.dMarcaAB.X - .dMarcaAA.X) / (mdVariaveis.Loteria.QtdMarcaMax - mdVariaveis.Loteria.QtdMarca)))
-                    e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                End If
-                If Not dTeimosinha.SelectedIndex <= 0 Then
-                    NyP = Ky + .dTeimoAA.Y
-                    ' Options from index 1 onward are spread from dTeimoAA to dTeimoAB over Count
-                    ' - 2 intervals; index 0 is the unmarked 0. Options "2|4|8" give the items 0,
-                    ' 2, 4, 8, so index 1 sits at dTeimoAA and index 3 at dTeimoAB.
-                    NxP = Kx + .dTeimoAA.X + ((dTeimosinha.SelectedIndex - 1) * ((.dTeimoAB.X - .dTeimoAA.X) / (dTeimosinha.Items.Count - 2)))
-                    e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                End If
-                ' KNx and KNy both zero means no share count was chosen.
-                If Not (KNx = 0 And KNy = 0) Then
-                    If KNx = 10 And KNy = 0 Then
-                        NxP = Kx + .dBolaoLAA.X : NyP = Ky + .dBolaoLAA.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                    Else
-                        If KNx > 0 Then
-                            'Desenha a dezena
-                            If .dMaxBolao < 100 Then
-                                ' Tens from 1 up to the leading digit of dMaxBolao are spread from
-                                ' dBolaoDAA to dBolaoDAB. For dMaxBolao 50 that is 4 intervals, so
-                                ' with dBolaoDAA.X 10 and dBolaoDAB.X 30, KNx 3 lands at 20.
-                                NxP = Kx + .dBolaoDAA.X + ((.dBolaoDAB.X - .dBolaoDAA.X) / ((.dMaxBolao.ToString.Remove(.dMaxBolao.ToString.Length - 1, 1)) - 1)) * (KNx - 1)
-                            Else
-                                ' From 100 on, 100 has its own mark, so for dMaxBolao 100 the tens
-                                ' 1 to 9 span 8 intervals.
-                                NxP = Kx + .dBolaoDAA.X + ((.dBolaoDAB.X - .dBolaoDAA.X) / ((.dMaxBolao.ToString.Remove(.dMaxBolao.ToString.Length - 1, 1)) - 2)) * (KNx - 1)
-                            End If
-                            NyP = Ky + .dBolaoDAA.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+            'Carga dos padrões
+            nP = Cartoes.dQuadrosVolante * (2 * Cartoes.dQtdCV)
+            If dCotas.SelectedIndex > 0 Then
+                ' Items read "NN cotas", or "NNN cotas" from 100 on. The tens are all but the last
+                ' digit and the units are the last digit. "02" gives KNx 0 and KNy 2. "100" gives KNx
+                ' 10 and KNy 0, which uses the separate dBolaoLAA mark.
+                strH = dCotas.SelectedItem.ToString.Substring(0, 3) : strH = Trim(strH)
+                KNx = strH.Substring(0, Len(strH) - 1)
+                KNy = strH.Substring(Len(strH) - 1, 1)
+            Else
+                KNx = 0 : KNy = 0
+            End If
+            ' iLinha is a form field, so it carries across PrintPage calls as the cursor into
+            ' Impressao. Only the first page of a job resets it.
+            If nPagina = 1 Then iLinha = -1 : Saltar = False
+            ReiniciarPag = False
+            ' A page number above zero prints only that page. iLinha is set to one before the page's
+            ' first combination, and ReiniciarPag ends the job after it. With 16 combinations per
+            ' page, page 3 gives iLinha = 31, so the first board draws index 32, the 33rd combination.
+            ' Zero prints every page.
+            If dNPagina.Value > 0 Then nPagina = dNPagina.Value : iLinha = (nP * (dNPagina.Value - 1)) - 1 : ReiniciarPag = True
+            ' Slips are laid out in a 2 x 2 grid of dTamCartao size, starting 5 mm from the origin.
+            ' Case 3 ends the page after the top row when dQtdCV is 1, and case 5 ends it after four
+            ' slips. In both cases HasMorePages is set only while combinations remain.
+            For nCartao = 1 To 5
+                ' NxP and NyP are Integer, so every interpolated position is rounded to a whole
+                ' millimetre before drawing.
+                Dim NxP As Integer, NyP As Integer
+                Select Case nCartao
+                    Case 1 : Kx = 5 : Ky = 5 'Cartão Esquerda Topo
+                    Case 2 : Kx = 5 + Cartoes.dTamCartao.X : Ky = 5 'Cartão Direita Topo
+                    Case 3
+                        Kx = 5 : Ky = 5 + Cartoes.dTamCartao.Y
+                        If Cartoes.dQtdCV = 1 Then
+                            ' Setting nPagina to 1 makes the next call reset iLinha to -1, whatever
+                            ' value is left here.
+                            If iLinha + 1 > Impressao.Linhas Or ReiniciarPag Then nPagina = 1 : iLinha = 0 : Exit Sub
+                            e.HasMorePages = True : nPagina += 1 : Exit Sub
                         End If
-                        'Desenha a unidade
-                        NxP = Kx + .dBolaoUAA.X + ((.dBolaoUAB.X - .dBolaoUAA.X) / 9) * KNy : NyP = Ky + .dBolaoUAA.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                    End If
-                End If
-                'Desenha os quadros do volante
-                For k = 1 To .dQuadrosVolante
-                    Select Case k
-                        Case 1 : x = Kx : y = Ky
-                        ' Each board after the first is shifted by the offset of its first number
-                        ' from dNumeroAA, so it reuses board 1's grid geometry.
-                        Case 2 : x = Kx + (.dNumeroAA2.X - .dNumeroAA.X) : y = Ky + (.dNumeroAA2.Y - .dNumeroAA.Y)
-                        Case 3 : x = Kx + (.dNumeroAA3.X - .dNumeroAA.X) : y = Ky + (.dNumeroAA3.Y - .dNumeroAA.Y)
-                        Case 4 : x = Kx + (.dNumeroAA4.X - .dNumeroAA.X) : y = Ky + (.dNumeroAA4.Y - .dNumeroAA.Y)
-                    End Select
-                    ii = 0
-                    ' Each board uses one combination. Past the last one Saltar turns on: later
-                    ' boards on the slip get their grid marks but no numbers.
-                    iLinha += 1
-                    If iLinha > Impressao.Linhas Then Saltar = True
-                    If Saltar And k = 1 Then Exit For
-                    If Not Saltar Then
-                        strH = strH & CompEB(Impressao.S(iLinha), 54, True) & vbNewLine
-                        strN = strN & "(" & iLinha + 1 & ") "
-                    End If
 
-                    If .OrdemLinha Then
-                        ' Row order has NTotal / dDifNumC rows plus dInexato extra rows, with
-                        ' dDifNumC numbers per row. The ii <= NTotal test leaves the extra cells
-                        ' blank. Column spacing divides by dDifNumL - 1, so dDifNumL sets the
-                        ' spacing and dDifNumC sets the count. With NTotal 60, dDifNumC 10 and
-                        ' dInexato 0 there are 6 rows, and the row step is (dNumeroBA.Y -
-                        ' dNumeroAA.Y) / 5.
-                        For i = 1 To (mdVariaveis.Loteria.NTotal / .dDifNumC) + .dInexato
-                            NyP = y + (.dNumeroAA.Y + (((.dNumeroBA.Y - .dNumeroAA.Y) / ((mdVariaveis.Loteria.NTotal / .dDifNumC) - 1 + .dInexato)) * ((i - 1) * 1)))
-                            For j = 1 To .dDifNumC
-                                NxP = x + (.dNumeroAA.X + (((.dNumeroAB.X - .dNumeroAA.X) / (.dDifNumL - 1)) * ((j - 1) * 1)))
-                                ii = ii + 1
-
-                                If Not Saltar And ii <= mdVariaveis.Loteria.NTotal Then
-                                    If Impressao.N(ii, iLinha) = True Then
-                                        e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQV.X, .dQV.Y)
-                                    End If
-                                End If
-                                'Marca provisão da linha
-                                e.Graphics.FillRectangle(objBrush, x + .dMPLX, NyP, .dQM.X, .dQM.Y)
-                            Next
-                        Next
-                    Else
-                        ' Column order has NTotal / dDifNumC columns, each holding dDifNumC
-                        ' numbers from top to bottom, with no extra rows.
-                        For j = 1 To (mdVariaveis.Loteria.NTotal / .dDifNumC)
-                            NxP = x + (.dNumeroAA.X + (((.dNumeroBA.X - .dNumeroAA.X) / ((mdVariaveis.Loteria.NTotal / .dDifNumC) - 1)) * ((j - 1) * 1)))
-                            For i = 1 To .dDifNumC
-                                NyP = y + (.dNumeroAA.Y + (((.dNumeroAB.Y - .dNumeroAA.Y) / (.dDifNumL - 1)) * ((i - 1) * 1)))
-                                ii = ii + 1
-                                If Not Saltar Then
-                                    If Impressao.N(ii, iLinha) = True Then
-                                        e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQV.X, .dQV.Y)
-                                    End If
-                                End If
-                                'Marca provisão da linha
-                                e.Graphics.FillRectangle(objBrush, x + .dMPLX, NyP, .dQM.X, .dQM.Y)
-                            Next
-                        Next
+                    Case 4 : Kx = 5 + Cartoes.dTamCartao.X : Ky = 5 + Cartoes.dTamCartao.Y 'Cartão Direita Baixo
+                    Case 5 : If iLinha + 1 > Impressao.Linhas Or ReiniciarPag Then nPagina = 1 : iLinha = -1 : Exit Sub Else e.HasMorePages = True : nPagina += 1 : Exit Sub
+                End Select
+                strH = "CARTÕES: @NS@" & vbNewLine : strN = ""
+                With Cartoes
+                    'Desenha o retângulo envota do cartão
+                    NxP = Kx : NyP = Ky
+                    e.Graphics.DrawRectangle(objPen, NxP, NyP, .dTamCartao.X, .dTamCartao.Y)
+                    'Desenha as marcas de provisão
+                    If Not .dMP01.S = "" Then NxP = Kx + .dMP01.X : NyP = Ky + .dMP01.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                    If Not .dMP02.S = "" Then NxP = Kx + .dMP02.X : NyP = Ky + .dMP02.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                    If Not .dMP03.S = "" Then NxP = Kx + .dMP03.X : NyP = Ky + .dMP03.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                    If Not .dMP04.S = "" Then NxP = Kx + .dMP04.X : NyP = Ky + .dMP04.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                    If Not .dMP05.S = "" Then NxP = Kx + .dMP05.X : NyP = Ky + .dMP05.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                    If Not .dMP06.S = "" Then NxP = Kx + .dMP06.X : NyP = Ky + .dMP06.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                    If Not .dMP07.S = "" Then NxP = Kx + .dMP07.X : NyP = Ky + .dMP07.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                    If Not .dMP08.S = "" Then NxP = Kx + .dMP08.X : NyP = Ky + .dMP08.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                    If Not .dMP09.S = "" Then NxP = Kx + .dMP09.X : NyP = Ky + .dMP09.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                    If Not .dMP10.S = "" Then NxP = Kx + .dMP10.X : NyP = Ky + .dMP10.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                    If Not .dMP11.S = "" Then NxP = Kx + .dMP11.X : NyP = Ky + .dMP11.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                    If Not .dMP12.S = "" Then NxP = Kx + .dMP12.X : NyP = Ky + .dMP12.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                    If Not .dMP13.S = "" Then NxP = Kx + .dMP13.X : NyP = Ky + .dMP13.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                    If Not .dMP14.S = "" Then NxP = Kx + .dMP14.X : NyP = Ky + .dMP14.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                    If Not .dMP15.S = "" Then NxP = Kx + .dMP15.X : NyP = Ky + .dMP15.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                    If Not .dMP16.S = "" Then NxP = Kx + .dMP16.X : NyP = Ky + .dMP16.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                    'Desenha a(s) marca(s) extra
+                    If Not .dMarcaAA.S = "" Then
+                        NyP = Ky + .dMarcaAA.Y
+                        ' The extra mark moves with the count of numbers per combination, from
+                        ' dMarcaAA at Loteria.QtdMarca to dMarcaAB at QtdMarcaMax. With QtdMarca 6,
+                        ' QtdMarcaMax 15, dMarcaAA.X 10 and dMarcaAB.X 37 the step is 3 mm, so 8
+                        ' numbers land at 16. Impressao.QtdMarca holds the count from the last line
+                        ' loaded.
+                        NxP = Kx + .dMarcaAA.X + ((Impressao.QtdMarca - mdVariaveis.Loteria.QtdMarca) * ((.dMarcaAB.X - .dMarcaAA.X) / (mdVariaveis.Loteria.QtdMarcaMax - mdVariaveis.Loteria.QtdMarca)))
+                        e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
                     End If
-                    'Desenha o volante especial
+                    If Not dTeimosinha.SelectedIndex <= 0 Then
+                        NyP = Ky + .dTeimoAA.Y
+                        ' Options from index 1 onward are spread from dTeimoAA to dTeimoAB over Count
+                        ' - 2 intervals; index 0 is the unmarked 0. Options "2|4|8" give the items 0,
+                        ' 2, 4, 8, so index 1 sits at dTeimoAA and index 3 at dTeimoAB.
+                        NxP = Kx + .dTeimoAA.X + ((dTeimosinha.SelectedIndex - 1) * ((.dTeimoAB.X - .dTeimoAA.X) / (dTeimosinha.Items.Count - 2)))
+                        e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                    End If
+                    ' KNx and KNy both zero means no share count was chosen.
+                    If Not (KNx = 0 And KNy = 0) Then
+                        If KNx = 10 And KNy = 0 Then
+                            NxP = Kx + .dBolaoLAA.X : NyP = Ky + .dBolaoLAA.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                        Else
+                            If KNx > 0 Then
+                                'Desenha a dezena
+                                If .dMaxBolao < 100 Then
+                                    ' Tens from 1 up to the leading digit of dMaxBolao are spread from
+                                    ' dBolaoDAA to dBolaoDAB. For dMaxBolao 50 that is 4 intervals, so
+                                    ' with dBolaoDAA.X 10 and dBolaoDAB.X 30, KNx 3 lands at 20.
+                                    NxP = Kx + .dBolaoDAA.X + ((.dBolaoDAB.X - .dBolaoDAA.X) / ((.dMaxBolao.ToString.Remove(.dMaxBolao.ToString.Length - 1, 1)) - 1)) * (KNx - 1)
+                                Else
+                                    ' From 100 on, 100 has its own mark, so for dMaxBolao 100 the tens
+                                    ' 1 to 9 span 8 intervals.
+                                    NxP = Kx + .dBolaoDAA.X + ((.dBolaoDAB.X - .dBolaoDAA.X) / ((.dMaxBolao.ToString.Remove(.dMaxBolao.ToString.Length - 1, 1)) - 2)) * (KNx - 1)
+                                End If
+                                NyP = Ky + .dBolaoDAA.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                            End If
+                            'Desenha a unidade
+                            NxP = Kx + .dBolaoUAA.X + ((.dBolaoUAB.X - .dBolaoUAA.X) / 9) * KNy : NyP = Ky + .dBolaoUAA.Y : e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                        End If
+                    End If
+                    'Desenha os quadros do volante
+                    For k = 1 To .dQuadrosVolante
+                        Select Case k
+                            Case 1 : x = Kx : y = Ky
+                            ' Each board after the first is shifted by the offset of its first number
+                            ' from dNumeroAA, so it reuses board 1's grid geometry.
+                            Case 2 : x = Kx + (.dNumeroAA2.X - .dNumeroAA.X) : y = Ky + (.dNumeroAA2.Y - .dNumeroAA.Y)
+                            Case 3 : x = Kx + (.dNumeroAA3.X - .dNumeroAA.X) : y = Ky + (.dNumeroAA3.Y - .dNumeroAA.Y)
+                            Case 4 : x = Kx + (.dNumeroAA4.X - .dNumeroAA.X) : y = Ky + (.dNumeroAA4.Y - .dNumeroAA.Y)
+                        End Select
+                        ii = 0
+                        ' Each board uses one combination. Past the last one Saltar turns on: later
+                        ' boards on the slip get their grid marks but no numbers.
+                        iLinha += 1
+                        If iLinha > Impressao.Linhas Then Saltar = True
+                        If Saltar And k = 1 Then Exit For
+                        If Not Saltar Then
+                            strH = strH & CompEB(Impressao.S(iLinha), 54, True) & vbNewLine
+                            strN = strN & "(" & iLinha + 1 & ") "
+                        End If
+
+                        If .OrdemLinha Then
+                            ' Row order has NTotal / dDifNumC rows plus dInexato extra rows, with
+                            ' dDifNumC numbers per row. The ii <= NTotal test leaves the extra cells
+                            ' blank. Column spacing divides by dDifNumL - 1, so dDifNumL sets the
+                            ' spacing and dDifNumC sets the count. With NTotal 60, dDifNumC 10 and
+                            ' dInexato 0 there are 6 rows, and the row step is (dNumeroBA.Y -
+                            ' dNumeroAA.Y) / 5.
+                            For i = 1 To (mdVariaveis.Loteria.NTotal / .dDifNumC) + .dInexato
+                                NyP = y + (.dNumeroAA.Y + (((.dNumeroBA.Y - .dNumeroAA.Y) / ((mdVariaveis.Loteria.NTotal / .dDifNumC) - 1 + .dInexato)) * ((i - 1) * 1)))
+                                For j = 1 To .dDifNumC
+                                    NxP = x + (.dNumeroAA.X + (((.dNumeroAB.X - .dNumeroAA.X) / (.dDifNumL - 1)) * ((j - 1) * 1)))
+                                    ii = ii + 1
+
+                                    If Not Saltar And ii <= mdVariaveis.Loteria.NTotal Then
+                                        If Impressao.N(ii, iLinha) = True Then
+                                            e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQV.X, .dQV.Y)
+                                        End If
+                                    End If
+                                    'Marca provisão da linha
+                                    e.Graphics.FillRectangle(objBrush, x + .dMPLX, NyP, .dQM.X, .dQM.Y)
+                                Next
+                            Next
+                        Else
+                            ' Column order has NTotal / dDifNumC columns, each holding dDifNumC
+                            ' numbers from top to bottom, with no extra rows.
+                            For j = 1 To (mdVariaveis.Loteria.NTotal / .dDifNumC)
+                                NxP = x + (.dNumeroAA.X + (((.dNumeroBA.X - .dNumeroAA.X) / ((mdVariaveis.Loteria.NTotal / .dDifNumC) - 1)) * ((j - 1) * 1)))
+                                For i = 1 To .dDifNumC
+                                    NyP = y + (.dNumeroAA.Y + (((.dNumeroAB.Y - .dNumeroAA.Y) / (.dDifNumL - 1)) * ((i - 1) * 1)))
+                                    ii = ii + 1
+                                    If Not Saltar Then
+                                        If Impressao.N(ii, iLinha) = True Then
+                                            e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQV.X, .dQV.Y)
+                                        End If
+                                    End If
+                                    'Marca provisão da linha
+                                    e.Graphics.FillRectangle(objBrush, x + .dMPLX, NyP, .dQM.X, .dQM.Y)
+                                Next
+                            Next
+                        End If
+                        'Desenha o volante especial
+                        If Not .dNumeroAAE.S = "" Then
+                            ' A provision mark is drawn beside every special row, whether or not the
+                            ' board has a combination.
+                            NxP = x + .dMPLX
+                            For j = 1 To .dQtdLinhasE
+                                NyP = y + (.dNumeroAAE.Y + (((.dNumeroBAE.Y - .dNumeroAAE.Y) / (.dQtdLinhasE - 1)) * ((j - 1) * 1)))
+                                e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                            Next
+                            ' The special position is read back from the item text: characters 0-1 are
+                            ' the column and 2-3 are the row, both counted from 1.
+                            NxP = x + .dNumeroAAE.X + (((.dNumeroABE.X - .dNumeroAAE.X) / (.dQtdColE - 1)) * ((CDbl(dVolanteEspecial.SelectedItem.ToString.Substring(0, 2)) - 1) * 1))
+                            NyP = y + .dNumeroAAE.Y + (((.dNumeroBAE.Y - .dNumeroAAE.Y) / (.dQtdLinhasE - 1)) * ((CDbl(dVolanteEspecial.SelectedItem.ToString.Substring(2, 2)) - 1) * 1))
+                            If Not Saltar Then e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                        End If
+                    Next
                     If Not .dNumeroAAE.S = "" Then
-                        ' A provision mark is drawn beside every special row, whether or not the
-                        ' board has a combination.
-                        NxP = x + .dMPLX
-                        For j = 1 To .dQtdLinhasE
-                            NyP = y + (.dNumeroAAE.Y + (((.dNumeroBAE.Y - .dNumeroAAE.Y) / (.dQtdLinhasE - 1)) * ((j - 1) * 1)))
-                            e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
-                        Next
-                        ' The special position is read back from the item text: characters 0-1 are
-                        ' the column and 2-3 are the row, both counted from 1.
-                        NxP = x + .dNumeroAAE.X + (((.dNumeroABE.X - .dNumeroAAE.X) / (.dQtdColE - 1)) * ((CDbl(dVolanteEspecial.SelectedItem.ToString.Substring(0, 2)) - 1) * 1))
-                        NyP = y + .dNumeroAAE.Y + (((.dNumeroBAE.Y - .dNumeroAAE.Y) / (.dQtdLinhasE - 1)) * ((CDbl(dVolanteEspecial.SelectedItem.ToString.Substring(2, 2)) - 1) * 1))
-                        If Not Saltar Then e.Graphics.FillRectangle(objBrush, NxP, NyP, .dQM.X, .dQM.Y)
+                        strH = strH & "[" & dVolanteEspecial.SelectedItem.ToString.Substring(8) & "] " & vbNewLine
                     End If
-                Next
-                If Not .dNumeroAAE.S = "" Then
-                    strH = strH & "[" & dVolanteEspecial.SelectedItem.ToString.Substring(8) & "] " & vbNewLine
-                End If
-                strH = strH & vbNewLine & Date.Now.Date & " | " & System.IO.Path.GetFileNameWithoutExtension(dArquivo.SelectedItem)
-                NxP = Kx + 1 : NyP = Ky + .dTamCartao.Y - 20
-                ' @NS@ is replaced only after all boards are drawn, once strN holds the 1-based
-                ' numbers of this slip's combinations.
-                strH = Replace(strH, "@NS@", strN)
-                e.Graphics.DrawString(strH, New Font("Courier New", 7), objBrush, NxP, NyP)
-            End With
-            strH = "Volante não oficial baseado no modelo: " & vbNewLine & dVolante.SelectedItem.ToString.Substring(9) & vbNewLine & vbNewLine
-            strH = strH & "Teimosinha: " & dTeimosinha.SelectedItem & vbNewLine
-            If gbBolao.Visible Then strH = strH & "Bolão: " & dCotas.SelectedItem
-            NxP = Kx + 1 : NyP = Ky + 2
-            e.Graphics.DrawString(strH, New Font("Courier New", 7), objBrush, NxP, NyP)
+                    strH = strH & vbNewLine & Date.Now.Date & " | " & System.IO.Path.GetFileNameWithoutExtension(dArquivo.SelectedItem)
+                    NxP = Kx + 1 : NyP = Ky + .dTamCartao.Y - 20
+                    ' @NS@ is replaced only after all boards are drawn, once strN holds the 1-based
+                    ' numbers of this slip's combinations.
+                    strH = Replace(strH, "@NS@", strN)
+                    e.Graphics.DrawString(strH, objFont, objBrush, NxP, NyP)
+                End With
+                strH = "Volante não oficial baseado no modelo: " & vbNewLine & dVolante.SelectedItem.ToString.Substring(9) & vbNewLine & vbNewLine
+                strH = strH & "Teimosinha: " & dTeimosinha.SelectedItem & vbNewLine
+                If gbBolao.Visible Then strH = strH & "Bolão: " & dCotas.SelectedItem
+                NxP = Kx + 1 : NyP = Ky + 2
+                e.Graphics.DrawString(strH, objFont, objBrush, NxP, NyP)
 
-            ' When a slip uses the last combination the job ends here, so no empty slip follows.
-            If iLinha = Impressao.Linhas Then Saltar = True
-            If Saltar Then nPagina = 1 : iLinha = -1 : Exit Sub
-        Next
+                ' When a slip uses the last combination the job ends here, so no empty slip follows.
+                If iLinha = Impressao.Linhas Then Saltar = True
+                If Saltar Then nPagina = 1 : iLinha = -1 : Exit Sub
+            Next
+        Finally
+            objPen.Dispose() : objBrush.Dispose() : objFont.Dispose()
+        End Try
     End Sub
     Private Sub dVolanteEspecial_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dVolanteEspecial.SelectedIndexChanged
         If dVolanteEspecial.SelectedIndex = -1 Then Exit Sub
