@@ -71,11 +71,18 @@ Public Class fm4_visualizar
         FileOpen(5, DirCombs & dArquivo.SelectedItem, OpenMode.Input, OpenAccess.Read, OpenShare.LockRead)
         Dim Str As String = "", Nl As Long, iL As Long
         ' The first field of the file holds the total number of combinations.
-        Input(5, Str)
-        Nl = Str
-        PB.Value = 0
-        PB.Maximum = Nl
-        lCombs.Text = PB.Maximum
+        Try
+            Input(5, Str)
+            Nl = Str
+            PB.Value = 0
+            PB.Maximum = CInt(Math.Min(Nl, Integer.MaxValue))
+        Catch ex As Exception
+            FileClose(5)
+            bAbrir.Enabled = True
+            bCarregar.Enabled = True
+            Throw
+        End Try
+        lCombs.Text = Nl
         Application.DoEvents()
         ' For large files the bar covers one batch only and the load-more button appears.
         If PB.Maximum >= 100000 Then
@@ -84,7 +91,7 @@ Public Class fm4_visualizar
         Else
             bCarregar.Visible = False
         End If
-        If PB.Maximum > Integer.MaxValue Then
+        If Nl > Integer.MaxValue Then
             MsgBox("A quantidade de combinações é muito grande para abrir na personalização.", MsgBoxStyle.Information, SoftTitulo)
         Else
             If LCMais = True Then Seek(5, LCSeek)
@@ -149,6 +156,7 @@ Public Class fm4_visualizar
     End Sub
 
     Private Sub dArquivo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles dArquivo.SelectedIndexChanged
+        LCSeek = 1
         If Lista.Items.Count Then
             Lista.Items.Clear()
             lNC.Text = "-"
