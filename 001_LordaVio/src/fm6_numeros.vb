@@ -269,65 +269,68 @@ Public Class fm6_numeros
         Dim TD As Date = Date.Now, dL As String, Led As Integer = 1000
         ReDim ArqCombs(0)
         FileOpen(5, DirCombs & dArquivo.SelectedItem, OpenMode.Input, OpenAccess.Read, OpenShare.LockRead)
-
-        dL = ""
-        Input(5, dL)
-        Dim TLido As Long
-        Dim TotalCombinacoes As Long = CLng(dL)
-        PBC.Value = 0
-        PBC.Maximum = dL
-        lCombs.Text = PB.Maximum
-        Dim TC As Long
-        If PB.Maximum > Integer.MaxValue Then
-            'Verificado que não cabe em uma estrutura Integer
-            MsgBox("A quantidade de combinações é muito grande para abrir na análise.", MsgBoxStyle.Information, SoftTitulo)
-        Else
-            dL = ""
-            TC = 0
-            Do Until EOF(5)
-                Input(5, dL)
-                ' The file starts with the total count. Combinations follow until "#INFS#" or the
-                ' end of file, and are stored from index 1.
-                If dL = "#INFS#" Then Exit Do
-                TC += 1
-                ReDim Preserve ArqCombs(TC)
-                ArqCombs(TC) = dL
-                TLido += 1
-                If TLido >= Led Then
-                    ' Adding to Value beyond Maximum makes the ProgressBar throw, so overshoots
-                    ' are ignored here.
-                    Try
-                        PBC.Value += TLido
-                        lCombs.Text = Format(TC, "###,###,###,##0") & "/" & Format(TotalCombinacoes, "###,###,###,##0")
-                    Catch ex As Exception
-
-                    End Try
-                    ' The batch size adapts so that each screen refresh happens about every 350
-                    ' ms. It grows by 97 when a batch is fast and shrinks by 97 when it is slow,
-                    ' falling back to 50 if it goes below zero.
-                    If (Date.Now.Ticks - TD.Ticks) / 10000 < 350 Then
-                        Led += 97
-                    Else
-                        Led -= 97
-                        If Led < 0 Then Led = 50
-                    End If
-                    ' The rate assumes each batch took about 350 ms. A batch of 1000 shows about
-                    ' 2,857 combs/s.
-                    lCombs.Text &= " [" & Format(Led / 0.35, "###,###,###,##0") & " combs/s]"
-                    TD = Date.Now
-                    TLido = 0
-                    Application.DoEvents()
-                    Threading.Thread.Sleep(1)
-                End If
-            Loop
-        End If
         Try
-            PBC.Value += TLido
-            lCombs.Text = Format(TC, "###,###,###,##0") & "/" & Format(TotalCombinacoes, "###,###,###,##0")
-        Catch ex As Exception
 
+            dL = ""
+            Input(5, dL)
+            Dim TLido As Long
+            Dim TotalCombinacoes As Long = CLng(dL)
+            PBC.Value = 0
+            lCombs.Text = TotalCombinacoes
+            Dim TC As Long
+            If TotalCombinacoes > Integer.MaxValue Then
+                'Verificado que não cabe em uma estrutura Integer
+                MsgBox("A quantidade de combinações é muito grande para abrir na análise.", MsgBoxStyle.Information, SoftTitulo)
+            Else
+                PBC.Maximum = TotalCombinacoes
+                dL = ""
+                TC = 0
+                Do Until EOF(5)
+                    Input(5, dL)
+                    ' The file starts with the total count. Combinations follow until "#INFS#" or the
+                    ' end of file, and are stored from index 1.
+                    If dL = "#INFS#" Then Exit Do
+                    TC += 1
+                    ReDim Preserve ArqCombs(TC)
+                    ArqCombs(TC) = dL
+                    TLido += 1
+                    If TLido >= Led Then
+                        ' Adding to Value beyond Maximum makes the ProgressBar throw, so overshoots
+                        ' are ignored here.
+                        Try
+                            PBC.Value += TLido
+                            lCombs.Text = Format(TC, "###,###,###,##0") & "/" & Format(TotalCombinacoes, "###,###,###,##0")
+                        Catch ex As Exception
+
+                        End Try
+                        ' The batch size adapts so that each screen refresh happens about every 350
+                        ' ms. It grows by 97 when a batch is fast and shrinks by 97 when it is slow,
+                        ' falling back to 50 if it goes below zero.
+                        If (Date.Now.Ticks - TD.Ticks) / 10000 < 350 Then
+                            Led += 97
+                        Else
+                            Led -= 97
+                            If Led < 0 Then Led = 50
+                        End If
+                        ' The rate assumes each batch took about 350 ms. A batch of 1000 shows about
+                        ' 2,857 combs/s.
+                        lCombs.Text &= " [" & Format(Led / 0.35, "###,###,###,##0") & " combs/s]"
+                        TD = Date.Now
+                        TLido = 0
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(1)
+                    End If
+                Loop
+            End If
+            Try
+                PBC.Value += TLido
+                lCombs.Text = Format(TC, "###,###,###,##0") & "/" & Format(TotalCombinacoes, "###,###,###,##0")
+            Catch ex As Exception
+
+            End Try
+        Finally
+            FileClose(5)
         End Try
-        FileClose(5)
     End Sub
     Public Sub Montar()
         fObjPA(True)
