@@ -73,7 +73,10 @@ Public Class fmImpInformacoes
             VRelatorio_Load(sender, e)
             SelImp.Document = VRelatorio.Document
             If SelImp.ShowDialog = Windows.Forms.DialogResult.OK Then
-                While I < SelImp.PrinterSettings.Copies
+                ' Each copy is a print job of its own, so the printer is asked for one copy.
+                Dim nCopias As Integer = SelImp.PrinterSettings.Copies
+                SelImp.PrinterSettings.Copies = 1
+                While I < nCopias
                     I += 1
                     ' Every copy reprints the whole document, so the row window must restart at
                     ' the first row each time.
