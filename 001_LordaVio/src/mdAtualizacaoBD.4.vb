@@ -78,7 +78,7 @@ Partial Module mdAtualizacaoBD
         BancoDados.AtualizarDados("1_loterias_apm", "dPadrao", "'816|390|130|10|0|0'", "*", "(dAPM='M:18-A:13' AND dPrefixo='lf')")
         BancoDados.AtualizarDados("1_loterias_apm", "dPadrao", "'16|12|4|0|0|0'", "*", "(dAPM='M:16-A:12' AND dPrefixo='lf')")
         BancoDados.AtualizarDados("1_loterias_apm", "dPadrao", "'136|60|10|0|0|0'", "*", "(dAPM='M:17-A:12' AND dPrefixo='lf')")
-        BancoDados.AtualizarDados("1_loterias_apm", "dPadrao", "'816|80|20|0|0|0'", "*", "(dAPM='M:18-A:12' AND dPrefixo='lf')")
+        BancoDados.AtualizarDados("1_loterias_apm", "dPadrao", "'816|180|20|0|0|0'", "*", "(dAPM='M:18-A:12' AND dPrefixo='lf')")
         ' With A of 11, only the 11 field can be non-zero. Each set of 15 then holds all 11 A
         ' numbers plus 4 of the M − 11 others: C(5, 4) = 5, C(6, 4) = 15, C(7, 4) = 35.
         BancoDados.AtualizarDados("1_loterias_apm", "dPadrao", "'16|5|0|0|0|0'", "*", "(dAPM='M:16-A:11' AND dPrefixo='lf')")
