@@ -4,7 +4,7 @@ Imports System.Text
 Module mdGeral
 
     Public Function UTF8_decode(ByVal unicodeString As String) As String
-        Dim iso As Encoding = Encoding.ASCII
+        Dim iso As Encoding = Encoding.GetEncoding("ISO-8859-1")
         Dim utf8 As Encoding = Encoding.Unicode
 
         Dim unicodeBytes As Byte() = utf8.GetBytes(unicodeString)
@@ -147,11 +147,13 @@ On Error Resume Next
     End Function
 
     Public Sub EncriptarArquivo(ByVal Arquivo As String, Optional ByVal Imagem As Boolean = False)
-        Dim stdsb As FileStream
+        Dim stdsb As FileStream = Nothing
+        Dim stsrc As FileStream = Nothing
+        Dim stdsbName As String = ""
 
         Try
-            Dim stsrc As New FileStream(Arquivo, FileMode.Open)
-            Dim stdsbName As String = DirLogs & "temp" & DateTime.Now.Ticks & ExtSoftware
+            stsrc = New FileStream(Arquivo, FileMode.Open)
+            stdsbName = DirLogs & "temp" & DateTime.Now.Ticks & ExtSoftware
 
             stdsb = New FileStream(stdsbName, FileMode.Create)
 
@@ -180,15 +182,19 @@ On Error Resume Next
             Kill(Arquivo)
             Rename(stdsbName, Arquivo)
         Catch ex As Exception
+            If stsrc IsNot Nothing Then stsrc.Close()
+            If stdsb IsNot Nothing Then stdsb.Close()
+            If stdsbName <> "" AndAlso File.Exists(stdsbName) AndAlso File.Exists(Arquivo) Then File.Delete(stdsbName)
             TratarErro("Encriptar arquivo: Nao foi possivel concluir as operacoes", ex)
         End Try
     End Sub
 
     Public Function DecriptarArquivo(ByVal Arquivo As String, Optional ByVal Imagem As Boolean = False) As String
-        Dim stdsb As FileStream
+        Dim stdsb As FileStream = Nothing
+        Dim stsrc As FileStream = Nothing
 
         Try
-            Dim stsrc As New FileStream(Arquivo, FileMode.Open)
+            stsrc = New FileStream(Arquivo, FileMode.Open)
             Dim stdsbName As String = DirLogs & "temp" & DateTime.Now.Ticks & ExtSoftware
 
             stdsb = New FileStream(stdsbName, FileMode.Create)
@@ -213,6 +219,8 @@ On Error Resume Next
 
             Return stdsbName
         Catch ex As Exception
+            If stsrc IsNot Nothing Then stsrc.Close()
+            If stdsb IsNot Nothing Then stdsb.Close()
             TratarErro("Decriptar arquivo: Nao foi possivel concluir as operacoes", ex)
             Return "-1"
         End Try
@@ -388,6 +396,10 @@ On Error Resume Next
             Coluna = Z
         End Sub
 
+        Private Function Valor(ByVal T As String) As Double
+            If IsNumeric(T) Then Return CDbl(T) Else Return Double.MinValue
+        End Function
+
         Public Function Compare(ByVal X As Object, ByVal Y As Object) As Integer _
             Implements System.Collections.IComparer.Compare
 
@@ -395,8 +407,8 @@ On Error Resume Next
                 Dim A As Object
                 Dim B As Object
 
-                A = CType(X, ListViewItem).SubItems(Coluna).Text
-                B = CType(Y, ListViewItem).SubItems(Coluna).Text
+                A = Valor(CType(X, ListViewItem).SubItems(Coluna).Text)
+                B = Valor(CType(Y, ListViewItem).SubItems(Coluna).Text)
 
                 If CDbl(A) < CDbl(B) Then
                     A = "0"
