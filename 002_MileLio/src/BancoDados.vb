@@ -162,6 +162,7 @@ Public Class BancoDados
             End If
           End If
         Loop
+        GoTo Field0
       Case "INSERT"
         If InStr(Maiusculas, "(") > 0 Then
           'insert into T_Teste (i,j) values (valor, valor)
@@ -183,10 +184,9 @@ Public Class BancoDados
             If Dados = ")" Then Exit Do
           Loop
           If Len(SCmd) > 7 Then
-            Maiusculas = UCase(SCmd)
             Buffer += SCmd.Substring(0,
-                                     InStr(Maiusculas, " VALUES") + 7)
-            SCmd = SCmd.Substring(InStr(Maiusculas, " VALUES") + 7)
+                                     InStr(SCmd, "("))
+            SCmd = SCmd.Substring(InStr(SCmd, "("))
           End If
           CDados = 0 : BufferDados = "" : LigadoQuotes = False
           Do While Len(SCmd) > 0
@@ -323,8 +323,10 @@ Field7:
         Conexao(Ac).Open()
         AbConexoes += 1 : TAConexoes += 1
       Catch Exp
+        Conexao(Ac) = Nothing
         Tentativas += 1
         If (Tentativas <= 3) Then Continue Do
+        Ac = -1
       End Try
       Exit Do
 
@@ -414,7 +416,7 @@ Field7:
     NumCon = AdquirirConexao()
     If NumCon = -1 Then
       Call LogSuporte(1&)
-      Return 0
+      Return -1
     End If
 
     If UsarCriptografia Then strCmd = TratarLinha(strCmd)
@@ -586,7 +588,7 @@ Field7:
     Cmd = "UPDATE [" + Tabela + "] SET " +
             NovoCampo + " = " + Campo
     Rest = ExecutarComando(Cmd, False)
-    Call ExcluirCampo(Tabela, Campo)
+    If Rest Then Call ExcluirCampo(Tabela, Campo)
     Return Rest
   End Function
 
