@@ -301,6 +301,7 @@ Proximo:
                             Else
                                 Try
                                     Rename(DirCombs & FileLast, DirCombs & C2)
+                                    FileLast = C2
                                 Catch ex As Exception
                                     MsgBox("Algo de errado aconteceu, tente novamente.", vbExclamation, SoftTitulo)
                                     GoTo ProximoP

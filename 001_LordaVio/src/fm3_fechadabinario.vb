@@ -251,6 +251,7 @@ Dim_BINV1:
                 Else
                     Try
                         Rename(DirCombs & xArquivoBin, DirCombs & xF)
+                        xArquivoBin = xF
                     Catch ex As Exception
                         MsgBox("Algo de errado aconteceu, tente novamente.", MsgBoxStyle.Exclamation, SoftTitulo)
                         GoTo Dim_BINV1

@@ -297,6 +297,7 @@ NaoCompor:
                     Else
                         Try
                             Rename(DirCombs & NomeArquivo, DirCombs & CombUltima)
+                            NomeArquivo = CombUltima
                         Catch ex As Exception
                             MsgBox("Algo de errado aconteceu, tente novamente.", MsgBoxStyle.Exclamation, SoftTitulo)
                             Continue Do

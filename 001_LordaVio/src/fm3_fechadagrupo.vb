@@ -356,7 +356,7 @@ RST:
                         Call MsgBox("Este nome já existe, escolha outro, ou deixe o padrão.", MsgBoxStyle.Exclamation, SoftTitulo)
                         GoTo RST
                     Else
-                        Try : Rename(DirCombs & MyArquivo, DirCombs & C) : Catch erX As Exception : Call MsgBox("Algo de errado aconteceu, tente novamente.", MsgBoxStyle.Exclamation, SoftTitulo) : GoTo RST : End Try
+                        Try : Rename(DirCombs & MyArquivo, DirCombs & C) : MyArquivo = C : Catch erX As Exception : Call MsgBox("Algo de errado aconteceu, tente novamente.", MsgBoxStyle.Exclamation, SoftTitulo) : GoTo RST : End Try
                     End If
                 Else
                     C = MyArquivo
