@@ -50,20 +50,23 @@ Public Class fm3_feeling
         ' The file layout is the one bSalvar_Click writes: the count first, then one
         ' "|"-terminated line per combination, then "#INFS#" and info lines that are not read.
         FileOpen(5, DirCombs & Arquivo, OpenMode.Input, OpenAccess.Read, OpenShare.LockRead)
-        Dim Fld As String = ""
-        Input(5, Fld)
-        lCombs.Text = Fld
-        Fld = ""
-        While Not EOF(5)
+        Try
+            Dim Fld As String = ""
             Input(5, Fld)
-            If Fld = "#INFS#" Then Exit While
-            Fld = Replace(Fld, "|", "-")
-            ' Drops the trailing separator left by the saved format, e.g. "01|02|03|" becomes
-            ' "01-02-03-" and then "01-02-03".
-            Fld = Fld.Remove(Len(Fld) - 1, 1)
-            Lista.Items.Add(Fld)
-        End While
-        FileClose(5)
+            lCombs.Text = Fld
+            Fld = ""
+            While Not EOF(5)
+                Input(5, Fld)
+                If Fld = "#INFS#" Then Exit While
+                Fld = Replace(Fld, "|", "-")
+                ' Drops the trailing separator left by the saved format, e.g. "01|02|03|" becomes
+                ' "01-02-03-" and then "01-02-03".
+                Fld = Fld.Remove(Len(Fld) - 1, 1)
+                Lista.Items.Add(Fld)
+            End While
+        Finally
+            FileClose(5)
+        End Try
     End Sub
 
     Private Sub ListaPNF_DoubleClick(sender As Object, e As EventArgs) Handles ListaPNF.DoubleClick

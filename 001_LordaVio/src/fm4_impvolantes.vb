@@ -74,35 +74,38 @@ Public Class fm4_impvolantes
         ' The file is read as Input fields. The first field is a header and is dropped, each
         ' following field is a combination such as "03|17|42|", and "#INFS#" ends the list.
         FileOpen(43, mdVariaveis.DirCombs & "\" & dArquivo.SelectedItem, OpenMode.Input, OpenAccess.Read, OpenShare.LockRead)
-        Input(43, Buffer)
-        Do Until EOF(43)
-            Buffer = ""
+        Try
             Input(43, Buffer)
-            If Buffer = "#INFS#" Then Exit Do
-            With Impressao
-                ' A new load discards the previous combinations.
-                If i = 0 Then .N = Nothing
-                ' ReDim Preserve can grow only the last dimension, so the combination index is the
-                ' second one. The first dimension runs from 0 to NTotal, so numbers index it
-                ' directly.
-                ReDim Preserve .N(mdVariaveis.Loteria.NTotal, i)
-                ReDim Preserve .S(i)
-                .Linhas = i
-                .S(i) = Buffer
-                Buffer2 = Split(.S(i), "|")
-                ' The trailing "|" leaves an empty last element, which is skipped, so Length - 1
-                ' is the count of numbers.
-                For X = 0 To Buffer2.Length - 2
-                    .N(Buffer2(X), i) = True
-                Next
-                .QtdMarca = Buffer2.Length - 1
+            Do Until EOF(43)
+                Buffer = ""
+                Input(43, Buffer)
+                If Buffer = "#INFS#" Then Exit Do
+                With Impressao
+                    ' A new load discards the previous combinations.
+                    If i = 0 Then .N = Nothing
+                    ' ReDim Preserve can grow only the last dimension, so the combination index is the
+                    ' second one. The first dimension runs from 0 to NTotal, so numbers index it
+                    ' directly.
+                    ReDim Preserve .N(mdVariaveis.Loteria.NTotal, i)
+                    ReDim Preserve .S(i)
+                    .Linhas = i
+                    .S(i) = Buffer
+                    Buffer2 = Split(.S(i), "|")
+                    ' The trailing "|" leaves an empty last element, which is skipped, so Length - 1
+                    ' is the count of numbers.
+                    For X = 0 To Buffer2.Length - 2
+                        .N(Buffer2(X), i) = True
+                    Next
+                    .QtdMarca = Buffer2.Length - 1
 
-            End With
-            i = i + 1
-            lStatus.Text = Format(i, "###,###,###,##0") & " combinações carregadas"
-            System.Windows.Forms.Application.DoEvents()
-        Loop
-        FileClose(43)
+                End With
+                i = i + 1
+                lStatus.Text = Format(i, "###,###,###,##0") & " combinações carregadas"
+                System.Windows.Forms.Application.DoEvents()
+            Loop
+        Finally
+            FileClose(43)
+        End Try
         ' Combinations per page are dQuadrosVolante boards times two slips per row times dQtdCV
         ' rows. With 4 boards and dQtdCV 2 that is 16, so 50 combinations need 4 pages.
         lStatus.Text = Math.Ceiling(i / (Cartoes.dQuadrosVolante * (2 * Cartoes.dQtdCV))) & " página(s) necessária(s)"

@@ -21,40 +21,43 @@ Public Class fm6_seqs
 		' Index 0 stays unused, and combinations start at 1.
 		ReDim Preserve ArqCombs(0)
 		FileOpen(5, DirCombs & dArquivo.SelectedItem, OpenMode.Input, OpenAccess.Read, OpenShare.LockRead)
-		FB = ""
-		' The first field holds the total count of combinations.
-		Input(5, FB)
-		Dim ContadorTotalLinha As Long = CLng(FB), LinhaAux As Long
-		PB.Value = 0
-		PB.Maximum = FB
-		lCombs.Text = PB.Maximum
-		If PB.Maximum > Integer.MaxValue Then MsgBox("A quantidade de combinações é muito grande para abrir na análise.", MsgBoxStyle.Information, SoftTitulo) : Exit Sub
-		FB = "" : FL = 0
-		Do While Not EOF(5)
+		Try
+			FB = ""
+			' The first field holds the total count of combinations.
 			Input(5, FB)
-			' This marker ends the combination list; anything after it is not read.
-			If FB = "#INFS#" Then Exit Do
-			FL += 1 : ReDim Preserve ArqCombs(FL)
-			ArqCombs(FL) = FB
-			LinhaAux += 1
-			If LinhaAux >= QuantReferencia Then
-				Try : PB.Value += LinhaAux
-					lCombs.Text = Format(FL, "###,###,###,##0") & "/" & Format(ContadorTotalLinha, "###,###,###,##0")
-				Catch ex As Exception
-				End Try : DifQuant = Date.Now.Ticks - DataHoraInicial.Ticks
-				' Ticks / 10000 gives milliseconds. Batches under 350 ms grow by 97 lines and
-				' slower ones shrink, which keeps screen updates about 350 ms apart.
-				If DifQuant / 10000 < 350 Then QuantReferencia += 97 Else QuantReferencia -= 97
-				If QuantReferencia < 0 Then QuantReferencia = 50
-				' Lines per batch over 0.35 s. For example, 1000 / 0.35 is about 2,857 combs/s.
-				lCombs.Text &= " [" & Format(QuantReferencia / 0.35, "###,###,###,##0") & " combs/s]"
-				DataHoraInicial = Date.Now : LinhaAux = 0 : Application.DoEvents() : Threading.Thread.Sleep(1)
-			End If
-		Loop
-		Try : PB.Value += LinhaAux : lCombs.Text = Format(FL, "###,###,###,##0") & "/" & Format(ContadorTotalLinha, "###,###,###,##0")
-		Catch ex As Exception
+			Dim ContadorTotalLinha As Long = CLng(FB), LinhaAux As Long
+			PB.Value = 0
+			lCombs.Text = ContadorTotalLinha
+			If ContadorTotalLinha > Integer.MaxValue Then MsgBox("A quantidade de combinações é muito grande para abrir na análise.", MsgBoxStyle.Information, SoftTitulo) : Exit Sub
+			PB.Maximum = ContadorTotalLinha
+			FB = "" : FL = 0
+			Do While Not EOF(5)
+				Input(5, FB)
+				' This marker ends the combination list; anything after it is not read.
+				If FB = "#INFS#" Then Exit Do
+				FL += 1 : ReDim Preserve ArqCombs(FL)
+				ArqCombs(FL) = FB
+				LinhaAux += 1
+				If LinhaAux >= QuantReferencia Then
+					Try : PB.Value += LinhaAux
+						lCombs.Text = Format(FL, "###,###,###,##0") & "/" & Format(ContadorTotalLinha, "###,###,###,##0")
+					Catch ex As Exception
+					End Try : DifQuant = Date.Now.Ticks - DataHoraInicial.Ticks
+					' Ticks / 10000 gives milliseconds. Batches under 350 ms grow by 97 lines and
+					' slower ones shrink, which keeps screen updates about 350 ms apart.
+					If DifQuant / 10000 < 350 Then QuantReferencia += 97 Else QuantReferencia -= 97
+					If QuantReferencia < 0 Then QuantReferencia = 50
+					' Lines per batch over 0.35 s. For example, 1000 / 0.35 is about 2,857 combs/s.
+					lCombs.Text &= " [" & Format(QuantReferencia / 0.35, "###,###,###,##0") & " combs/s]"
+					DataHoraInicial = Date.Now : LinhaAux = 0 : Application.DoEvents() : Threading.Thread.Sleep(1)
+				End If
+			Loop
+			Try : PB.Value += LinhaAux : lCombs.Text = Format(FL, "###,###,###,##0") & "/" & Format(ContadorTotalLinha, "###,###,###,##0")
+			Catch ex As Exception
+			End Try
+		Finally
+			FileClose(5)
 		End Try
-		FileClose(5)
 	End Sub
 	Private Sub bAbrir_Click(sender As Object, e As EventArgs) Handles bAbrir.Click
 		bAbrir.Enabled = False

@@ -111,62 +111,65 @@ Public Class fm6_testarcombs
                 ReDim sGr(mdVariaveis.Loteria.Sto)
                 'abre o arquivo:
                 FileOpen(42, mdVariaveis.DirCombs & "\" & CStr(Me.ckArquivos.CheckedItems(i)), OpenMode.Input, OpenAccess.Read, OpenShare.LockRead)
-                Me.PBg.Value += 1
-                ' DoEvents lets a "Parar" click be handled while files are being read.
-                Application.DoEvents()
-
-                Input(42, sC)
-                ' The first line of each file holds the number of combinations, which is used
-                ' later as the score divisor.
-                k = sC
-
-                'lê as combinações totais até o fim do arquivo
-                Do While Not EOF(42)
+                Try
+                    Me.PBg.Value += 1
+                    ' DoEvents lets a "Parar" click be handled while files are being read.
+                    Application.DoEvents()
 
                     Input(42, sC)
+                    ' The first line of each file holds the number of combinations, which is used
+                    ' later as the score divisor.
+                    k = sC
 
-                    ' "#INFS#" ends the combination list, so anything after it is not tested.
-                    If sC = "#INFS#" Then
-                        Exit Do
-                    End If
+                    'lê as combinações totais até o fim do arquivo
+                    Do While Not EOF(42)
 
-                    p += 1 'avançar o progresso
+                        Input(42, sC)
 
-                    sAr = Split(sC, "|") 'armazena a combinação 'fecha'
-
-                    'encontrando o somatório de acertos:
-                    For q = 0 To Me.ListaC.CheckedItems.Count - 1
-
-                        m = Me.Lista.Items.Count - 1
-                        sGrAp = Split(mdVariaveis.Loteria.ConcursosOC(CInt(Me.ListaC.CheckedItems(q))), "|")
-                        ac = 0
-
-                        'identifica quantos números se repetem:
-                        For ic = 0 To sAr.Length - 2
-                            For ia = 0 To sGrAp.Length - 2
-                                If sAr(ic) = sGrAp(ia) Then
-                                    'achou
-                                    ac += 1
-                                    ' Each number in the combination is counted at most once per
-                                    ' draw.
-                                    Exit For
-                                End If
-                            Next
-                        Next
-
-
-                        ' Only hit counts of MnSto or more are tallied, and sGr is sized to Sto,
-                        ' so ac indexes into it.
-                        If ac >= mdVariaveis.Loteria.MnSto Then
-                            'somar um na quantidade de acertos da combinação atual:
-                            sGr(ac) += 1
+                        ' "#INFS#" ends the combination list, so anything after it is not tested.
+                        If sC = "#INFS#" Then
+                            Exit Do
                         End If
 
-                    Next
+                        p += 1 'avançar o progresso
 
-                Loop
+                        sAr = Split(sC, "|") 'armazena a combinação 'fecha'
 
-                FileClose(42) 'fecha o arquivo aberto.
+                        'encontrando o somatório de acertos:
+                        For q = 0 To Me.ListaC.CheckedItems.Count - 1
+
+                            m = Me.Lista.Items.Count - 1
+                            sGrAp = Split(mdVariaveis.Loteria.ConcursosOC(CInt(Me.ListaC.CheckedItems(q))), "|")
+                            ac = 0
+
+                            'identifica quantos números se repetem:
+                            For ic = 0 To sAr.Length - 2
+                                For ia = 0 To sGrAp.Length - 2
+                                    If sAr(ic) = sGrAp(ia) Then
+                                        'achou
+                                        ac += 1
+                                        ' Each number in the combination is counted at most once per
+                                        ' draw.
+                                        Exit For
+                                    End If
+                                Next
+                            Next
+
+
+                            ' Only hit counts of MnSto or more are tallied, and sGr is sized to Sto,
+                            ' so ac indexes into it.
+                            If ac >= mdVariaveis.Loteria.MnSto Then
+                                'somar um na quantidade de acertos da combinação atual:
+                                sGr(ac) += 1
+                            End If
+
+                        Next
+
+                    Loop
+
+                Finally
+                    FileClose(42) 'fecha o arquivo aberto.
+                End Try
 
                 LItem = New ListViewItem(CStr(Me.ckArquivos.CheckedItems(i)))
 

@@ -30,73 +30,76 @@ Public Class fm6_testenum
 
 
         FileOpen(5, DirCombs & dArquivo.SelectedItem, OpenMode.Input, OpenAccess.Read, OpenShare.LockRead)
-        Conteudo = ""
-        Input(5, Conteudo)
-        ' The first field of the file is the total count of combinations.
-        Dim TCombs As Long = Conteudo
-        PB.Value = 0
-        PB.Maximum = Conteudo
-        lCombs.Text = PB.Maximum
-        ReDim ArqCombs(TCombs)
-        Dim NC2 As Long
-
-        If PB.Maximum > Integer.MaxValue Then
-            MsgBox("A quantidade de combinações é muito grande para abrir na análise.", MsgBoxStyle.Information, SoftTitulo)
-        Else
-            Conteudo = ""
-            NC2 = 0
-
-            While Not EOF(5)
-                Input(5, Conteudo)
-                ' This marker ends the combination list; anything after it is not read.
-                If Conteudo = "#INFS#" Then
-                    Exit While
-                End If
-                NC2 += 1
-                ArqCombs(NC2) = Conteudo
-                NCombs += 1
-                If NCombs >= NC Then
-                    Try
-                        ' Going past PB.Maximum throws, and the catch only stops the progress bar
-                        ' and label from updating.
-                        PB.Value += NCombs
-                        lCombs.Text = "[Carregar] " & Format(NC2, "###,###,###,##0") & "/" & Format(TCombs, "###,###,###,##0")
-                    Catch ex As Exception
-
-                    End Try
-
-                    ' The batch between UI refreshes grows by 97 while a batch takes under 350 ms
-                    ' and shrinks otherwise. The rate shown assumes one batch per 350 ms: a batch
-                    ' of 197 shows 563 combs/s.
-                    If (DateTime.Now.Ticks - ini.Ticks) / TimeSpan.TicksPerMillisecond < 350 Then
-                        NC += 97
-                    Else
-                        NC -= 97
-                        If NC < 0 Then NC = 50
-                    End If
-                    lCombs.Text += " [" & Format(NC / 0.35, "###,###,###,##0") & " combs/s]"
-                    ini = DateTime.Now
-                    NCombs = 0
-                    ' Lets the "Parar" click be processed so the loop can stop.
-                    Application.DoEvents()
-                    Threading.Thread.Sleep(1)
-                    If Parar Then Exit While
-                End If
-            End While
-        End If
-        ' Every combination string ends with "|", so UBound of its split equals the count of
-        ' numbers. The result is the variants per combination, numbers times unpicked values: 6
-        ' numbers out of 60 give 6 * 54 = 324. Only the first combination is measured, so all
-        ' combinations are taken to have the same size.
-        If NC2 > 0 Then iMod = (UBound(Split(ArqCombs(1), "|")) * (Loteria.NTotal - UBound(Split(ArqCombs(1), "|"))))
-
         Try
-            PB.Value += NCombs
-            lCombs.Text = Format(NC2, "###,###,###,##0") & "/" & Format(TCombs, "###,###,###,##0")
-        Catch ex As Exception
+            Conteudo = ""
+            Input(5, Conteudo)
+            ' The first field of the file is the total count of combinations.
+            Dim TCombs As Long = Conteudo
+            PB.Value = 0
+            lCombs.Text = TCombs
+            Dim NC2 As Long
 
+            If TCombs > Integer.MaxValue Then
+                MsgBox("A quantidade de combinações é muito grande para abrir na análise.", MsgBoxStyle.Information, SoftTitulo)
+            Else
+                PB.Maximum = TCombs
+                ReDim ArqCombs(TCombs)
+                Conteudo = ""
+                NC2 = 0
+
+                While Not EOF(5)
+                    Input(5, Conteudo)
+                    ' This marker ends the combination list; anything after it is not read.
+                    If Conteudo = "#INFS#" Then
+                        Exit While
+                    End If
+                    NC2 += 1
+                    ArqCombs(NC2) = Conteudo
+                    NCombs += 1
+                    If NCombs >= NC Then
+                        Try
+                            ' Going past PB.Maximum throws, and the catch only stops the progress bar
+                            ' and label from updating.
+                            PB.Value += NCombs
+                            lCombs.Text = "[Carregar] " & Format(NC2, "###,###,###,##0") & "/" & Format(TCombs, "###,###,###,##0")
+                        Catch ex As Exception
+
+                        End Try
+
+                        ' The batch between UI refreshes grows by 97 while a batch takes under 350 ms
+                        ' and shrinks otherwise. The rate shown assumes one batch per 350 ms: a batch
+                        ' of 197 shows 563 combs/s.
+                        If (DateTime.Now.Ticks - ini.Ticks) / TimeSpan.TicksPerMillisecond < 350 Then
+                            NC += 97
+                        Else
+                            NC -= 97
+                            If NC < 0 Then NC = 50
+                        End If
+                        lCombs.Text += " [" & Format(NC / 0.35, "###,###,###,##0") & " combs/s]"
+                        ini = DateTime.Now
+                        NCombs = 0
+                        ' Lets the "Parar" click be processed so the loop can stop.
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(1)
+                        If Parar Then Exit While
+                    End If
+                End While
+            End If
+            ' Every combination string ends with "|", so UBound of its split equals the count of
+            ' numbers. The result is the variants per combination, numbers times unpicked values: 6
+            ' numbers out of 60 give 6 * 54 = 324. Only the first combination is measured, so all
+            ' combinations are taken to have the same size.
+            If NC2 > 0 Then iMod = (UBound(Split(ArqCombs(1), "|")) * (Loteria.NTotal - UBound(Split(ArqCombs(1), "|"))))
+
+            Try
+                PB.Value += NCombs
+                lCombs.Text = Format(NC2, "###,###,###,##0") & "/" & Format(TCombs, "###,###,###,##0")
+            Catch ex As Exception
+
+            End Try
+        Finally
+            FileClose(5)
         End Try
-        FileClose(5)
     End Sub
     Private Parar As Boolean = False
     Private Sub bAbrir_Click(sender As Object, e As EventArgs) Handles bAbrir.Click
