@@ -331,7 +331,7 @@ Public Class CombinacoesTests
     End Sub
 
     ' G5: a Fechada, a Grupo, a Casa and an Aleatório (no fixed numbers) file reopen in their generators while a Fechada opened from the menu is still
-    ' open; each form keeps its own key and its own numbers.
+    ' open; each form keeps its own key and its own numbers. A file without a summary then reopens nothing and is left free.
     <Fact>
     Public Sub EstruturaReabreCadaGeradorComOsSeusParametros()
         Executar(Sub()
@@ -339,6 +339,8 @@ Public Class CombinacoesTests
                      Dim grupo = Escrever("EstGrupo", Faixa(1, 15), "#INFS#", "FechadaGrupo", "#2024-01-01 10:00:00#", "5", "3", "0|0", "*" & Faixa(1, 5) & "*" & Faixa(6, 10) & "*" & Faixa(11, 15) & "*")
                      Dim casa = Escrever("EstCasa", Faixa(1, 15), "#INFS#", "FechadaCasa", "#2024-01-01 10:00:00#", "14", String.Concat(Enumerable.Range(1, 15).Select(Function(x) "C:" & Format(x, "00") & " - N:" & Format(x, "00") & "|")))
                      Dim aleatoria = Escrever("EstAleatoria", Faixa(1, 15), Faixa(2, 16), "#INFS#", "AleatorioRegras", "#2024-01-01 10:00:00#", "", "C:00 - N:25|")
+                     Dim semResumo = Loteria.Prefixo & "_EstSemResumo_teste" & ExtSoftware
+                     IO.File.WriteAllLines(DirCombs & semResumo, {"1", """" & Faixa(1, 15) & """"})
                      Dim menu = Abrir(Of LordaVio.fm3_fechada)("m3_1")
                      For n = 20 To 25 : menu.ListaN.SetItemChecked(n - 1, True) : Next
                      Dim e = Abrir(Of LordaVio.fm4_estrutura)("m4_7")
@@ -363,6 +365,12 @@ Public Class CombinacoesTests
                      Dim chaves = abertos.Select(Function(j) Array.FindIndex(Formulario.Chave, Function(k) k.Formulario Is j)).ToList()
                      Assert.Equal(5, chaves.Distinct().Count())
                      Assert.All(chaves, Sub(k) Assert.True(k > 0 AndAlso Formulario.Chave(k).Ativo))
+                     Dim avisos = Mensagens.Count
+                     e.dArquivo.SelectedItem = semResumo
+                     e.bAbrirEstrutura.PerformClick()
+                     Assert.Equal(0, CInt(e.Tag))
+                     Assert.Equal(abertos.Last(), Principal.MdiChildren.Last(Function(j) j IsNot e))
+                     Assert.Equal(avisos, Mensagens.Count)
                      e.Close()
                      For Each j In abertos : j.Close() : Next
                  End Sub)
@@ -387,8 +395,12 @@ Public Class CombinacoesTests
                      c.dArquivoB.SelectedItem = c3
                      c.ListaB.SetItemChecked(1, False)
                      c.bAgrupar.PerformClick()
+                     ' A file deleted earlier leaves the file count on a name in use: that file is kept.
+                     Dim ocupado = Loteria.Prefixo & "_Combinado_" & Format(IO.Directory.GetFiles(DirCombs).Length + 1, "000") & ExtSoftware
+                     IO.File.WriteAllText(DirCombs & ocupado, "guardado")
                      c.bSalvar.PerformClick()
                      c.Close()
+                     Assert.Equal("guardado", IO.File.ReadAllText(DirCombs & ocupado))
                      Assert.Equal({"0000000002", Faixa(1, 15) & "20|", Faixa(1, 16) & "20|", "#INFS#", "Personalizada"}, Linhas(Gerado()).Take(5))
                      Assert.Equal("Combinado", Linhas(Gerado())(6))
 

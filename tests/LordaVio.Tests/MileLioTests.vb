@@ -56,6 +56,14 @@ Public Class BancoDadosTests
                      Assert.Equal(1, bd.TotalLinhas("t1", "*"))
                      Assert.True(bd.ExcluirCampo("t1", "dNome"))
                      Assert.False(bd.CriarTabela("t1", "id_t1", "Integer"))
+                     ' An encrypted first field and an UPDATE without WHERE keep their values.
+                     Assert.True(bd.CriarTabela("t2", "dNome", "String"))
+                     Assert.True(bd.CriarCampo("t2", "status", "String"))
+                     Assert.True(bd.CriarCampo("t2", "id_t2", "Integer"))
+                     Assert.True(bd.InserirDados("t2", "dNome, status, *id_t2", "'Quina', '1', 1"))
+                     Assert.Equal("Quina", bd.PegarCampo("t2", "dNome", "*id_t2", "1", -1, True, 1))
+                     Assert.True(bd.ExecutarComando("UPDATE [t2] SET dNome = 'Lotomania'"))
+                     Assert.Equal("Lotomania", bd.PegarCampo("t2", "dNome", "*id_t2", "1", -1, True, 1))
                  End Sub)
     End Sub
 End Class
