@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports LordaVio.mdVariaveis
 
-' Draw analyses (A1-A13, fm2_*), each through its menu item on a small hand-worked set of draws.
+' Draw analyses (fm2_*), each through its menu item on a small hand-worked set of draws.
 Public Class AnalisesTests
     ' Mega Sena, 7 draws.
     Private Shared ReadOnly A As String() = {"10 20 30 40 50 60", "01 02 04 08 16 32", "03 07 11 15 40 59", "05 09 22 37 44 58",

@@ -1,6 +1,6 @@
 Imports LordaVio.mdVariaveis
 
-' Generators (C1-C5, C7-C9, C11, the quick game's pool), combination analyses (N1-N4) and combination management (G3, G5-G8). Each generator
+' Generators (the quick game's pool too), combination analyses and combination management. Each generator
 ' writes a small combs/ file whose combinations are worked out by hand below. The rename prompt is answered empty, so
 ' the generated name is kept and given in the last message ("Arquivo: …").
 Public Class CombinacoesTests
@@ -186,7 +186,7 @@ Public Class CombinacoesTests
                  End Sub)
     End Sub
 
-    ' Quick games: 14 fixed numbers (mirror picks + best numbers), each other number makes one of 11 bets (C11).
+    ' Quick games: 14 fixed numbers (mirror picks + best numbers), each other number makes one of 11 bets.
     <Fact>
     Public Sub JogosRapidos14FixosEPoolQueAlcancaOUltimoNumero()
         Executar(Sub()
@@ -223,7 +223,7 @@ Public Class CombinacoesTests
                  End Sub)
     End Sub
 
-    ' N1: the draws exported in draw order (fm1_concursos) give each pair as often as the draws have it.
+    ' The draws exported in draw order (fm1_concursos) give each pair as often as the draws have it.
     <Fact>
     Public Sub NumerosContaParesDoArquivoDeConcursos()
         Executar(Sub()
@@ -247,7 +247,7 @@ Public Class CombinacoesTests
                  End Sub)
     End Sub
 
-    ' N2: 01..15 and 11..25 by rows, and both 7 evens-8 odds; an empty file leaves the lists empty.
+    ' Sequences: 01..15 and 11..25 by rows, and both 7 evens-8 odds; an empty file leaves the lists empty.
     <Fact>
     Public Sub GruposNumericosDeUmArquivoEDeUmVazio()
         Executar(Sub()
@@ -265,7 +265,7 @@ Public Class CombinacoesTests
                  End Sub)
     End Sub
 
-    ' N3 and N4 score against the checked draws; a draw checked by hand is unchecked when the "latest N" changes.
+    ' The score and number tests score against the checked draws; a draw checked by hand is unchecked when the "latest N" changes.
     <Fact>
     Public Sub TesteDeScoreETesteNumericoContamAcertosNosUltimosConcursos()
         Executar(Sub()
@@ -299,7 +299,7 @@ Public Class CombinacoesTests
                  End Sub)
     End Sub
 
-    ' G3 on Lotomania: the last draw plus 100 wins, ten of its numbers plus 100 does not; both exports keep 100 as
+    ' Checking on Lotomania: the last draw plus 100 wins, ten of its numbers plus 100 does not; both exports keep 100 as
     ' "100" and copy the source trailer even when it is longer than 10000 bytes.
     <Fact>
     Public Sub ConferirExportaContempladosENaoContemplados()
@@ -330,7 +330,7 @@ Public Class CombinacoesTests
                  End Sub)
     End Sub
 
-    ' G5: a Fechada, a Grupo, a Casa and an Aleatório (no fixed numbers) file reopen in their generators while a Fechada opened from the menu is still
+    ' Structure: a Fechada, a Grupo, a Casa and an Aleatório (no fixed numbers) file reopen in their generators while a Fechada opened from the menu is still
     ' open; each form keeps its own key and its own numbers. A file without a summary then reopens nothing and is left free.
     <Fact>
     Public Sub EstruturaReabreCadaGeradorComOsSeusParametros()
@@ -376,7 +376,7 @@ Public Class CombinacoesTests
                  End Sub)
     End Sub
 
-    ' G6 joins files, G7 joins every pair of A and B bets, G8 lists, opens and deletes a file.
+    ' Grouping joins files, combining joins every pair of A and B bets, managing lists, opens and deletes a file.
     <Fact>
     Public Sub AgruparCombinarEGerenciarArquivos()
         Executar(Sub()

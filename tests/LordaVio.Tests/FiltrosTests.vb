@@ -1,7 +1,7 @@
 Imports LordaVio.mdVariaveis
 
-' Filters (C6 fm3_filtros: save, load, filter a combs file), the quick game (C10 fm3_jrselecao) and a filter file on the
-' command line (S3). The small combs file: fm3_fechada of 01..16 with guarantee 15, the 16 combinations of 1..16 less one
+' Filters (fm3_filtros: save, load, filter a combs file), the quick game (fm3_jrselecao) and a filter file on the
+' command line. The small combs file: fm3_fechada of 01..16 with guarantee 15, the 16 combinations of 1..16 less one
 ' number x; each kept combination is named below by its x.
 Public Class FiltrosTests
     <Fact>

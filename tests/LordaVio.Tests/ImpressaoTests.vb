@@ -1,6 +1,6 @@
 Imports LordaVio.mdVariaveis
 
-' Printing: the RGB report of fm2_visual (A8), the report preview and its trial refusals (P1), bet slips (G1), list (G2).
+' Printing: the RGB report of fm2_visual, the report preview and its trial refusals, bet slips, list.
 Public Class ImpressaoTests
     Private Const Recusa = "Somente disponível na versão registrada."
     Private Paginas As Integer, Pagina As Bitmap

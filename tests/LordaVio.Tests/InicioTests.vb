@@ -1,6 +1,6 @@
 Imports LordaVio.mdVariaveis
 
-' S1/S2: the start (splash -> database -> migrations -> activation check -> main window) and the lottery switch.
+' The start (splash -> database -> migrations -> activation check -> main window) and the lottery switch.
 Public Class InicioTests
     <Fact>
     Public Sub InicioChegaAJanelaPrincipalEmTeste()

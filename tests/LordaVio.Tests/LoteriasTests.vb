@@ -1,7 +1,7 @@
 Imports LordaVio.mdVariaveis
 
-' Lotteries: list, view, price/full edit, register and activate (L1), bet-slip code script (L2), draws list (L3),
-' alternate base (L6), simulation (L7).
+' Lotteries: list, view, price/full edit, register and activate, bet-slip code script, draws list,
+' alternate base, simulation.
 Public Class LoteriasTests
     <Fact>
     Public Sub ConsultarEAlterarPrecoPelaLista()

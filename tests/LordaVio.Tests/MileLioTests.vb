@@ -25,7 +25,7 @@ Public Class MileLioTests
     End Sub
 End Class
 
-' M1/M5: ConfBD's connection text and a new empty database file, then BancoDados's encrypted table access on it.
+' ConfBD's connection text and a new empty database file, then BancoDados's encrypted table access on it.
 Public Class BancoDadosTests
     <Fact>
     Public Sub ArquivoNovoEOperacoesDeTabelaCriptografadas()

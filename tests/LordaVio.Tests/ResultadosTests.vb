@@ -1,6 +1,6 @@
 Imports LordaVio.mdVariaveis
 
-' Draw results: automatic import from the web services stand-in (L4), manual entry (L5), new-version notice (S6).
+' Draw results: automatic import from the web services stand-in, manual entry, new-version notice.
 Public Class ResultadosTests
     <Fact>
     Public Sub AtualizarImportaPacoteEPulaOMesmoStatus()

@@ -1,6 +1,6 @@
 Imports LordaVio.mdVariaveis
 
-' Shell jobs: lottery switch (S2), command-line file (S3), reset (S5), licence (S8), about (S9), form keys.
+' Shell jobs: lottery switch, command-line file, reset, licence, about, form keys.
 Public Class ShellTests
     <Fact>
     Public Sub TrocaDeLoteriaAtivaECarregaEFechaJanelasFilhas()
