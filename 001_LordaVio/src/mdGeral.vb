@@ -5,16 +5,16 @@ Module mdGeral
 
     Public Function UTF8_decode(ByVal unicodeString As String) As String
         Dim iso As Encoding = Encoding.GetEncoding("ISO-8859-1")
-        Dim utf8 As Encoding = Encoding.Unicode
+        Dim unicode As Encoding = Encoding.Unicode
 
-        Dim unicodeBytes As Byte() = utf8.GetBytes(unicodeString)
-        Dim asciiBytes As Byte() = Encoding.Convert(utf8, iso, unicodeBytes)
+        Dim unicodeBytes As Byte() = unicode.GetBytes(unicodeString)
+        Dim isoBytes As Byte() = Encoding.Convert(unicode, iso, unicodeBytes)
 
-        Dim asciiChars(iso.GetCharCount(asciiBytes, 0, asciiBytes.Length) - 1) As Char
-        iso.GetChars(asciiBytes, 0, asciiBytes.Length, asciiChars, 0)
-        Dim asciiString As String = New String(asciiChars)
+        Dim isoChars(iso.GetCharCount(isoBytes, 0, isoBytes.Length) - 1) As Char
+        iso.GetChars(isoBytes, 0, isoBytes.Length, isoChars, 0)
+        Dim isoString As String = New String(isoChars)
 
-        Return asciiString
+        Return isoString
     End Function
 
     Public Function WCDownInfo(ByVal LinkSite As String) As String
