@@ -145,7 +145,7 @@ Public Class FmAbertura
         Dim Conex As Integer = -1
         Dim Campos() As String
         Dim xxp As String = "safe" & ChrW(1) & "w" & vbLf & ChrW(4) & "h²!@""" & ChrW(1) & vbLf & ChrW(4) & "k°!r"
-        Dim ROJO As String = "arfloterias" & ExtSoftware
+        Dim ArquivoBanco As String = "arfloterias" & ExtSoftware
         Status.Text = "Teste de conexão"
         Application.DoEvents()
         Do
@@ -164,7 +164,7 @@ Public Class FmAbertura
                 Case 1
                     Status.Text = "Erro de conexão... Teste"
                     Application.DoEvents()
-                    ipConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source='" & DirArquivos & ROJO & "';Persist Security Info=True;Jet OLEDB:Database Password='" & xxp & "'"
+                    ipConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source='" & DirArquivos & ArquivoBanco & "';Persist Security Info=True;Jet OLEDB:Database Password='" & xxp & "'"
                 Case Else
                     hp = InputBox(Prompt:="Entre com o diretório da pasta arquivos.", Title:=SoftTitulo, DefaultResponse:=DirArquivos)
                     If hp = "" Then
@@ -172,7 +172,7 @@ Public Class FmAbertura
                         Return False
                     Else
                         Conex = 0
-                        ipConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source='" & Path.Combine(hp, ROJO) & "';Persist Security Info=True;Jet OLEDB:Database Password='" & xxp & "'"
+                        ipConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source='" & Path.Combine(hp, ArquivoBanco) & "';Persist Security Info=True;Jet OLEDB:Database Password='" & xxp & "'"
                     End If
             End Select
             BancoDados = New MileLio.BancoDados(CodSuporte, ipConn, DirLogs, True, 1)
