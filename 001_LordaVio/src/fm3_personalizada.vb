@@ -206,12 +206,12 @@ Saia:
             Input(5, DVL)
             nTotal = CLng(DVL)
             PB.Value = 0
-            If nTotal <= Int32.MaxValue Then PB.Maximum = CInt(nTotal)
             lCombs.Text = nTotal
 
             If nTotal > Int32.MaxValue Then
                 MsgBox("A quantidade de combinações é muito grande para abrir na personalização.", vbInformation, SoftTitulo)
             Else
+                PB.Maximum = nTotal
                 DVL = ""
                 While Not EOF(5)
                     Input(5, DVL)

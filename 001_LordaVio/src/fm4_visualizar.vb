@@ -76,83 +76,79 @@ Public Class fm4_visualizar
             Nl = Str
             PB.Value = 0
             PB.Maximum = CInt(Math.Min(Nl, Integer.MaxValue))
-        Catch ex As Exception
+            lCombs.Text = Nl
+            Application.DoEvents()
+            ' For large files the bar covers one batch only and the load-more button appears.
+            If PB.Maximum >= 100000 Then
+                PB.Maximum = LCLimite
+                bCarregar.Visible = True
+            Else
+                bCarregar.Visible = False
+            End If
+            If Nl > Integer.MaxValue Then
+                MsgBox("A quantidade de combinações é muito grande para abrir na personalização.", MsgBoxStyle.Information, SoftTitulo)
+            Else
+                If LCMais = True Then Seek(5, LCSeek)
+                Str = ""
+                Do While EOF(5) = False
+                    Input(5, Str)
+                    ' "#INFS#" ends the combination lines.
+                    If Str = "#INFS#" Then Exit Do
+                    Str = Replace(Str, "|", "-")
+                    Str = Str.Remove(Len(Str) - 1, 1)
+                    Lista.Items.Add(Str)
+                    iL += 1
+                    'esse "y1" é pra barra de progresso não ficar piscando na tela feito doido
+                    If iL >= y1 Then
+                        Try
+                            PB.Value += iL
+                            lCombs.Text = Format(Lista.Items.Count, "###,###,###,##0") & "/" & Format(Nl, "###,###,###,##0")
+                        Catch ex As Exception
+                        End Try
+                        ' Adapts the refresh interval: under 350 ms since the last refresh adds 97
+                        ' rows, otherwise removes 97.
+                        If ((DateTime.Now.Ticks - x1.Ticks) / 10000) < 350 Then
+                            y1 = y1 + 97
+                        Else
+                            y1 = y1 - 97
+                            If y1 < 0 Then y1 = 50
+                        End If
+                        ' The rate assumes 350 ms per refresh, e.g. 1000 rows gives about 2,857
+                        ' combs/s.
+                        lCombs.Text &= " [" & Format(y1 / 0.35, "###,###,###,##0") & " combs/s]"
+
+                        'FimRenderização
+                        x1 = DateTime.Now
+                        iL = 0
+                        Application.DoEvents()
+                        System.Threading.Thread.Sleep(1)
+                    End If
+                    If bCarregar.Visible = True Then
+                        ' Stops at each multiple of 50,000 rows and saves the file position for the
+                        ' next batch.
+                        If Lista.Items.Count / 50000 = Lista.Items.Count \ LCLimite Then
+                            LCSeek = Seek(5)
+                            Exit Do
+                        End If
+                    End If
+                Loop
+            End If
+
+            ' Once the end is reached, the next open starts from the beginning again.
+            If EOF(5) Or Str = "#INFS#" Or Lista.Items.Count = Nl Then
+                LCSeek = 1
+                bCarregar.Visible = False
+            End If
+            Try
+                PB.Value += iL
+                lCombs.Text = Format(Lista.Items.Count, "###,###,###,##0") & "/" & Format(Nl, "###,###,###,##0")
+            Catch ex As Exception
+            End Try
+        Finally
             FileClose(5)
             bAbrir.Enabled = True
             bCarregar.Enabled = True
-            Throw
         End Try
-        lCombs.Text = Nl
-        Application.DoEvents()
-        ' For large files the bar covers one batch only and the load-more button appears.
-        If PB.Maximum >= 100000 Then
-            PB.Maximum = LCLimite
-            bCarregar.Visible = True
-        Else
-            bCarregar.Visible = False
-        End If
-        If Nl > Integer.MaxValue Then
-            MsgBox("A quantidade de combinações é muito grande para abrir na personalização.", MsgBoxStyle.Information, SoftTitulo)
-        Else
-            If LCMais = True Then Seek(5, LCSeek)
-            Str = ""
-            Do While EOF(5) = False
-                Input(5, Str)
-                ' "#INFS#" ends the combination lines.
-                If Str = "#INFS#" Then Exit Do
-                Str = Replace(Str, "|", "-")
-                Str = Str.Remove(Len(Str) - 1, 1)
-                Lista.Items.Add(Str)
-                iL += 1
-                'esse "y1" é pra barra de progresso não ficar piscando na tela feito doido
-                If iL >= y1 Then
-                    Try
-                        PB.Value += iL
-                        lCombs.Text = Format(Lista.Items.Count, "###,###,###,##0") & "/" & Format(Nl, "###,###,###,##0")
-                    Catch ex As Exception
-                    End Try
-                    ' Adapts the refresh interval: under 350 ms since the last refresh adds 97
-                    ' rows, otherwise removes 97.
-                    If ((DateTime.Now.Ticks - x1.Ticks) / 10000) < 350 Then
-                        y1 = y1 + 97
-                    Else
-                        y1 = y1 - 97
-                        If y1 < 0 Then y1 = 50
-                    End If
-                    ' The rate assumes 350 ms per refresh, e.g. 1000 rows gives about 2,857
-                    ' combs/s.
-                    lCombs.Text &= " [" & Format(y1 / 0.35, "###,###,###,##0") & " combs/s]"
-
-                    'FimRenderização
-                    x1 = DateTime.Now
-                    iL = 0
-                    Application.DoEvents()
-                    System.Threading.Thread.Sleep(1)
-                End If
-                If bCarregar.Visible = True Then
-                    ' Stops at each multiple of 50,000 rows and saves the file position for the
-                    ' next batch.
-                    If Lista.Items.Count / 50000 = Lista.Items.Count \ LCLimite Then
-                        LCSeek = Seek(5)
-                        Exit Do
-                    End If
-                End If
-            Loop
-        End If
-
-        ' Once the end is reached, the next open starts from the beginning again.
-        If EOF(5) Or Str = "#INFS#" Or Lista.Items.Count = Nl Then
-            LCSeek = 1
-            bCarregar.Visible = False
-        End If
-        Try
-            PB.Value += iL
-            lCombs.Text = Format(Lista.Items.Count, "###,###,###,##0") & "/" & Format(Nl, "###,###,###,##0")
-        Catch ex As Exception
-        End Try
-        FileClose(5)
-        bAbrir.Enabled = True
-        bCarregar.Enabled = True
     End Sub
 
     Private Sub dArquivo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles dArquivo.SelectedIndexChanged
