@@ -65,20 +65,20 @@ Partial Module mdAtualizacaoBD
         ' versioned.
         If DBV <> "" Then Exit Sub
 
-        ' The version is written before the changes below. If a later call in this step fails, the
-        ' next start-up reads the new number and does not repeat the step. Every step follows this
-        ' same order.
+        ' The version is written before the changes below, once its column exists. If a later call
+        ' in this step fails, the next start-up reads the new number and does not repeat the step.
+        ' Every step follows this same order.
+        Status("Cria os novos campos para os volantes")
+        BancoDados.CriarCampo("4_confs",
+                              "dVersaoBD",
+                              "String")
+
         Status("Muda a versão do BD")
         BancoDados.AtualizarDados("4_confs",
                                   "dVersaoBD",
                                   "1",
                                   "*id_4_confs",
                                   1)
-
-        Status("Cria os novos campos para os volantes")
-        BancoDados.CriarCampo("4_confs",
-                              "dVersaoBD",
-                              "String")
 
         ' These columns must exist before the insert below, which fills dMP13 to dMP16 and the
         ' five dCotas fields.
