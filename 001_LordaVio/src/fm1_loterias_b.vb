@@ -140,6 +140,9 @@ Public Class fm1_loterias_b
             cValores = mdVariaveis.Formulario.Chave(nC).IDA & ",'" & mdVariaveis.Formulario.Chave(nC).DataIDA & "'," & mdVariaveis.Formulario.Chave(nC).Status & ",'" & dDescricao.Text & "','" & dQtdNumeros.Value & "','" & dQtdMarcar.Value & "','" & dQtdMarcarMax.Value & "','" & dMinPremio.Value & "','" & dMaxPremio.Value & "','" & Math.Abs(CInt(ckPZ.Checked)) & "','" & dValorAposta.Value & "','" & cArq(3) & "','" & dPrefixo.Text & "','" & IIf(cArq(0) = "", dPrefixo.Text, cArq(0)) & "','" & cArq(1) & "','" & cArq(2) & "'"
             If mdVariaveis.BancoDados.InserirDados("1_loterias", cCampos, cValores) = False Then
                 TratarErro("1. Loterias: Não foi possivel inserir os dados no banco de dados", Nothing)
+                ' No success is shown and the form stays open with its values, so the same click saves them again.
+                bEfetuarOperacao.Enabled = True
+                Exit Sub
             End If
 
             cCampos = "*id_1_loterias_apm,dtcad,status,dPrefixo,dAPM,dPadrao"

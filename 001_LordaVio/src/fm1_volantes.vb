@@ -48,12 +48,11 @@ Public Class fm1_volantes
 
             dDescricao.Text = CD.LerCampo("dDescricao", 1)
             dPrefixo.Text = CD.LerCampo("dPrefixo", 1)
-            ' Setting Value outside the control's Minimum and Maximum throws. Examples are a
-            ' stored dQtdCV of 3 against its range of 1 to 2, or a dInexato outside -10 to 10. The
-            ' Catch then skips every later field, so those keep the values of the layout loaded
-            ' before.
-            dQuadrosVolante.Value = CD.LerCampo("dQuadrosVolante", 1)
-            dMPLX.Value = CD.LerCampo("dMPLX", 1)
+            ' Numbers go through LerValor: an empty field (a row made by Novo) or one outside the
+            ' control's range, such as a stored dQtdCV of 3 against 1 to 2, would throw and leave
+            ' every later field with the values of the layout loaded before.
+            LerValor(dQuadrosVolante, CD.LerCampo("dQuadrosVolante", 1))
+            LerValor(dMPLX, CD.LerCampo("dMPLX", 1))
             dMP01.Text = CD.LerCampo("dMP01", 1)
             dMP02.Text = CD.LerCampo("dMP02", 1)
             dMP03.Text = CD.LerCampo("dMP03", 1)
@@ -75,8 +74,8 @@ Public Class fm1_volantes
             dNumeroAA.Text = CD.LerCampo("dNumeroAA", 1)
             dNumeroAB.Text = CD.LerCampo("dNumeroAB", 1)
             dNumeroBA.Text = CD.LerCampo("dNumeroBA", 1)
-            dDifNumL.Value = CD.LerCampo("dDifNumL", 1)
-            dDifNumC.Value = CD.LerCampo("dDifNumC", 1)
+            LerValor(dDifNumL, CD.LerCampo("dDifNumL", 1))
+            LerValor(dDifNumC, CD.LerCampo("dDifNumC", 1))
 
             dNumeroAA2.Text = CD.LerCampo("dNumeroAA2", 1)
             dNumeroAA3.Text = CD.LerCampo("dNumeroAA3", 1)
@@ -84,16 +83,16 @@ Public Class fm1_volantes
             dQM.Text = CD.LerCampo("dQM", 1)
             dQV.Text = CD.LerCampo("dQV", 1)
             ' The column holds the 0 or 1 written by the save and export handlers.
-            ckOrdemLinha.Checked = CD.LerCampo("dOrdemLinha", 1)
+            ckOrdemLinha.Checked = Val(CD.LerCampo("dOrdemLinha", 1)) <> 0
 
             dNumeroAAE.Text = CD.LerCampo("dNumeroAAE", 1)
             dNumeroABE.Text = CD.LerCampo("dNumeroABE", 1)
             dNumeroBAE.Text = CD.LerCampo("dNumeroBAE", 1)
-            dQtdLinhas.Value = CD.LerCampo("dQtdLinhasE", 1)
-            dQtdCol.Value = CD.LerCampo("dQtdColE", 1)
+            LerValor(dQtdLinhas, CD.LerCampo("dQtdLinhasE", 1))
+            LerValor(dQtdCol, CD.LerCampo("dQtdColE", 1))
 
             dTamCartao.Text = CD.LerCampo("dTamCartao", 1)
-            dQtdCV.Value = CD.LerCampo("dQtdCV", 1)
+            LerValor(dQtdCV, CD.LerCampo("dQtdCV", 1))
 
             dCotasDAA.Text = CD.LerCampo("dCotasDAA", 1)
             dCotasDAB.Text = CD.LerCampo("dCotasDAB", 1)
@@ -107,9 +106,9 @@ Public Class fm1_volantes
             dTeimoAA.Text = CD.LerCampo("dTeimoAA", 1)
             dTeimoAB.Text = CD.LerCampo("dTeimoAB", 1)
             dTeimoOP.Text = CD.LerCampo("dTeimoOP", 1)
-            dMaxBolao.Value = CD.LerCampo("dMaxBolao", 1)
+            LerValor(dMaxBolao, CD.LerCampo("dMaxBolao", 1))
 
-            dInexato.Value = CD.LerCampo("dInexato", 1)
+            LerValor(dInexato, CD.LerCampo("dInexato", 1))
             CD.Fechar()
         Catch ex As Exception
             If CD IsNot Nothing Then
@@ -120,6 +119,10 @@ Public Class fm1_volantes
         ' This sits outside the Try so it runs even when loading fails, pairing the fObjPA(True)
         ' call above.
         fObjPA(False)
+    End Sub
+
+    Private Sub LerValor(Campo As NumericUpDown, Valor As String)
+        Campo.Value = Math.Min(Campo.Maximum, Math.Max(Campo.Minimum, CDec(Val(Valor))))
     End Sub
 
     Private Sub bEfetuarOperacao_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bEfetuarOperacao.Click
@@ -150,7 +153,8 @@ sErro += "- O campo 'Prefixo' deve ser preenchido" & vbCrLf : bCD = True
 
             ' Saving replaces the row rather than updating it. The delete above and this insert
             ' use the same id, and dtcad is set to the current time. Each name here must match the
-            ' value at the same position in STR2.
+            ' value at the same position in STR2. If the insert fails, no success is shown and the
+            ' values stay in the form, so the same click saves them again.
             STR = "*id_4_volantes,dtcad,status,dDescricao,dPrefixo,dQuadrosVolante,dMPLX," & _
             "dMP01,dMP02,dMP03,dMP04,dMP05,dMP06,dMP07,dMP08,dMP09,dMP10,dMP11,dMP12," & _
             "dMP13,dMP14,dMP15,dMP16,dNumeroAA,dNumeroAB,dNumeroBA,dDifNumL,dDifNumC," & _
@@ -181,7 +185,7 @@ sErro += "- O campo 'Prefixo' deve ser preenchido" & vbCrLf : bCD = True
                 dTeimoAA.Text & "','" & dTeimoAB.Text & "','" & dTeimoOP.Text & "','" & _
                 dMaxBolao.Value & "','" & dInexato.Value & "'"
             If Not BancoDados.InserirDados("4_volantes", STR, STR2) Then _
-TratarErro("1. Volantes: Não foi possivel inserir os dados no banco de dados", Nothing)
+TratarErro("1. Volantes: Não foi possivel inserir os dados no banco de dados", Nothing) : bEfetuarOperacao.Enabled = True : Exit Sub
 
             Try
                 ' Any failure here is ignored so the success message still shows.

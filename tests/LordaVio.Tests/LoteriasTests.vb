@@ -81,6 +81,13 @@ Public Class LoteriasTests
                      f.bCodigo.PerformClick()
                      Assert.Contains("'dMPLX', '" & BancoDados.PegarCampo("4_volantes", "dMPLX", "*id_4_volantes", "1", -1, True, 1) & "'",
                                      IO.File.ReadAllText(DirLocal & "_codigo_lf.txt"))
+                     ' A layout made by Novo has no numbers yet: chosen after layout 1, it shows its own empty fields.
+                     Dim avisos = Mensagens.Count
+                     f.bNovo.PerformClick()
+                     f.dVolanteAbrir.SelectedIndex = f.dVolanteAbrir.Items.Count - 1
+                     BancoDados.ExcluirDados("4_volantes", "*id_4_volantes", BancoDados.PegarID("4_volantes", "id_4_volantes"))
+                     Assert.Equal({"NOVO", "", "1"}, {f.dDescricao.Text, f.dTamCartao.Text, f.dQuadrosVolante.Text})
+                     Assert.Equal(avisos, Mensagens.Count)
                      f.Close()
                  End Sub)
     End Sub
