@@ -495,6 +495,7 @@ Finalizar:
         If bNG(CInt(ListaNG.SelectedItem.ToString.Substring(2, 2))) > dGrupo.SelectedItem Then
             Call MsgBox("Não é possivel escolher mais de " & dGrupo.SelectedItem & " números no grupo " & ListaNG.SelectedItem.ToString.Substring(2, 2) & ".", MsgBoxStyle.Information, SoftTitulo)
             e.NewValue = CheckState.Unchecked
+            bNG(CInt(ListaNG.SelectedItem.ToString.Substring(2, 2))) -= 1
         End If
 LIE:
         TempoEscolhidos.Enabled = True
@@ -713,8 +714,9 @@ CR:
 
         ' Blanks become unique "Z"&J and repeats become "Z". Both sort after the number strings,
         ' so after the second sort index 0 is the empty slot, 1..X are distinct groups and the
-        ' ReDim drops the markers.
-        For J = 1 To CInt(Temp2.Length - 1)
+        ' ReDim drops the markers. The walk goes down, so each slot is compared with the one below
+        ' before that one is marked, and three copies of a group leave one.
+        For J = CInt(Temp2.Length - 1) To 1 Step -1
             If Temp2(J) = "" Then
                 Temp2(J) = "Z" & J
                 X -= 1
