@@ -461,7 +461,7 @@ ProximoP:
         End Try
 
         For j = 1 To Loteria.QtdMarca
-            For k = 1 To Loteria.QtdMarca
+            For k = 1 To Loteria.NTotal
                 If nums(i, j, k) = 0 Then Exit For
 
                 If i2 = 0 Or i2 = j Then

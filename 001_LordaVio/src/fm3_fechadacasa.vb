@@ -473,7 +473,7 @@ NaoCompor:
         'Agora, é necessário escolher se aceita ou não os valores.
 
         For i = 1 To Loteria.QtdMarca
-            For x = 1 To Loteria.QtdMarca
+            For x = 1 To Loteria.NTotal
                 If CC(UltConc, i, x) = 0 Then Exit For
                 pos = ((i - 1) * Loteria.NTotal) + (CC(UltConc, i, x) - 1)
                 ListaN.SetItemChecked(pos, True)

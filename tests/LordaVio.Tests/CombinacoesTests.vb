@@ -46,6 +46,13 @@ Public Class CombinacoesTests
                          Assert.Equal(Enumerable.Range(1, 19).Select(Function(n) (n - 1) * 101).Concat({1999}), f.ListaN.CheckedIndices.Cast(Of Integer)())
                          Assert.Equal("C:20 - N:100", f.ListaN.Items(1999))
                          f.Close()
+                         ' Especial 2 on Mega Sena's draws, one colour: a casa may hold more of its numbers than there are casas.
+                         Principal.tsLoterias.SelectedItem = "Mega Sena"
+                         f = Abrir(Of LordaVio.fm3_fechadacasa)("m3_2")
+                         Respostas.Enqueue(CStr(Loteria.UltConc)) : Respostas.Enqueue("5")
+                         f.bEspecial2.PerformClick()
+                         Assert.Contains(Enumerable.Range(1, Loteria.QtdMarca), Function(c) f.ListaN.CheckedItems.Cast(Of String)().Count(Function(s) s.StartsWith("C:" & c.ToString("00"))) > Loteria.QtdMarca)
+                         f.Close()
                      Finally
                          Principal.tsLoterias.SelectedItem = "Lotofácil"
                      End Try
@@ -72,6 +79,21 @@ Public Class CombinacoesTests
                      Dim l = Linhas(Gerado())
                      Assert.Equal({"0000000004", Faixa(1, 16), Faixa(1, 8) & Faixa(13, 20), Faixa(1, 4) & Faixa(9, 20), Faixa(5, 20), "#INFS#", "FechadaGrupo"}, l.Take(7))
                      Assert.Equal({"4", "5", "0|1", "*01|02|03|04|*05|06|07|08|*09|10|11|12|*13|14|15|16|*16|17|18|19|20|*"}, l.Skip(8))
+                     ' Especial 2 on draws holding 11-12-13 at casas 11-13, 10-12 and 9-11: three searches return it, and it
+                     ' is taken once.
+                     Dim sorteios = {Faixa(1, 15), Faixa(1, 16, 10), Faixa(1, 17, 9, 10)}
+                     Try
+                         For c = 1 To Loteria.UltConc : Loteria.ConcursosOC(c) = sorteios(c Mod 3) : Next
+                         f = Abrir(Of LordaVio.fm3_fechadagrupo)("m3_3")
+                         f.dGrupo.SelectedItem = 3D
+                         f.bEspecial2.PerformClick()
+                         Dim lidos = f.ListaGrupos.Items.Cast(Of String)().Select(Function(s) s.Substring(4)).ToList()
+                         Assert.Contains("11,12,13", lidos)
+                         Assert.Equal(lidos.Count, lidos.Distinct().Count())
+                         f.Close()
+                     Finally
+                         LordaVio.AtivarLoteria(1, Nothing)
+                     End Try
                  End Sub)
     End Sub
 
@@ -94,6 +116,18 @@ Public Class CombinacoesTests
                      Assert.Equal(esperadas.OrderBy(Function(c) c), l.Skip(1).Take(9).OrderBy(Function(c) c))
                      Assert.Equal({"#INFS#", "AleatorioRegras"}, l.Skip(10).Take(2))
                      Assert.Equal({Faixa(1, 13), String.Concat({20, 21, 22, 23, 24, 25}.Select(Function(n) "C:00 - N:" & n & "|")) & "C:14 - N:14|C:15 - N:16|"}, l.Skip(13))
+                     ' Especial 1 on Mega Sena's draws, one colour in every casa: a casa may hold more of its numbers than
+                     ' there are casas.
+                     Try
+                         Principal.tsLoterias.SelectedItem = "Mega Sena"
+                         f = Abrir(Of LordaVio.fm3_aleatoriaregras)("m3_4")
+                         Respostas.Enqueue(CStr(Loteria.UltConc)) : Respostas.Enqueue("5")
+                         f.bEspecial1.PerformClick()
+                         Assert.Contains(Enumerable.Range(1, Loteria.QtdMarca), Function(c) f.ListaNPC.CheckedItems.Cast(Of String)().Count(Function(s) s.StartsWith("C:" & c.ToString("00"))) > Loteria.QtdMarca)
+                         f.Close()
+                     Finally
+                         Principal.tsLoterias.SelectedItem = "Lotofácil"
+                     End Try
                  End Sub)
     End Sub
 

@@ -3,9 +3,12 @@ Imports System.Diagnostics
 Imports LordaVio.mdVariaveis
 
 ' Runs the program as its start does (FmAbertura -> fmInicial) on one UI thread, once for all tests, on a fresh copy
-' of the shipped arquivos/. Message boxes and input boxes are answered (closed) and their texts kept in Mensagens.
+' of the shipped arquivos/. Message boxes and input boxes are answered (closed, or given Respostas) and their texts
+' kept in Mensagens.
 Public Module Programa
     Public Mensagens As New List(Of String)
+    ' Texts typed into the next input boxes, in order (OK); an input box with none left is closed (Cancel).
+    Public Respostas As New Queue(Of String)
     Public Principal As LordaVio.fmInicial
     Private UI As Thread
     Private Ponte As Control
@@ -163,6 +166,10 @@ Public Module Programa
                 f.Close()
             ElseIf f.GetType() Is GetType(Form) AndAlso f.Modal Then
                 Mensagens.Add("InputBox: " & f.Text)
+                If Respostas.Count > 0 Then
+                    f.Controls.OfType(Of TextBox)().First().Text = Respostas.Dequeue()
+                    f.DialogResult = DialogResult.OK
+                End If
                 f.Close()
             End If
         Next
