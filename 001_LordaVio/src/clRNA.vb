@@ -334,11 +334,11 @@ Inicio:
             For c = 2 To .NCamadas
                 For i = 1 To .Camadas(c)
                     For j = 1 To .Camadas(c - 1)
-                        ' Weights fall in [MinNorm, MinNorm + MaxNorm). With Sigmoid that is [0,
-                        ' 1); with TanH it is [-1, 0).
-                        .PsNeuronios(c, i, j) = Rnd() * MaxNorm + MinNorm
+                        ' Weights fall in [MinNorm, MaxNorm). With Sigmoid that is [0, 1); with
+                        ' TanH it is [-1, 1).
+                        .PsNeuronios(c, i, j) = Rnd() * (MaxNorm - MinNorm) + MinNorm
                     Next
-                    .PsNeuronios(c, i, 0) = Rnd() * MaxNorm + MinNorm '<-Bias
+                    .PsNeuronios(c, i, 0) = Rnd() * (MaxNorm - MinNorm) + MinNorm '<-Bias
                 Next
             Next
         End With
